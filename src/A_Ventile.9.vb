@@ -20,6 +20,10 @@ Partial Module A_Ventile
                 main.Label296.Text = "Kelvin"
                 main.Label297.Text = "Kelvin"
             Else
+                ' Raised before assigning values, as for the C valves, since a Value above the
+                ' current Maximum throws and the Catch skips the rest.
+                main.nud_Temperatur_Start_A_Ventile.Maximum = 40
+                main.nud_Temperatur_Stopp_A_Ventile.Maximum = 39
                 ' Only iTAbsolut 2 marks stored values as absolute °C.
                 If main.ST_Archiv.astA_Ventil(iVentilnummer).iTAbsolut = 2 Then
                     Dim iStart As Integer, iStoppp As Integer
@@ -31,8 +35,6 @@ Partial Module A_Ventile
                     main.nud_Temperatur_Start_A_Ventile.Value = 25
                     main.nud_Temperatur_Stopp_A_Ventile.Value = 23
                 End If
-                main.nud_Temperatur_Start_A_Ventile.Maximum = 40
-                main.nud_Temperatur_Stopp_A_Ventile.Maximum = 39
                 main.Label296.Text = "°C"
                 main.Label297.Text = "°C"
 

@@ -240,3 +240,357 @@ Imports System.Runtime.InteropServices
     End Function 'Equals
 
 End Class
+
+
+''' <summary>
+''' The plant configuration: every valve, drainage and sensor plus the project header. Saved and
+''' opened with XmlSerializer, so all fields are public. Index 0 of each array stays empty.
+''' </summary>
+Public Class cArchiv
+    Public astA_Ventil(50) As cA_Ventil
+    Public astB_Ventil(50) As cB_Ventil
+    Public astC_Ventil(50) As cC_Ventil
+    Public astEntwaesserungen(50) As cEntwaesserungen
+    Public astTemperatur_Sensoren(51) As cTemperatur_Sensoren
+    Public astVolumen_Sensoren(50) As cVolumen_Sensoren
+    Public astTemperaturSensorWarmWasser(100) As cTemperaturSensorWarmWasser
+    Public astDruck_Sensoren(50) As cDruck_Sensoren
+    Public astUeberlauf_Sensoren(50) As cUeberlauf_Sensoren
+    Public astNenngroesse(50) As cNenngroesse
+    Public astFehlermeldungen_A_Ventil(50) As cFehlermeldungen_A_Ventil
+    Public astFehlermeldungen_B_Ventil(50) As cFehlermeldungen_B_Ventil
+    Public astFehlermeldungen_C_Ventil(50) As cFehlermeldungen_C_Ventil
+    Public astFehlermeldungen_Entwaesserungen(50) As cFehlermeldungen_Entwaesserungen
+    Public astFehlermeldungen_TemperaturSensoren(51) As cFehlermeldungen_TemperaturSensoren
+    Public astFehlermeldungen_VolumenSensoren(50) As cFehlermeldungen_VolumenSensoren
+    Public astFehlermeldungen_Allgemein As cFehlermeldungen_Allgemein
+    Public sAMS_NET_ID As String
+    Public sProjekt As String
+    Public sAnlage As String
+    Public sBearbeiter As String
+End Class
+
+''' <summary>
+''' B valve as the controller reads it: the reduced record of cB_Ventil.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cB_Ventil_T
+    Public bVentilNummer As Byte
+    Public bKanalNummer As Byte
+    Public bLaufzeitOeffnen As Byte
+    Public bSensor_Volumen As Byte
+    Public bUeberlaufsensor As Byte
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=11)> Public sName As String
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=50)> Public sKommentar As String
+End Class
+
+''' <summary>
+''' Drainage record (start times HHMMSS, five per weekday), read and written whole over ADS.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cEntwaesserungen
+    Public bVentilNummer As Byte
+    Public bKanalNummer As Byte
+    Public bHand As Byte
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> Public audiStartzeitenMontag(4) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> Public audiStartzeitenDienstag(4) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> Public audiStartzeitenMittwoch(4) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> Public audiStartzeitenDonnerstag(4) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> Public audiStartzeitenFreitag(4) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> Public audiStartzeitenSamstag(4) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> Public audiStartzeitenSonntag(4) As Integer
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=11)> Public sName As String
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=50)> Public sKommentar As String
+End Class
+
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cTemperatur_Sensoren
+    Public bSensorNummer As Byte
+    Public bKanalNummer As Byte
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=11)> Public sName As String
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=50)> Public sKommentar As String
+End Class
+
+''' <summary>
+''' shMessbereich is the code of the measuring range (1 to 6).
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cVolumen_Sensoren
+    Public bSensorNummer As Byte
+    Public bKanalNummer As Byte
+    Public shMessbereich As Short
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=11)> Public sName As String
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=50)> Public sKommentar As String
+End Class
+
+''' <summary>
+''' Hot-water sensor: type, limits in degrees and six measuring times (HHMMSS) per weekday.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cTemperaturSensorWarmWasser
+    Public bSensorNummer As Byte
+    Public bKanalNummer As Byte
+    Public shSensortyp As Short
+    Public bMinTemperaturschwelle As Byte = 55
+    Public bMaxTemperaturschwelle As Byte = 60
+    Public bThermischeDesinfektion As Byte = 70
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public audiMesszeitenMontag(5) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public audiMesszeitenDienstag(5) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public audiMesszeitenMittwoch(5) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public audiMesszeitenDonnerstag(5) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public audiMesszeitenFreitag(5) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public audiMesszeitenSamstag(5) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> Public audiMesszeitenSonntag(5) As Integer
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=11)> Public sName As String
+    <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=50)> Public sKommentar As String
+End Class
+
+''' <summary>
+''' Fault record of the controller: time stamps (date and time of coming and going) as arrays of
+''' 8 Integer, read with ReadAny(h, GetType(Integer()), {8}), and the fault flag.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cFehlermeldungen_A_Ventil
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_T(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_T(7) As Integer
+    Public bStoerung As Byte
+End Class
+
+''' <summary>
+''' Fault record of the controller: time stamps (date and time of coming and going) as arrays of
+''' 8 Integer, read with ReadAny(h, GetType(Integer()), {8}), and the fault flag.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cFehlermeldungen_B_Ventil
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_T(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_T(7) As Integer
+    Public bStoerung As Byte
+End Class
+
+''' <summary>
+''' Fault record of the controller: time stamps (date and time of coming and going) as arrays of
+''' 8 Integer, read with ReadAny(h, GetType(Integer()), {8}), and the fault flag.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cFehlermeldungen_C_Ventil
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_T(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_T(7) As Integer
+    Public bStoerung As Byte
+End Class
+
+''' <summary>
+''' Fault record of the controller: time stamps (date and time of coming and going) as arrays of
+''' 8 Integer, read with ReadAny(h, GetType(Integer()), {8}), and the fault flag.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cFehlermeldungen_Entwaesserungen
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_T(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_T(7) As Integer
+    Public bStoerung As Byte
+End Class
+
+''' <summary>
+''' Fault record of the controller: time stamps (date and time of coming and going) as arrays of
+''' 8 Integer, read with ReadAny(h, GetType(Integer()), {8}), and the fault flag.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cFehlermeldungen_TemperaturSensoren
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_T(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_T(7) As Integer
+    Public bStoerung As Byte
+End Class
+
+''' <summary>
+''' Fault record of the controller: time stamps (date and time of coming and going) as arrays of
+''' 8 Integer, read with ReadAny(h, GetType(Integer()), {8}), and the fault flag.
+''' </summary>
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cFehlermeldungen_Allgemein
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelKommt_T(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_D(7) As Integer
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public asZeitstempelGeht_T(7) As Integer
+    Public bStoerung As Byte
+End Class
+
+<StructLayout(LayoutKind.Sequential, Pack:=1)> Public Class cFehlermeldungen_VolumenSensoren
+End Class
+
+''' <summary>
+''' Copied day (element 1) or week (element 2) of an A valve.
+''' </summary>
+Public Class cA_Ventil_Speicher_Tag
+    Public bStartdeltaTemperatur As Byte = 25
+    Public bStoppdeltaTemperatur As Byte = 23
+    Public iSperrzeit_start As Integer = 80000
+    Public iSperrzeit_stopp As Integer = 230000
+    Public iMaxSpuelzeit As Short = 600
+    Public audiSpuelmengeMontag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeDienstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeMittwoch() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeDonnerstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeFreitag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeSamstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeSonntag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelzeitMontag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitDienstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitMittwoch() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitDonnerstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitFreitag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitSamstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitSonntag() As Short = {600, 600, 600, 600, 600}
+    Public audiStartzeitenMontag(4) As Integer
+    Public audiStartzeitenDienstag(4) As Integer
+    Public audiStartzeitenMittwoch(4) As Integer
+    Public audiStartzeitenDonnerstag(4) As Integer
+    Public audiStartzeitenFreitag(4) As Integer
+    Public audiStartzeitenSamstag(4) As Integer
+    Public audiStartzeitenSonntag(4) As Integer
+    Public audiDauerMontag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerDienstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerMittwoch() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerDonnerstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerFreitag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerSamstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerSonntag() As Short = {60, 60, 60, 60, 60}
+End Class
+
+Public Class cB_Ventil_Speicher_Tag
+    Public audiSpuelmengeMontag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeDienstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeMittwoch() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeDonnerstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeFreitag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeSamstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeSonntag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelzeitMontag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitDienstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitMittwoch() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitDonnerstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitFreitag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitSamstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitSonntag() As Short = {600, 600, 600, 600, 600}
+    Public audiStartzeitenMontag(4) As Integer
+    Public audiStartzeitenDienstag(4) As Integer
+    Public audiStartzeitenMittwoch(4) As Integer
+    Public audiStartzeitenDonnerstag(4) As Integer
+    Public audiStartzeitenFreitag(4) As Integer
+    Public audiStartzeitenSamstag(4) As Integer
+    Public audiStartzeitenSonntag(4) As Integer
+    Public audiDauerMontag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerDienstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerMittwoch() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerDonnerstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerFreitag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerSamstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerSonntag() As Short = {60, 60, 60, 60, 60}
+End Class
+
+Public Class cC_Ventil_Speicher_Tag
+    Public bStartdeltaTemperatur As Byte = 25
+    Public bStoppdeltaTemperatur As Byte = 23
+    Public iSperrzeit_start As Integer = 80000
+    Public iSperrzeit_stopp As Integer = 230000
+    Public iMaxSpuelzeit As Short = 600
+    Public audiSpuelmengeMontag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeDienstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeMittwoch() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeDonnerstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeFreitag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeSamstag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelmengeSonntag() As Short = {10, 10, 10, 10, 10}
+    Public audiSpuelzeitMontag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitDienstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitMittwoch() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitDonnerstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitFreitag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitSamstag() As Short = {600, 600, 600, 600, 600}
+    Public audiSpuelzeitSonntag() As Short = {600, 600, 600, 600, 600}
+    Public audiStartzeitenMontag(4) As Integer
+    Public audiStartzeitenDienstag(4) As Integer
+    Public audiStartzeitenMittwoch(4) As Integer
+    Public audiStartzeitenDonnerstag(4) As Integer
+    Public audiStartzeitenFreitag(4) As Integer
+    Public audiStartzeitenSamstag(4) As Integer
+    Public audiStartzeitenSonntag(4) As Integer
+    Public audiDauerMontag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerDienstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerMittwoch() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerDonnerstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerFreitag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerSamstag() As Short = {60, 60, 60, 60, 60}
+    Public audiDauerSonntag() As Short = {60, 60, 60, 60, 60}
+End Class
+
+Public Class cEntwaesserungen_Speicher_Tag
+    Public audiStartzeitenMontag(4) As Integer
+    Public audiStartzeitenDienstag(4) As Integer
+    Public audiStartzeitenMittwoch(4) As Integer
+    Public audiStartzeitenDonnerstag(4) As Integer
+    Public audiStartzeitenFreitag(4) As Integer
+    Public audiStartzeitenSamstag(4) As Integer
+    Public audiStartzeitenSonntag(4) As Integer
+End Class
+
+Public Class cTemperaturSensorWW_Speicher_Tag
+    Public audiMesszeitenMontag(5) As Integer
+    Public audiMesszeitenDienstag(5) As Integer
+    Public audiMesszeitenMittwoch(5) As Integer
+    Public audiMesszeitenDonnerstag(5) As Integer
+    Public audiMesszeitenFreitag(5) As Integer
+    Public audiMesszeitenSamstag(5) As Integer
+    Public audiMesszeitenSonntag(5) As Integer
+End Class
+
+''' <summary>
+''' Running times of a nominal size: bLaufzeit1 opening, bLaufzeit2 closing.
+''' </summary>
+Public Class cNenngroesse
+    Public bLaufzeit1 As Byte
+    Public bLaufzeit2 As Byte
+End Class
+
+''' <summary>
+''' One entry of Sprachen.xml: a control name (entries from 200 on) or a message (entries 2 to
+''' 201), with its text in each language.
+''' </summary>
+Public Class cSprachen
+    Public Control As String
+    Public Deutsch As String
+    Public Englisch As String
+    Public Französisch As String
+    Public Spanisch As String
+End Class
+
+''' <summary>
+''' One program of the old time switch: ten switching points and the weekdays it runs on.
+''' </summary>
+Public Class cZeitsteuerung
+    Public Ein(9) As CheckState
+    Public Aus(9) As CheckState
+    Public Stunden(9) As Decimal
+    Public Minuten(9) As Decimal
+    Public Sekunden(9) As Decimal
+    Public Montag As CheckState
+    Public Dienstag As CheckState
+    Public Mittwoch As CheckState
+    Public Donnerstag As CheckState
+    Public Freitag As CheckState
+    Public Samstag As CheckState
+    Public Sonntag As CheckState
+End Class
+
+Public Class cEinstellungen
+    Public isprach_auswahl As Integer
+End Class
+
+Public Class cSchaltpunkt
+End Class
+
+Public Class cAnzeige
+End Class
+
+Public Class cDruck_Sensoren
+End Class
+
+Public Class cUeberlauf_Sensoren
+End Class

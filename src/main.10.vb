@@ -235,7 +235,7 @@ Partial Public Class main
 
         If cb_Ventil_Nummer_B_Ventile.SelectedIndex = 0 Then Exit Sub
         ' Only index 0 is skipped. An index of -1 (nothing selected) is still passed on.
-        Call Ventil_Entfernen()
+        Call B_Ventile.Ventil_Entfernen()
     End Sub
 
 

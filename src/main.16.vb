@@ -98,102 +98,102 @@ Partial Public Class main
 
             cb_SensorenWW_Kanal.BackColor = Color.White
 
-            astTemperaturSensorWarmWasser(iZaehler).sName = tb_Name_SensorWW.Text
-			astTemperaturSensorWarmWasser(iZaehler).sKommentar = tb_Kommentar_SensorWW.Text
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).sName = tb_Name_SensorWW.Text
+			ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).sKommentar = tb_Kommentar_SensorWW.Text
 			' The sensor number is always the array index it is stored under.
-			astTemperaturSensorWarmWasser(iZaehler).bSensorNummer = CByte(iZaehler)
-			astTemperaturSensorWarmWasser(iZaehler).bMinTemperaturschwelle = CSng(tb_Min_SensorWW.Value)
-			astTemperaturSensorWarmWasser(iZaehler).bMaxTemperaturschwelle = CSng(tb_Max_SensorWW.Value)
-            astTemperaturSensorWarmWasser(iZaehler).bThermischeDesinfektion = CSng(tb_Thermische_SensorWW.Value)
+			ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bSensorNummer = CByte(iZaehler)
+			ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMinTemperaturschwelle = CSng(tb_Min_SensorWW.Value)
+			ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMaxTemperaturschwelle = CSng(tb_Max_SensorWW.Value)
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bThermischeDesinfektion = CSng(tb_Thermische_SensorWW.Value)
             ' The channel is stored as its position in the combo box, not as the displayed text.
-            astTemperaturSensorWarmWasser(iZaehler).bKanalNummer = CByte(cb_SensorenWW_Kanal.SelectedIndex)
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bKanalNummer = CByte(cb_SensorenWW_Kanal.SelectedIndex)
 
             ' If no radio button is checked, the type stored earlier is left unchanged. The codes
             ' do not follow the button order: Pt1000 is 0, and Pt100 to Ni1000 run 1 to 6.
-            If rbPt100.Checked Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 1
-            If rbPt200.Checked Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 2
-            If rbPt500.Checked Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 3
-            If rbPt1000.Checked Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 0
-            If rbNi100.Checked Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 4
-            If rbNi120.Checked Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 5
-            If rbNi1000.Checked Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 6
+            If rbPt100.Checked Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 1
+            If rbPt200.Checked Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 2
+            If rbPt500.Checked Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 3
+            If rbPt1000.Checked Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 0
+            If rbNi100.Checked Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 4
+            If rbNi120.Checked Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 5
+            If rbNi1000.Checked Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 6
 
             ' Weekday indexes run from 0 = Sunday to 6 = Saturday, matching the combo box order.
             ' Any other index saves the sensor data but no times.
             If iZaehler2 = 0 Then
                 'Sonntag
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
                 ' All six slots are always written, including zeros, so clearing a time on screen
                 ' clears it in the stored schedule for that weekday.
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
 
             End If
             If iZaehler2 = 1 Then
 
                 'Montag
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
 
             End If
             If iZaehler2 = 2 Then
                 'Dienstag
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
 
             End If
             If iZaehler2 = 3 Then
 
                 'Mittwoch
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
 
             End If
             If iZaehler2 = 4 Then
 
                 'Donnerstag
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
 
             End If
             If iZaehler2 = 5 Then
 
                 'Freitag
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
             If iZaehler2 = 6 Then
 
                 'Samstag
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
 
             End If
 

@@ -38,14 +38,14 @@ Partial Public Class main
             ' 5, Ni1000 = 6. The codes do not follow the order of the buttons, so any reader of
             ' shSensortyp must use this same table. If no button is checked, shSensortyp keeps its
             ' previous value. If several are checked, the last matching line wins.
-            If rbPt100.Checked = True Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 1
-            If rbPt200.Checked = True Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 2
-            If rbPt500.Checked = True Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 3
-            If rbPt1000.Checked = True Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 0
+            If rbPt100.Checked = True Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 1
+            If rbPt200.Checked = True Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 2
+            If rbPt500.Checked = True Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 3
+            If rbPt1000.Checked = True Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 0
 
-            If rbNi100.Checked = True Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 4
-            If rbNi120.Checked = True Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 5
-            If rbNi1000.Checked = True Then astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 6
+            If rbNi100.Checked = True Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 4
+            If rbNi120.Checked = True Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 5
+            If rbNi1000.Checked = True Then ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).shSensortyp = 6
 
             ' Weekday index 0 is Sunday, 1 Monday, and so on up to 6 for Saturday. This must match
             ' the order of the items in cb_SensorenWW_Wochentag.
@@ -54,66 +54,66 @@ Partial Public Class main
                 ' s gives 6*10000 + 30*100 + 15 = 63015. The largest value, 23:59:59, gives
                 ' 235959, which fits an Integer. CInt turns the Decimal control values into
                 ' Integer and rounds any fraction.
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
 
             If iZaehler2 = 1 Then
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
 
             If iZaehler2 = 2 Then
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
 
             If iZaehler2 = 3 Then
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
 
             If iZaehler2 = 4 Then
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
 
             If iZaehler2 = 5 Then
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
 
             If iZaehler2 = 6 Then
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
-                astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(0) = CInt(nud_Startzeit_1Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_1Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(1) = CInt(nud_Startzeit_2Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_2Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_2Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(2) = CInt(nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(3) = CInt(nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(4) = CInt(nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+                ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(5) = CInt(nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000 + nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100 + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
             End If
 
 
@@ -136,61 +136,61 @@ Partial Public Class main
 
             ' This sets the channel box to index 1, while the stored bKanalNummer becomes 0.
             cb_SensorenWW_Kanal.SelectedIndex = 1
-            astTemperaturSensorWarmWasser(iZaehler).sName = ""
-            astTemperaturSensorWarmWasser(iZaehler).sKommentar = ""
-            astTemperaturSensorWarmWasser(iZaehler).bSensorNummer = 0
-            astTemperaturSensorWarmWasser(iZaehler).bKanalNummer = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).sName = ""
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).sKommentar = ""
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bSensorNummer = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bKanalNummer = 0
 
             ' Zero is 00:00:00 in the HHMMSS packing used by the save button.
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(0) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(1) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(2) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(3) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(4) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(5) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(0) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(1) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(2) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(3) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(4) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSonntag(5) = 0
 
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(0) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(1) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(2) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(3) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(4) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(5) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(0) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(1) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(2) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(3) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(4) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMontag(5) = 0
 
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(0) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(1) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(2) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(3) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(4) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(5) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(0) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(1) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(2) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(3) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(4) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDienstag(5) = 0
 
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(0) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(1) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(2) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(3) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(4) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(5) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(0) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(1) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(2) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(3) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(4) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenMittwoch(5) = 0
 
 
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(0) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(1) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(2) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(3) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(4) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(5) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(0) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(1) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(2) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(3) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(4) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenDonnerstag(5) = 0
 
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(0) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(1) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(2) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(3) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(4) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(5) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(0) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(1) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(2) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(3) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(4) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenFreitag(5) = 0
 
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(0) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(1) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(2) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(3) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(4) = 0
-            astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(5) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(0) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(1) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(2) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(3) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(4) = 0
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).audiMesszeitenSamstag(5) = 0
 
         End If
 
@@ -230,9 +230,9 @@ Partial Public Class main
         If iZaehler >= 0 Then
             ' Default thresholds: minimum 55, maximum 60, thermal disinfection 70. They must stay
             ' equal to the values put into the controls below.
-            astTemperaturSensorWarmWasser(iZaehler).bMinTemperaturschwelle = 55
-            astTemperaturSensorWarmWasser(iZaehler).bMaxTemperaturschwelle = 60
-            astTemperaturSensorWarmWasser(iZaehler).bThermischeDesinfektion = 70
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMinTemperaturschwelle = 55
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMaxTemperaturschwelle = 60
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bThermischeDesinfektion = 70
         End If
         ' The controls get the defaults even when no sensor was selected.
         tb_Min_SensorWW.Value = 55

@@ -10,10 +10,9 @@ Partial Public Class main
 #Region "Unterprogramme"
 
   ''' <summary>
-  ''' Appends one node per configured drain valve under TreeView1.Nodes(0).Nodes(5). The resulting
+  ''' Refills TreeView1.Nodes(0).Nodes(5) with one node per configured drain valve. The resulting
   ''' layout is: valve, then name / volume / comment / start times, then weekday, then slot label,
-  ''' then time text. Nothing is removed here, so the caller must clear that branch first or valves
-  ''' are listed twice.
+  ''' then time text. The branch is cleared first, so a second call does not list valves twice.
   ''' </summary>
   Public Sub Baum2_Aktuallisieren()
 
@@ -28,10 +27,9 @@ Partial Public Class main
     Dim i As Integer
     Dim b As Integer
 
-    ' ii counts the valves added so far and is used as the index of the current valve's node. That
-    ' only holds if the collection under Nodes(0).Nodes(5) is empty when this method starts. Any
-    ' nodes left from an earlier call would make the name, volume, comment and start times below
-    ' attach to an older valve node instead of the one just added.
+    ' ii counts the valves added so far and is used as the index of the current valve's node, so
+    ' the collection under Nodes(0).Nodes(5) is emptied first.
+    TreeView1.Nodes(0).Nodes(5).Nodes.Clear()
     ii = 0
     ' iZaehler and iZaehler2 are not declared in this method, so this call changes their shared
     ' values. When the loop finishes, iZaehler holds 51.

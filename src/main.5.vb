@@ -272,8 +272,8 @@ Partial Public Class main
             ' Start time is packed as HHMMSS in one Integer, e.g. 6:30:15 becomes 6*10000 + 30*100
             ' + 15 = 63015. Duration is stored in seconds, e.g. 2 min 30 s becomes 150. CShort
             ' throws OverflowException above 32767.
-            astA_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) = CInt(nud_Routine_Startzeit_Stunden_A_Ventile.Value * 10000 + nud_Routine_Startzeit_Minuten_A_Ventile.Value * 100 + nud_Routine_Startzeit_Sekunden_A_Ventile.Value)
-            astA_Ventil(iZaehler).ashDauerRoutine(iZaehler2) = CShort(nud_Routine_Dauer_Minuten_A_Ventile.Value * 60 + nud_Routine_Dauer_Sekunden_A_Ventile.Value)
+            ST_Archiv.astA_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) = CInt(nud_Routine_Startzeit_Stunden_A_Ventile.Value * 10000 + nud_Routine_Startzeit_Minuten_A_Ventile.Value * 100 + nud_Routine_Startzeit_Sekunden_A_Ventile.Value)
+            ST_Archiv.astA_Ventil(iZaehler).ashDauerRoutine(iZaehler2) = CShort(nud_Routine_Dauer_Minuten_A_Ventile.Value * 60 + nud_Routine_Dauer_Sekunden_A_Ventile.Value)
         End If
 
 
@@ -289,10 +289,10 @@ Partial Public Class main
         iZaehler = cb_Ventil_Nummer_B_Ventile.SelectedIndex
         iZaehler2 = cb_Routine_Wochentag_B_Ventile.SelectedIndex
         If iZaehler >= 0 And iZaehler2 >= 0 Then
-            astB_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) = CInt(Routine_Startzeit_stunden_b.Value * 10000 + Routine_Startzeit_minuten_b.Value * 100 + Routine_Startzeit_sekunden_b.Value)
+            ST_Archiv.astB_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) = CInt(Routine_Startzeit_stunden_b.Value * 10000 + Routine_Startzeit_minuten_b.Value * 100 + Routine_Startzeit_sekunden_b.Value)
             ' Duration for B valves is packed as minutes*100 + seconds, e.g. 2 min 30 s becomes
             ' 230. Start time uses the same HHMMSS packing as for A valves.
-            astB_Ventil(iZaehler).ashDauerRoutine(iZaehler2) = CShort(Routine_Dauer_minuten_b.Value * 100 + Routine_Dauer_sekunden_b.Value)
+            ST_Archiv.astB_Ventil(iZaehler).ashDauerRoutine(iZaehler2) = CShort(Routine_Dauer_minuten_b.Value * 100 + Routine_Dauer_sekunden_b.Value)
         End If
     End Sub
 
@@ -355,10 +355,10 @@ Partial Public Class main
             ' astTemperatur_Sensoren.
             If iZaehler > 0 Then
                 cb_Kanal_Nummer_Temperatur_Sensoren.BackColor = Color.White
-                astTemperatur_Sensoren(iZaehler).bSensorNummer = CByte(iZaehler)
-                astTemperatur_Sensoren(iZaehler).bKanalNummer = CByte(cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex)
-                astTemperatur_Sensoren(iZaehler).sName = Sensor_Name_Temperatur_Sensoren.Text
-                astTemperatur_Sensoren(iZaehler).sKommentar = tb_Kommentar_Temperatur_Sensoren.Text
+                ST_Archiv.astTemperatur_Sensoren(iZaehler).bSensorNummer = CByte(iZaehler)
+                ST_Archiv.astTemperatur_Sensoren(iZaehler).bKanalNummer = CByte(cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex)
+                ST_Archiv.astTemperatur_Sensoren(iZaehler).sName = Sensor_Name_Temperatur_Sensoren.Text
+                ST_Archiv.astTemperatur_Sensoren(iZaehler).sKommentar = tb_Kommentar_Temperatur_Sensoren.Text
                 ' These lists and the tree are built from astTemperatur_Sensoren, so they are
                 ' refreshed only after the new values are stored.
                 TemperaturSensoren_Aktuallisieren_AVentile()
@@ -460,10 +460,10 @@ Partial Public Class main
 
         ' This toggles manual mode of the selected A valve. Afterwards every A valve from 1 to 50
         ' with a valve number above 0 is sent to the controller, one WriteAny per valve.
-        If astA_Ventil(cb_A_Ventil_Hand.SelectedIndex).bHand = 1 Then
+        If ST_Archiv.astA_Ventil(cb_A_Ventil_Hand.SelectedIndex).bHand = 1 Then
 
             Button6.Text = "Öffnen"
-            astA_Ventil(cb_A_Ventil_Hand.SelectedIndex).bHand = 0
+            ST_Archiv.astA_Ventil(cb_A_Ventil_Hand.SelectedIndex).bHand = 0
 
             If bOnline = 1 Then
                 ' The first failing WriteAny ends the loop, so valves after it are not sent in
@@ -471,8 +471,8 @@ Partial Public Class main
                 Try
                     iZaehler = 1
                     Do
-                        If astA_Ventil(iZaehler).bVentilNummer > 0 Then
-                            adsClient.WriteAny(aiA_Ventile_uebertragung(iZaehler), astA_Ventil(iZaehler))
+                        If ST_Archiv.astA_Ventil(iZaehler).bVentilNummer > 0 Then
+                            adsClient.WriteAny(aiA_Ventile_uebertragung(iZaehler), ST_Archiv.astA_Ventil(iZaehler))
                         End If
                         iZaehler = iZaehler + 1
                     Loop While iZaehler <= 50
@@ -485,14 +485,14 @@ Partial Public Class main
         Else
 
             Button6.Text = asSpracharray(86)
-            astA_Ventil(cb_A_Ventil_Hand.SelectedIndex).bHand = 1
+            ST_Archiv.astA_Ventil(cb_A_Ventil_Hand.SelectedIndex).bHand = 1
 
             If bOnline = 1 Then
                 Try
                     iZaehler = 1
                     Do
-                        If astA_Ventil(iZaehler).bVentilNummer > 0 Then
-                            adsClient.WriteAny(aiA_Ventile_uebertragung(iZaehler), astA_Ventil(iZaehler))
+                        If ST_Archiv.astA_Ventil(iZaehler).bVentilNummer > 0 Then
+                            adsClient.WriteAny(aiA_Ventile_uebertragung(iZaehler), ST_Archiv.astA_Ventil(iZaehler))
                         End If
                         iZaehler = iZaehler + 1
                     Loop While iZaehler <= 50

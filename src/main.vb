@@ -253,6 +253,29 @@ Partial Public Class main
     Public htControls As New Hashtable()
     Public meClientSize As New Size
     Public iReset_uebernommen As Integer = 0
+
+    Public stEinstellung As cEinstellungen
+    Public iProgrammTyp As Integer
+    Public iZaehler3 As Integer
+    Public bStoermeldung As Byte
+    Public bBetriebsartHand As Byte
+    Public bBlinken As Byte
+    Public bTWK As Byte
+    Public bGlobal_Hand As Byte
+    Public bmFormImage As Bitmap
+    Public aiFehler_Allgemeinl_alterWert As Byte
+
+    ' ADS-Handles
+    Public iQuit As Integer
+    Public iWerkseinstellung_uebertragung As Integer
+    Public iGlobalHand_uebertragung As Integer
+    Public iSpuelung_uebertragen As Integer
+    Public iIp_AdresseNeu_uebertragung As Integer
+    Public iSubnetzmaskeNeu_uebertragung As Integer
+    Public iStandardgatewayNeu_uebertragung As Integer
+    Public bIpUebernehmen_ueber As Integer
+    Public iNameNeu_uebertragung As Integer
+    Public iAMSNeu_uebertragung As Integer
 #End Region
 #Region "Generated Region"
     ''' <summary>
