@@ -423,9 +423,8 @@ Module SensorenWW
 
     ''' <summary>
     ''' Pastes the day schedule held in slot 1 of main.astTemperaturSensorWW_ZeitenSpeicher_Tag into
-    ''' the selected sensor for the selected weekday. Each branch reads the store's array for that
-    ''' same weekday. The copy step must therefore have placed the day's times in that weekday's
-    ''' array of slot 1, otherwise stale or empty values are pasted.
+    ''' the selected sensor for the selected weekday. As for the valves, the copy step keeps the
+    ''' day in the Sonntag array of slot 1, and each branch reads that array.
     ''' </summary>
     Public Sub einfuegen_T()
 
@@ -447,58 +446,58 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
-        ' Monday is the same copy as Sunday, from slot 1's Monday array.
+        ' Monday is the same copy as Sunday, from slot 1's Sunday array.
         If main.iZaehler2 = 1 Then
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMontag(0)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMontag(1)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMontag(2)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMontag(3)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMontag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(0)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(1)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
-        ' Tuesday is the same copy as Sunday, from slot 1's Tuesday array.
+        ' Tuesday is the same copy as Sunday, from slot 1's Sunday array.
         If main.iZaehler2 = 2 Then
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDienstag(0)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDienstag(1)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDienstag(2)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDienstag(3)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDienstag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(0)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(1)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
-        ' Wednesday is the same copy as Sunday, from slot 1's Wednesday array.
+        ' Wednesday is the same copy as Sunday, from slot 1's Sunday array.
         If main.iZaehler2 = 3 Then
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMittwoch(0)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMittwoch(1)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMittwoch(2)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMittwoch(3)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenMittwoch(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(0)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(1)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
-        ' Thursday is the same copy as Sunday, from slot 1's Thursday array.
+        ' Thursday is the same copy as Sunday, from slot 1's Sunday array.
         If main.iZaehler2 = 4 Then
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDonnerstag(0)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDonnerstag(1)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDonnerstag(2)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDonnerstag(3)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenDonnerstag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(0)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(1)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
-        ' Friday is the same copy as Sunday, from slot 1's Friday array.
+        ' Friday is the same copy as Sunday, from slot 1's Sunday array.
         If main.iZaehler2 = 5 Then
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenFreitag(0)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenFreitag(1)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenFreitag(2)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenFreitag(3)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenFreitag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(0)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(1)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
-        ' Saturday is the same copy as Sunday, from slot 1's Saturday array.
+        ' Saturday is the same copy as Sunday, from slot 1's Sunday array.
         If main.iZaehler2 = 6 Then
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSamstag(0)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSamstag(1)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSamstag(2)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSamstag(3)
-            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSamstag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(0)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(1) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(1)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
         Wochentag_Index_Aenderung()

@@ -220,7 +220,7 @@ Partial Public Class main
         End With
     End Sub
 
-    Public Sub HilfeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub HilfeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem1.Click
         Try
             ' Language 1 opens the German manual and 2 the English one, while any other value
             ' opens nothing. The last argument, 3, asks Windows to show the viewer maximised.
@@ -351,7 +351,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub nud_Temperatur_Start_A_Ventile_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub nud_Temperatur_Start_A_Ventile_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Temperatur_Start_A_Ventile.ValueChanged
         ' Keeps the stop temperature one below the start temperature, so a start of 60 allows a
         ' stop of at most 59. NumericUpDown lowers a stop value above the new maximum to that
         ' maximum.
@@ -455,7 +455,7 @@ Partial Public Class main
     ''' FTP and replaces ST_Archiv with the file's contents. Offline it does nothing, and any error
     ''' reaching the outer Catch is dropped without a message.
     ''' </summary>
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         Dim readTest As Byte
         Dim tempint32 As Int32
         Dim tempuint16 As UInt16

@@ -350,12 +350,12 @@ Fehler:
         tab.SelectedTab = TabPage2
     End Sub
 
-    Private Sub BeendenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BeendenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem1.Click
         Schliessen()
         Me.Close()
     End Sub
 
-    Private Sub EngischToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EngischToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EngischToolStripMenuItem.Click
         For iZaehler = 1 To 200
             asSpracharray(iZaehler) = astSprachen(iZaehler + 1).Englisch
         Next
@@ -428,7 +428,7 @@ Fehler:
         End If
     End Sub
 
-    Private Sub DeutschToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeutschToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeutschToolStripMenuItem.Click
         For iZaehler = 1 To 200
             asSpracharray(iZaehler) = astSprachen(iZaehler + 1).Deutsch
         Next
@@ -456,11 +456,11 @@ Fehler:
 
     End Sub
 
-    Private Sub InfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem.Click
         Info.ShowDialog()
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stoermeldungen.Tick
         ' Error detection is skipped while bProtokollKaltWasser is nonzero.
         If (bProtokollKaltWasser = 0) Then
             Call Fehler_erkennen()
@@ -476,7 +476,7 @@ Fehler:
 
     End Sub
 
-    Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
         Try
             Dim writer As StreamWriter
             Dim serializer As System.Xml.Serialization.XmlSerializer
@@ -520,7 +520,7 @@ Fehler:
     End Sub
 
 
-    Private Sub ÖffnenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ÖffnenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÖffnenToolStripMenuItem.Click
         Try
             Dim reader As StreamReader
             Dim serializer As System.Xml.Serialization.XmlSerializer
@@ -611,9 +611,7 @@ Fehler:
 
     End Sub
 
-    Private Sub Einfuegen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-
+    Private Sub Einfuegen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         iZaehler = Schaltauswahl.SelectedIndex
         ' Writes the selected slot of program iProgrammTyp. The weekday flags below are stored
         ' once per program, not per slot.
@@ -642,19 +640,17 @@ Fehler:
 
     End Sub
 
-    Private Sub Ein_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub Ein_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ein.CheckedChanged
         Aus.CheckState = CheckState.Unchecked
     End Sub
 
 
-    Private Sub TextBox6_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub TextBox6_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
         Ein.CheckState = CheckState.Unchecked
     End Sub
 
 
-    Private Sub Aus_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Aus_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Aus.CheckedChanged
         Ein.CheckState = CheckState.Unchecked
     End Sub
 

@@ -101,7 +101,7 @@ Partial Public Class main
         B_Ventile.Wochentag_Index_Aenderung()
     End Sub
 
-    Private Sub Startzeit_stunden_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Startzeit_stunden_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Startzeit_Stunden_2Intervall_A_Ventile.ValueChanged
         ' Hours must be 0 to 23 and minutes and seconds 0 to 59. A larger value is shown red,
         ' reported, and reset to 0.
         If nud_Startzeit_Stunden_2Intervall_A_Ventile.Value > 23 Then
@@ -114,7 +114,7 @@ Partial Public Class main
         nud_Startzeit_Stunden_2Intervall_A_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Startzeit_minuten_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Startzeit_minuten_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Startzeit_Minuten_2Intervall_A_Ventile.ValueChanged
         If nud_Startzeit_Minuten_2Intervall_A_Ventile.Value > 59 Then
             nud_Startzeit_Minuten_2Intervall_A_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(83), MsgBoxStyle.OkOnly, "")
@@ -125,7 +125,7 @@ Partial Public Class main
         nud_Startzeit_Minuten_2Intervall_A_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Startzeit_sekunden_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Startzeit_sekunden_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Startzeit_Sekunden_2Intervall_A_Ventile.ValueChanged
         If nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value > 59 Then
             nud_Startzeit_Sekunden_2Intervall_A_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
@@ -136,7 +136,7 @@ Partial Public Class main
         nud_Startzeit_Sekunden_2Intervall_A_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Dauer_minuten_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dauer_minuten_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Dauer_Minuten_2Intervall_A_Ventile.ValueChanged
         If nud_Dauer_Minuten_2Intervall_A_Ventile.Value > 59 Then
             nud_Dauer_Minuten_2Intervall_A_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(83), MsgBoxStyle.OkOnly, "")
@@ -147,7 +147,7 @@ Partial Public Class main
         nud_Dauer_Minuten_2Intervall_A_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Dauer_sekunden_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dauer_sekunden_a_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Dauer_Sekunden_2Intervall_A_Ventile.ValueChanged
         If nud_Dauer_Sekunden_2Intervall_A_Ventile.Value > 59 Then
             nud_Dauer_Sekunden_2Intervall_A_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
@@ -158,7 +158,7 @@ Partial Public Class main
         nud_Dauer_Sekunden_2Intervall_A_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Startzeit_stunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Startzeit_stunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Startzeit_Stunden_1Intervall_B_Ventile.ValueChanged
         If nud_Startzeit_Stunden_1Intervall_B_Ventile.Value > 23 Then
             nud_Startzeit_Stunden_1Intervall_B_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(82), MsgBoxStyle.OkOnly, "")
@@ -169,7 +169,7 @@ Partial Public Class main
         nud_Startzeit_Stunden_1Intervall_B_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Startzeit_minuten_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Startzeit_minuten_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Startzeit_Minuten_1Intervall_B_Ventile.ValueChanged
         If nud_Startzeit_Minuten_1Intervall_B_Ventile.Value > 59 Then
             nud_Startzeit_Minuten_1Intervall_B_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(83), MsgBoxStyle.OkOnly, "")
@@ -180,7 +180,7 @@ Partial Public Class main
         nud_Startzeit_Minuten_1Intervall_B_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Startzeit_sekunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Startzeit_sekunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Startzeit_Sekunden_1Intervall_B_Ventile.ValueChanged
         If nud_Startzeit_Sekunden_1Intervall_B_Ventile.Value > 59 Then
             nud_Startzeit_Sekunden_1Intervall_B_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
@@ -191,7 +191,7 @@ Partial Public Class main
         nud_Startzeit_Sekunden_1Intervall_B_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Dauer_minuten_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dauer_minuten_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Dauer_Minuten_1Intervall_B_Ventile.ValueChanged
         If nud_Dauer_Minuten_1Intervall_B_Ventile.Value > 59 Then
             nud_Dauer_Minuten_1Intervall_B_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(83), MsgBoxStyle.OkOnly, "")
@@ -202,7 +202,7 @@ Partial Public Class main
         nud_Dauer_Minuten_1Intervall_B_Ventile.BackColor = Color.White
     End Sub
 
-    Private Sub Dauer_sekunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Dauer_sekunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Dauer_Sekunden_1Intervall_B_Ventile.ValueChanged
         If nud_Dauer_Sekunden_1Intervall_B_Ventile.Value > 59 Then
             nud_Dauer_Sekunden_1Intervall_B_Ventile.BackColor = Color.Red
             MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
@@ -433,7 +433,7 @@ Partial Public Class main
         End If
     End Sub
 
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         toolbar(6)
         tab.SelectedTab = TabPage7
     End Sub
@@ -454,8 +454,7 @@ Partial Public Class main
         MsgBox(adsClient.IsConnected)
     End Sub
 
-    Private Sub Button6_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub Button6_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Dim error_A_VentilNr, error_A_Vernehmen As System.Exception
 
         ' This toggles manual mode of the selected A valve. Afterwards every A valve from 1 to 50

@@ -38,7 +38,7 @@ Partial Public Class main
     Public udiverbindung_AktuellesDatum As Integer
     Public bFehlerVerbindungen As Byte
 
-    Private Sub FranzösichToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FranzösichToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FranzösichToolStripMenuItem.Click
         Dim ctlCtrol As Control
         Dim bGefunden As Boolean
 
@@ -74,7 +74,7 @@ Partial Public Class main
         Parameter.parameter()
         bAktuelleSprache = 3
     End Sub
-    Private Sub SpanischToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SpanischToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SpanischToolStripMenuItem.Click
         Dim ctlCtrol As Control
         Dim bGefunden As Boolean
         iZaehler = 1

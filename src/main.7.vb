@@ -120,7 +120,7 @@ Partial Public Class main
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        Ini()
+        Programm_funktionen.Ini()
     End Sub
 
 

@@ -40,7 +40,7 @@ Partial Public Class main
         B_Ventile.Schaltzeiten_Index_Aenderung()
     End Sub
 
-    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
         Button_Leiste.toolbar(11)
         Me.tab.SelectedTab = Me.TabPage7
     End Sub

@@ -1,0 +1,101 @@
+Imports System.Threading
+
+''' <summary>
+''' Starts the program once for all tests, as its start does: the form main through its default
+''' instance, on a thread of its own with a message loop, in a working folder whose c:/Telviro is a
+''' copy of the data folder (MONO_IOMAP=all, set by test.runsettings, maps c:\Telviro there).
+''' Tests run code on that thread with Ausfuehren and answer the dialogs it opens.
+''' </summary>
+Public Class Programm
+    Implements IDisposable
+
+    Public Shared Fenster As ObroRa.main
+    Public Shared Arbeitsordner As String
+
+    Public Sub New()
+        If Fenster IsNot Nothing Then Return
+        Dim bereit As New ManualResetEvent(False)
+
+        Arbeitsordner = Path.Combine(Path.GetTempPath(), "obrora-" & Guid.NewGuid().ToString("N"))
+        Kopieren(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Telviro"), Path.Combine(Arbeitsordner, "c:", "Telviro"))
+        Environment.CurrentDirectory = Arbeitsordner
+
+        Dim tOberflaeche As New Thread(Sub()
+                                           Dim f As ObroRa.main = ObroRa.My.MyProject.Forms.main
+                                           AddHandler f.Shown, Sub() bereit.Set()
+                                           Fenster = f
+                                           Application.Run(f)
+                                       End Sub)
+        tOberflaeche.SetApartmentState(ApartmentState.STA)
+        tOberflaeche.IsBackground = True
+        tOberflaeche.Start()
+        If Not bereit.WaitOne(180000) Then Throw New TimeoutException("main did not open")
+    End Sub
+
+    Private Shared Sub Kopieren(ByVal sQuelle As String, ByVal sZiel As String)
+        Directory.CreateDirectory(sZiel)
+        For Each sDatei As String In Directory.GetFiles(sQuelle)
+            File.Copy(sDatei, Path.Combine(sZiel, Path.GetFileName(sDatei)), True)
+        Next
+    End Sub
+
+    ''' <summary>Path of a file in the program's c:\Telviro.</summary>
+    Public Shared Function Telviro(ByVal sDatei As String) As String
+        Return Path.Combine(Arbeitsordner, "c:", "Telviro", sDatei)
+    End Function
+
+    ''' <summary>Runs a on the program's thread and waits for it.</summary>
+    Public Shared Sub Ausfuehren(ByVal a As Action)
+        Fenster.Invoke(a)
+    End Sub
+
+    Public Shared Function Ausfuehren(Of T)(ByVal f As Func(Of T)) As T
+        Return DirectCast(Fenster.Invoke(f), T)
+    End Function
+
+    ''' <summary>
+    ''' Runs a on the program's thread without waiting, and answers each dialog it opens with
+    ''' antwort (which gets the dialog's form and returns True once it closed it), until a is done.
+    ''' Returns the texts of the dialogs in the order they came.
+    ''' </summary>
+    Public Shared Function MitDialogen(ByVal a As Action, ByVal antwort As Func(Of Form, Boolean)) As List(Of String)
+        Dim lsTexte As New List(Of String)
+        Dim ar As IAsyncResult = Fenster.BeginInvoke(a)
+        Dim dtEnde As Date = Now.AddSeconds(60)
+        Do Until ar.IsCompleted
+            Thread.Sleep(100)
+            If Now > dtEnde Then Throw New TimeoutException("a dialog was left open: " & String.Join(" | ", lsTexte))
+            Dim fDialog As Form = Ausfuehren(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x IsNot Fenster AndAlso x.Visible AndAlso x.Modal))
+            If fDialog IsNot Nothing Then
+                Dim sText As String = Ausfuehren(Function() DialogText(fDialog))
+                If Ausfuehren(Function() antwort(fDialog)) Then lsTexte.Add(sText)
+            End If
+        Loop
+        Fenster.EndInvoke(ar)
+        Return lsTexte
+    End Function
+
+    ''' <summary>Closes a message box with its first button.</summary>
+    Public Shared Function Bestaetigen(ByVal fDialog As Form) As Boolean
+        Dim btErster As Button = Alle(fDialog).OfType(Of Button)().FirstOrDefault()
+        If btErster Is Nothing Then Return False
+        btErster.PerformClick()
+        Return True
+    End Function
+
+    Public Shared Function DialogText(ByVal fDialog As Form) As String
+        Return fDialog.Text & ": " & String.Join(" ", Alle(fDialog).Where(Function(c) TypeOf c Is Label).Select(Function(c) c.Text))
+    End Function
+
+    Public Shared Function Alle(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Alle(x)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
+End Class
+
+<CollectionDefinition("Programm")>
+Public Class ProgrammSammlung
+    Implements ICollectionFixture(Of Programm)
+End Class
