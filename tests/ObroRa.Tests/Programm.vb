@@ -10,6 +10,8 @@ Public Class Programm
     Implements IDisposable
 
     Public Shared Fenster As ObroRa.main
+    ''' <summary>What the window showed when it had opened: start screen, its two buttons, toolbars.</summary>
+    Public Shared Startbild As Boolean()
     Public Shared Arbeitsordner As String
 
     Public Sub New()
@@ -30,6 +32,7 @@ Public Class Programm
         tOberflaeche.IsBackground = True
         tOberflaeche.Start()
         If Not bereit.WaitOne(180000) Then Throw New TimeoutException("main did not open")
+        Startbild = Ausfuehren(Function() {Fenster.SplitContainer1.Visible, Fenster.Button1000.Visible, Fenster.Button79.Visible, Fenster.ToolStrip1.Visible, Fenster.ToolStrip2.Visible})
     End Sub
 
     Private Shared Sub Kopieren(ByVal sQuelle As String, ByVal sZiel As String)
@@ -81,6 +84,17 @@ Public Class Programm
         If btErster Is Nothing Then Return False
         btErster.PerformClick()
         Return True
+    End Function
+
+    ''' <summary>Answers a file dialog with the file sDatei.</summary>
+    Public Shared Function Datei_waehlen(ByVal sDatei As String) As Func(Of Form, Boolean)
+        Return Function(fDialog As Form)
+                   Dim cbName As ComboBox = Alle(fDialog).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                   If cbName Is Nothing Then Return Bestaetigen(fDialog)
+                   cbName.Text = sDatei
+                   Alle(fDialog).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                   Return True
+               End Function
     End Function
 
     Public Shared Function DialogText(ByVal fDialog As Form) As String
