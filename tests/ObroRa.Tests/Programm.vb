@@ -68,7 +68,7 @@ Public Class Programm
         Do Until ar.IsCompleted
             Thread.Sleep(100)
             If Now > dtEnde Then Throw New TimeoutException("a dialog was left open: " & String.Join(" | ", lsTexte))
-            Dim fDialog As Form = Ausfuehren(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x IsNot Fenster AndAlso x.Visible AndAlso x.Modal))
+            Dim fDialog As Form = Ausfuehren(Function() Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x IsNot Fenster AndAlso x.Visible AndAlso x.Modal))
             If fDialog IsNot Nothing Then
                 Dim sText As String = Ausfuehren(Function() DialogText(fDialog))
                 If Ausfuehren(Function() antwort(fDialog)) Then lsTexte.Add(sText)
@@ -78,6 +78,14 @@ Public Class Programm
         Return lsTexte
     End Function
 
+    ''' <summary>Opens page tp as the user does: the cold-water view, then the page.</summary>
+    Public Shared Sub Seite(ByVal tp As TabPage)
+        Ausfuehren(Sub()
+                       If Fenster.SplitContainer1.Visible Then Fenster.Button1000.PerformClick()
+                       Fenster.tab.SelectedTab = tp
+                   End Sub)
+    End Sub
+
     ''' <summary>Closes a message box with its first button.</summary>
     Public Shared Function Bestaetigen(ByVal fDialog As Form) As Boolean
         Dim btErster As Button = Alle(fDialog).OfType(Of Button)().FirstOrDefault()
@@ -86,14 +94,27 @@ Public Class Programm
         Return True
     End Function
 
-    ''' <summary>Answers a file dialog with the file sDatei.</summary>
+    ''' <summary>
+    ''' Answers a file dialog with the file sDatei: a save dialog takes the whole path, an open
+    ''' dialog first the folder, then the name. Other dialogs get their first button.
+    ''' </summary>
     Public Shared Function Datei_waehlen(ByVal sDatei As String) As Func(Of Form, Boolean)
+        Dim bImOrdner As Boolean = False
         Return Function(fDialog As Form)
                    Dim cbName As ComboBox = Alle(fDialog).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                    If cbName Is Nothing Then Return Bestaetigen(fDialog)
-                   cbName.Text = sDatei
-                   Alle(fDialog).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
-                   Return True
+                   Dim btOK As Button = Alle(fDialog).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open")
+                   Dim bFertig As Boolean = btOK.Text = "Save" OrElse bImOrdner
+                   If btOK.Text = "Save" Then
+                       cbName.Text = sDatei
+                   ElseIf bImOrdner Then
+                       cbName.Text = Path.GetFileName(sDatei)
+                   Else
+                       cbName.Text = Path.GetDirectoryName(sDatei)
+                   End If
+                   bImOrdner = True
+                   btOK.PerformClick()
+                   Return bFertig
                End Function
     End Function
 

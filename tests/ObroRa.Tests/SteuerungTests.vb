@@ -1,0 +1,114 @@
+Imports TwinCAT.Ads
+
+''' <summary>The jobs with the controller (the PLC stand-in): online, send and load, faults, manual modes.</summary>
+<Collection("Programm")>
+Public Class SteuerungTests
+
+    Private ReadOnly f As main = Programm.Fenster
+
+    Private Sub Online()
+        If Programm.Ausfuehren(Function() f.bOnline) = 1 Then Return
+        Programm.MitDialogen(Sub() f.ToolStripButton9.PerformClick(), AddressOf Programm.Bestaetigen)
+        Assert.Equal(CByte(1), Programm.Ausfuehren(Function() f.bOnline))
+    End Sub
+
+    ''' <summary>Reads a variable of the controller, as the device holds it.</summary>
+    Private Shared Function Steuerung(ByVal sSymbol As String, ByVal tTyp As Type) As Object
+        Using ads As New TcAdsClient()
+            ads.Connect("127.0.0.1.1.1", 801)
+            Return ads.ReadAny(ads.CreateVariableHandle("MAIN." & sSymbol), tTyp)
+        End Using
+    End Function
+
+    Private Shared Sub Schreiben(ByVal sSymbol As String, ByVal oWert As Object)
+        Using ads As New TcAdsClient()
+            ads.Connect("127.0.0.1.1.1", 801)
+            ads.WriteAny(ads.CreateVariableHandle("MAIN." & sSymbol), oWert)
+        End Using
+    End Sub
+
+    Private Shared Sub Warten(ByVal fBedingung As Func(Of Boolean), ByVal iSekunden As Integer)
+        Dim dtEnde As Date = Now.AddSeconds(iSekunden)
+        Do Until Programm.Ausfuehren(fBedingung)
+            If Now > dtEnde Then Throw New TimeoutException()
+            Threading.Thread.Sleep(200)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub Eine_Stoerung_der_Steuerung_kommt_in_die_Liste_und_Quittieren_leert_sie()
+        Online()
+        Programm.Ausfuehren(Sub()
+                                f.sms.Enabled = False
+                                f.ST_Archiv.astA_Ventil(6).bVentilNummer = 6
+                                f.ListView1.Items.Clear()
+                            End Sub)
+        Schreiben("aiFehler_A_Ventil_ueberagung[6]", CByte(1))
+        Schreiben("iverbindung_AktuelleZeit", 143005)
+
+        Warten(Function() f.ListView1.Items.Count > 0, 25)
+        Programm.Ausfuehren(Sub()
+                                Assert.Equal("A-Ventil6", f.ListView1.Items(0).SubItems(2).Text)
+                                Assert.Equal("Störung kommt", f.ListView1.Items(0).SubItems(5).Text)
+                                Assert.Equal(CByte(1), f.bSMS_Alarm)
+                                Assert.Equal(CByte(1), f.bStoermeldung)
+                                Assert.Equal("14:30:05", f.Zeit.Text)
+                                f.bSMS_Alarm = 0
+                                f.sms.Enabled = True
+                            End Sub)
+
+        Schreiben("aiFehler_A_Ventil_ueberagung[6]", CByte(0))
+        Warten(Function() f.ST_Archiv.astFehlermeldungen_A_Ventil(6).bStoerung = 0, 5)
+        Programm.Seite(f.TabPage9)
+        Programm.MitDialogen(Sub() f.Button7.PerformClick(), AddressOf Programm.Bestaetigen)
+        Assert.Equal("", Programm.Ausfuehren(Function() String.Join("|", f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(",", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))))))
+        Assert.Equal(CByte(1), Steuerung("iQuit", GetType(Byte)))
+    End Sub
+
+    <Fact>
+    Public Sub Uebertragen_und_Laden_von_der_Steuerung_bringen_die_Anlage_zurueck()
+        Online()
+        Programm.Ausfuehren(Sub()
+                                Assert.True(f.ÜbertragenToolStripMenuItem.Enabled)
+                                Assert.Equal("Online", f.ToolStripButton9.Text)
+                                f.ST_Archiv.astA_Ventil(2).bVentilNummer = 2
+                                f.ST_Archiv.astA_Ventil(2).sName = "Zulauf"
+                                f.ST_Archiv.astA_Ventil(2).audiStartzeitenMittwoch(1) = 73000
+                                f.ST_Archiv.astB_Ventil(3).audiDauerDonnerstag(2) = 120
+                                f.ST_Archiv.astC_Ventil(4).sKommentar = "Keller"
+                                f.ST_Archiv.astEntwaesserungen(8).sName = "HS acht"
+                                f.ST_Archiv.astTemperatur_Sensoren(51).sName = "T51"
+                                f.ST_Archiv.astVolumen_Sensoren(6).shMessbereich = 4
+                                f.ST_Archiv.astTemperaturSensorWarmWasser(100).bMaxTemperaturschwelle = 65
+                                f.ST_Archiv.sProjekt = "Projekt Y"
+                            End Sub)
+
+        Programm.MitDialogen(Sub() f.ÜbertragenToolStripMenuItem.PerformClick(), AddressOf Programm.Bestaetigen)
+        Assert.Equal("Zulauf", DirectCast(Steuerung("aiA_Ventile_uebertragung[2]", GetType(cA_Ventil)), cA_Ventil).sName)
+
+        Programm.Ausfuehren(Sub()
+                                f.ST_Archiv.astA_Ventil(2) = New cA_Ventil
+                                f.ST_Archiv.astB_Ventil(3) = New cB_Ventil
+                                f.ST_Archiv.astC_Ventil(4).sKommentar = ""
+                                f.ST_Archiv.astEntwaesserungen(8).sName = ""
+                                f.ST_Archiv.astTemperatur_Sensoren(51).sName = ""
+                                f.ST_Archiv.astVolumen_Sensoren(6).shMessbereich = 0
+                                f.ST_Archiv.astTemperaturSensorWarmWasser(100).bMaxTemperaturschwelle = 60
+                            End Sub)
+        Dim lsMeldungen = Programm.MitDialogen(Sub() f.ToolStripMenuItem2.PerformClick(), AddressOf Programm.Bestaetigen)
+
+        Assert.Empty(lsMeldungen)
+        Programm.Ausfuehren(Sub()
+                                Assert.Equal("Zulauf", f.ST_Archiv.astA_Ventil(2).sName)
+                                Assert.Equal(73000, f.ST_Archiv.astA_Ventil(2).audiStartzeitenMittwoch(1))
+                                Assert.Equal(CShort(120), f.ST_Archiv.astB_Ventil(3).audiDauerDonnerstag(2))
+                                Assert.Equal("Keller", f.ST_Archiv.astC_Ventil(4).sKommentar)
+                                Assert.Equal("HS acht", f.ST_Archiv.astEntwaesserungen(8).sName)
+                                Assert.Equal("T51", f.ST_Archiv.astTemperatur_Sensoren(51).sName)
+                                Assert.Equal(CShort(4), f.ST_Archiv.astVolumen_Sensoren(6).shMessbereich)
+                                Assert.Equal(CByte(65), f.ST_Archiv.astTemperaturSensorWarmWasser(100).bMaxTemperaturschwelle)
+                                Assert.Equal("Projekt Y", f.TextBox1.Text)
+                            End Sub)
+    End Sub
+
+End Class
