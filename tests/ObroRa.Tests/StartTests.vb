@@ -15,4 +15,54 @@ Public Class StartTests
         Assert.Contains(GetType(main).Assembly.GetName().Version.ToString(), lsTexte.Single())
     End Sub
 
+    <Fact>
+    Public Sub Sprache_schaltet_Menues_Meldungen_und_Beschriftungen_um()
+        Dim f As main = Programm.Fenster
+        Dim Umschalten = Function(mi As ToolStripMenuItem) Programm.Ausfuehren(Function()
+                                                                                 mi.PerformClick()
+                                                                                 Return f.DateiStripMenuItem.Text & "|" & f.asSpracharray(79) & "|" & f.Button9.Text & "|" & f.bAktuelleSprache
+                                                                             End Function)
+        Try
+            Assert.Equal("File|No connection to the controller.|View 2|2", Umschalten(f.EngischToolStripMenuItem))
+            Assert.Equal("File|Pas de connexion à l'automate.|Vue 2|3", Umschalten(f.FranzösichToolStripMenuItem))
+            Assert.Equal("File|Sin conexión con el controlador.|Vista 2|4", Umschalten(f.SpanischToolStripMenuItem))
+        Finally
+            Assert.Equal("Datei|Keine Verbindung zur Steuerung.|Ansicht 2|1", Umschalten(f.DeutschToolStripMenuItem))
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Datei › Beenden: the test keeps the shared window open by cancelling the close that the
+    ''' program asks for, after the program's own closing handler has run.
+    ''' </summary>
+    <Fact>
+    Public Sub Beenden_schreibt_Adresse_und_Sprache_in_die_Ini_Dateien_und_schliesst()
+        Dim f As main = Programm.Fenster
+        Dim sAms As String = File.ReadAllText(Programm.Telviro("AMS.ini"))
+        Dim bGeschlossen As Boolean = False
+        Dim Offen_halten As FormClosingEventHandler = Sub(s, e)
+                                                          bGeschlossen = True
+                                                          e.Cancel = True
+                                                      End Sub
+        If Programm.Ausfuehren(Function() f.bOnline) = 1 Then Programm.Ausfuehren(Sub() f.ToolStripButton9.PerformClick())
+        Try
+            Programm.Ausfuehren(Sub()
+                                    AddHandler f.FormClosing, Offen_halten
+                                    f.ip.Text = "127.0.0.2.1.1"
+                                    f.bAktuelleSprache = 2
+                                    f.BeendenToolStripMenuItem1.PerformClick()
+                                End Sub)
+            Assert.True(bGeschlossen)
+            Assert.Equal("127.0.0.2.1.1", File.ReadAllLines(Programm.Telviro("AMS.ini"))(0))
+            Assert.Equal("2", File.ReadAllLines(Programm.Telviro("SPRACHE.ini"))(0).Trim())
+        Finally
+            Programm.Ausfuehren(Sub()
+                                    RemoveHandler f.FormClosing, Offen_halten
+                                    f.ip.Text = "127.0.0.1.1.1"
+                                    f.bAktuelleSprache = 1
+                                End Sub)
+            File.WriteAllText(Programm.Telviro("AMS.ini"), sAms)
+        End Try
+    End Sub
+
 End Class
