@@ -4,20 +4,20 @@ Imports TwinCAT.Ads
 Partial Class main
 
     ''' <summary>
-    ''' Copies the window's pixels into bmFormImage, as the GDI call BitBlt with SRCCOPY does: the
-    ''' part of the client area from (xSrc, ySrc) with the given width and height lands at (x, y).
-    ''' The device contexts stand for the window and the bitmap; gdi32 isn't there, so the window
-    ''' is drawn with DrawToBitmap.
+    ''' Copies the window's pixels into the device context hDestDC (the one of bmFormImage), as the
+    ''' GDI call BitBlt with SRCCOPY does: the part of the client area from (xSrc, ySrc) with the
+    ''' given width and height lands at (x, y). gdi32 isn't there, so the pixels are taken from
+    ''' the screen where the window shows them instead of being read from hSrcDC.
     ''' </summary>
     Public Function BitBlt(ByVal hDestDC As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer,
                            ByVal hSrcDC As IntPtr, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Integer) As Integer
-        Dim bmFenster As New Bitmap(Math.Max(ClientSize.Width, 1), Math.Max(ClientSize.Height, 1))
+        ' Only the part of the window that lies on the screen can be copied.
+        Dim rcQuelle As Rectangle = Rectangle.Intersect(New Rectangle(PointToScreen(New Point(xSrc, ySrc)), New Size(nWidth, nHeight)), SystemInformation.VirtualScreen)
 
-        DrawToBitmap(bmFenster, New Rectangle(0, 0, bmFenster.Width, bmFenster.Height))
-        Using grZiel As Graphics = Graphics.FromImage(bmFormImage)
-            grZiel.DrawImage(bmFenster, New Rectangle(x, y, nWidth, nHeight), New Rectangle(xSrc, ySrc, nWidth, nHeight), GraphicsUnit.Pixel)
+        If rcQuelle.Width <= 0 Or rcQuelle.Height <= 0 Then Return 0
+        Using grZiel As Graphics = Graphics.FromHdc(hDestDC)
+            grZiel.CopyFromScreen(rcQuelle.Location, New Point(x + rcQuelle.X - PointToScreen(New Point(xSrc, ySrc)).X, y + rcQuelle.Y - PointToScreen(New Point(xSrc, ySrc)).Y), rcQuelle.Size)
         End Using
-        bmFenster.Dispose()
         Return 1
     End Function
 

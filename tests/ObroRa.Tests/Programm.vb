@@ -118,7 +118,10 @@ Public Class Programm
                End Function
     End Function
 
+    ''' <summary>A dialog's title and text (Mono's message box paints its text, kept in msgbox_text).</summary>
     Public Shared Function DialogText(ByVal fDialog As Form) As String
+        Dim fiText = fDialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If fiText IsNot Nothing Then Return fDialog.Text & ": " & CStr(fiText.GetValue(fDialog))
         Return fDialog.Text & ": " & String.Join(" ", Alle(fDialog).Where(Function(c) TypeOf c Is Label).Select(Function(c) c.Text))
     End Function
 
