@@ -24,13 +24,20 @@ Partial Class main
     ''' <summary>
     ''' Opens a file with the program that the system gives that kind of file, as the shell32
     ''' call ShellExecute does; nShowCmd 3 opens it maximised. Returns a value above 32 on success.
+    ''' Where shell32 isn't there (Unix), the desktop's opener xdg-open gets the path, with "/" for
+    ''' "\" as Mono maps it.
     ''' </summary>
     Public Function ShellExecuteA(ByVal hwnd As IntPtr, ByVal lpOperation As String, ByVal lpFile As String,
                                   ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
         Dim psiStart As New ProcessStartInfo(lpFile, lpParameters)
 
-        psiStart.UseShellExecute = True
-        psiStart.Verb = lpOperation
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            psiStart = New ProcessStartInfo("xdg-open", """" & lpFile.Replace("\", "/") & """")
+            psiStart.UseShellExecute = False
+        Else
+            psiStart.UseShellExecute = True
+            psiStart.Verb = lpOperation
+        End If
         psiStart.WorkingDirectory = lpDirectory
         If nShowCmd = 3 Then psiStart.WindowStyle = ProcessWindowStyle.Maximized
         Try

@@ -32,6 +32,38 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
+    ''' Hilfe › Anleitung hands the manual of the language to the desktop's opener; the test puts
+    ''' an opener on the PATH that notes which file it got.
+    ''' </summary>
+    <Fact>
+    Public Sub Anleitung_oeffnet_das_Handbuch_der_Sprache()
+        Dim f As main = Programm.Fenster
+        Dim sOrdner As String = Path.Combine(Programm.Arbeitsordner, "bin")
+        Dim sNotiz As String = Path.Combine(Programm.Arbeitsordner, "geoeffnet.txt")
+        Directory.CreateDirectory(sOrdner)
+        File.WriteAllText(Path.Combine(sOrdner, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$PWD/$1"" >> '" & sNotiz & "'" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(sOrdner, "xdg-open")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", sOrdner & ":" & Environment.GetEnvironmentVariable("PATH"))
+
+        For Each bSprache As Byte In {1, 2}
+            Programm.Ausfuehren(Sub()
+                                    f.bAktuelleSprache = bSprache
+                                    f.HilfeToolStripMenuItem1.PerformClick()
+                                    f.bAktuelleSprache = 1
+                                End Sub)
+        Next
+        Dim dtEnde As Date = Now.AddSeconds(10)
+        Do Until File.Exists(sNotiz) AndAlso File.ReadAllLines(sNotiz).Length = 2
+            Assert.True(Now < dtEnde)
+            Threading.Thread.Sleep(100)
+        Loop
+        Dim asGeoeffnet As String() = File.ReadAllLines(sNotiz)
+        Assert.Contains(asGeoeffnet, Function(s) s.EndsWith("c:/Telviro/Bedienungsanleitung.pdf"))
+        Assert.Contains(asGeoeffnet, Function(s) s.EndsWith("c:/Telviro/Bedienungsanleitung englisch.pdf"))
+        Assert.True(asGeoeffnet.All(Function(s) File.Exists(s)))
+    End Sub
+
+    ''' <summary>
     ''' Datei › Beenden: the test keeps the shared window open by cancelling the close that the
     ''' program asks for, after the program's own closing handler has run.
     ''' </summary>
