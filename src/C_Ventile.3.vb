@@ -280,7 +280,7 @@ Module C_Ventile
         If Fehlerzaehler = 0 Then
 
             iZaehler = main.iZaehler
-            main.ST_Archiv.astC_Ventil(main.iZaehler).bUeberlauf = main.cb_Ueberlauf_C_Ventile.SelectedIndex
+            main.ST_Archiv.astC_Ventil(main.cb_Ventil_Nummer_C_Ventile.SelectedIndex).bUeberlauf = main.cb_Ueberlauf_C_Ventile.SelectedIndex
             main.nud_Startzeit_Stunden_1Intervall_C_Ventile.BackColor = Color.White
             main.nud_Startzeit_Minuten_1Intervall_C_Ventile.BackColor = Color.White
             main.nud_Startzeit_Sekunden_1Intervall_C_Ventile.BackColor = Color.White
