@@ -33,17 +33,17 @@ Partial Module B_Ventile
                 main.Routine_Startzeit_minuten_b.Value = 0
                 main.Routine_Startzeit_sekunden_b.Value = 0
             End If
-            ' ashDauerRoutine holds MMSS, e.g. 1530 gives 15 min 30 s; iStunde carries the minutes
-            ' here.
+            ' ashDauerRoutine holds seconds, e.g. 930 gives 15 min 30 s; iStunde carries the
+            ' minutes here.
             If main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) > 0 Then
                 iStunde = 0
-                If main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) > 99 Then
-                    iStunde = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) / 100)
+                If main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) > 59 Then
+                    iStunde = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) / 60)
                     main.Routine_Dauer_minuten_b.Value = iStunde
                 Else
                     iStunde = 0
                 End If
-                main.Routine_Dauer_sekunden_b.Value = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) - (iStunde * 100))
+                main.Routine_Dauer_sekunden_b.Value = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) - (iStunde * 60))
             Else
                 main.Routine_Dauer_minuten_b.Value = 0
                 main.Routine_Dauer_sekunden_b.Value = 0

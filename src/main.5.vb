@@ -290,9 +290,9 @@ Partial Public Class main
         iZaehler2 = cb_Routine_Wochentag_B_Ventile.SelectedIndex
         If iZaehler >= 0 And iZaehler2 >= 0 Then
             ST_Archiv.astB_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) = CInt(Routine_Startzeit_stunden_b.Value * 10000 + Routine_Startzeit_minuten_b.Value * 100 + Routine_Startzeit_sekunden_b.Value)
-            ' Duration for B valves is packed as minutes*100 + seconds, e.g. 2 min 30 s becomes
-            ' 230. Start time uses the same HHMMSS packing as for A valves.
-            ST_Archiv.astB_Ventil(iZaehler).ashDauerRoutine(iZaehler2) = CShort(Routine_Dauer_minuten_b.Value * 100 + Routine_Dauer_sekunden_b.Value)
+            ' Duration for B valves is stored in seconds, e.g. 2 min 30 s becomes 150. Start time
+            ' uses the same HHMMSS packing as for A valves.
+            ST_Archiv.astB_Ventil(iZaehler).ashDauerRoutine(iZaehler2) = CShort(Routine_Dauer_minuten_b.Value * 60 + Routine_Dauer_sekunden_b.Value)
         End If
     End Sub
 
