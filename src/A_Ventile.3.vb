@@ -29,9 +29,8 @@ Partial Module A_Ventile
 
         iFehler = 0
 
-        ' With Option Strict Off this is a late-bound object comparison, so no selection (Nothing)
-        ' also matches the empty-string test.
-        If main.cb_Kanal_Nummer_A_Ventile.SelectedItem = "------" Or main.cb_Kanal_Nummer_A_Ventile.SelectedItem = "" Then
+        ' "-------" is the no-channel entry 0 that Kanal() writes, "------" a channel in use.
+        If main.cb_Kanal_Nummer_A_Ventile.SelectedItem = "------" Or main.cb_Kanal_Nummer_A_Ventile.SelectedItem = "-------" Then
             ' The red back colour stays until a later save passes all checks.
             MsgBox(main.asSpracharray(29), MsgBoxStyle.OkOnly, "")
             main.cb_Kanal_Nummer_A_Ventile.BackColor = Color.Red

@@ -26,7 +26,7 @@ Partial Module B_Ventile
 		
 		'fehlende Werte
         '  Kanalnummer prüfen                                 
-        If main.cb_Kanal_Nummer_B_Ventile.SelectedItem = "------" Or main.cb_Kanal_Nummer_B_Ventile.SelectedItem = "" Then
+        If main.cb_Kanal_Nummer_B_Ventile.SelectedItem = "------" Or main.cb_Kanal_Nummer_B_Ventile.SelectedItem = "-------" Then
             MsgBox(main.asSpracharray(29), MsgBoxStyle.OkOnly, "")
             main.cb_Kanal_Nummer_B_Ventile.BackColor = Color.Red
             iFehler = 1
