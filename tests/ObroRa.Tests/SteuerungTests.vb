@@ -111,4 +111,78 @@ Public Class SteuerungTests
                             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Handbetrieb_zeigt_die_Handknoepfe_und_schaltet_ein_Ventil_an_der_Steuerung()
+        Online()
+        Programm.Seite(f.TabPage2)
+        Programm.Ausfuehren(Sub()
+                                f.ST_Archiv.astA_Ventil(7).bVentilNummer = 7
+                                f.ST_Archiv.astB_Ventil(5).bVentilNummer = 5
+                                f.ST_Archiv.astC_Ventil(9).bVentilNummer = 9
+                                Handsteuerung.Hand()
+                                f.CheckBox1.Checked = True
+                                f.CheckBox22.Checked = True
+                                f.CheckBox7.Checked = True
+                                Assert.True(f.Button6.Visible And f.Button49.Visible And f.Button21.Visible)
+                                f.cb_A_Ventil_Hand.SelectedIndex = 6
+                                Assert.False(f.Button6.Enabled)
+                                f.cb_A_Ventil_Hand.SelectedIndex = 7
+                                Assert.Equal("Öffnen", f.Button6.Text)
+                                f.Button6.PerformClick()
+                                Assert.Equal(f.asSpracharray(86), f.Button6.Text)
+                                f.cb_B_Ventil_Hand.SelectedIndex = 5
+                                f.Button49.PerformClick()
+                                f.cb_C_Ventil_Hand.SelectedIndex = 9
+                                f.Button21.PerformClick()
+                            End Sub)
+        Assert.Equal(CByte(1), Steuerung("iGlobalHand_uebertragung", GetType(Byte)))
+        Assert.Equal(CByte(1), DirectCast(Steuerung("aiA_Ventile_uebertragung[7]", GetType(cA_Ventil)), cA_Ventil).bHand)
+        Assert.Equal(CByte(1), DirectCast(Steuerung("aiB_Ventile_uebertragung_Fuer_Steuerung[5]", GetType(cB_Ventil)), cB_Ventil).bHand)
+        Assert.Equal(CByte(1), DirectCast(Steuerung("aiC_Ventile_uebertragung[9]", GetType(cC_Ventil)), cC_Ventil).bHand)
+
+        Programm.Ausfuehren(Sub()
+                                f.CheckBox1.Checked = False
+                                f.CheckBox22.Checked = False
+                                f.CheckBox7.Checked = False
+                                Assert.False(f.Panel20.Visible)
+                            End Sub)
+        Assert.Equal(CByte(0), Steuerung("iGlobalHand_uebertragung", GetType(Byte)))
+        Assert.Equal(CByte(0), DirectCast(Steuerung("aiA_Ventile_uebertragung[7]", GetType(cA_Ventil)), cA_Ventil).bHand)
+        Assert.Equal(CByte(0), DirectCast(Steuerung("aiC_Ventile_uebertragung[9]", GetType(cC_Ventil)), cC_Ventil).bHand)
+    End Sub
+
+    <Fact>
+    Public Sub Handbetrieb_offline_meldet_keine_Verbindung_und_bleibt_aus()
+        Dim bOnline As Byte = Programm.Ausfuehren(Function() f.bOnline)
+        If bOnline = 1 Then Programm.Ausfuehren(Sub() f.ToolStripButton9.PerformClick())
+        Try
+            Programm.Seite(f.TabPage2)
+            Dim lsMeldungen = Programm.MitDialogen(Sub() f.CheckBox22.Checked = True, AddressOf Programm.Bestaetigen)
+            Assert.Equal({": Keine Verbindung zur Steuerung."}, lsMeldungen)
+            Assert.False(Programm.Ausfuehren(Function() f.CheckBox22.Checked Or f.Panel60.Visible))
+        Finally
+            If bOnline = 1 Then Online()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Netzwerk_und_Werkseinstellungen_gehen_nach_der_Rueckfrage_an_die_Steuerung()
+        Online()
+        Programm.Seite(f.TabPage2)
+        Programm.Ausfuehren(Sub()
+                                f.tb_IP_AdresseNeu.Text = "127.0.0.9"
+                                f.tbAmsNeu.Text = "127.0.0.9.1.1"
+                            End Sub)
+        Assert.Single(Programm.MitDialogen(Sub() f.Button46.PerformClick(), AddressOf Programm.Bestaetigen))
+        Assert.Single(Programm.MitDialogen(Sub() f.Werkseinstellungen.PerformClick(), AddressOf Programm.Bestaetigen))
+
+        Using ads As New TcAdsClient()
+            ads.Connect("127.0.0.1.1.1", 801)
+            Assert.Equal("127.0.0.9", ads.ReadAny(ads.CreateVariableHandle("MAIN.iIp_AdresseNeu_uebertragung"), GetType(String), {20}))
+            Assert.Equal("127.0.0.9.1.1", ads.ReadAny(ads.CreateVariableHandle("MAIN.iAMSNeu_uebertragung"), GetType(String), {20}))
+        End Using
+        Assert.Equal(CByte(1), Steuerung("bIpUebernehmen_ueber", GetType(Byte)))
+        Assert.Equal(CByte(1), Steuerung("iWerkseinstellung_uebertragung", GetType(Byte)))
+    End Sub
+
 End Class
