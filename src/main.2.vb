@@ -612,6 +612,8 @@ Fehler:
     End Sub
 
     Private Sub Einfuegen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+
         iZaehler = Schaltauswahl.SelectedIndex
         ' Writes the selected slot of program iProgrammTyp. The weekday flags below are stored
         ' once per program, not per slot.
@@ -641,17 +643,20 @@ Fehler:
     End Sub
 
     Private Sub Ein_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ein.CheckedChanged
-        Aus.CheckState = CheckState.Unchecked
+
+        ' Only a tick clears the other box; clearing it on every change would undo the tick.
+        If Ein.Checked Then Aus.CheckState = CheckState.Unchecked
     End Sub
 
 
     Private Sub TextBox6_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
+
         Ein.CheckState = CheckState.Unchecked
     End Sub
 
 
     Private Sub Aus_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Aus.CheckedChanged
-        Ein.CheckState = CheckState.Unchecked
+        If Aus.Checked Then Ein.CheckState = CheckState.Unchecked
     End Sub
 
 End Class

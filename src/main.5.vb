@@ -455,6 +455,7 @@ Partial Public Class main
     End Sub
 
     Private Sub Button6_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+
         Dim error_A_VentilNr, error_A_Vernehmen As System.Exception
 
         ' This toggles manual mode of the selected A valve. Afterwards every A valve from 1 to 50
