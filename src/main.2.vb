@@ -562,13 +562,13 @@ Fehler:
         Call cbGeberit_nummer_SelectedIndexChanged(sender, e)
 
     End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim writer As StreamWriter
         Dim serializer As System.Xml.Serialization.XmlSerializer
 
         serializer = New System.Xml.Serialization.XmlSerializer(astSprachen.GetType)
-        ' Same file that Neu_Load reads, since Windows paths ignore case.
-        writer = New StreamWriter("c:\Telviro\sprachen.xml")
+        ' Same file that Neu_Load reads.
+        writer = New StreamWriter("c:\Telviro\Sprachen.xml")
         serializer.Serialize(writer, astSprachen)
         writer.Flush()
         writer.Close()

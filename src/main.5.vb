@@ -590,9 +590,8 @@ Partial Public Class main
         For Each ctlControl In CollectedControls(Me)
 
             bGefunden = 0
-            ' The counter rises once per control and once more per stored control. With bGefunden
-            ' left at 0, the first control lands at index 102 and each next one two slots higher.
-            iZaehlerControls += 1
+            ' The counter rises once per stored control, so the first control lands at index 101
+            ' and each next one in the slot after it.
 
             For iZaehler = 100 To 3050
             Next

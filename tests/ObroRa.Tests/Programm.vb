@@ -31,7 +31,9 @@ Public Class Programm
         tOberflaeche.SetApartmentState(ApartmentState.STA)
         tOberflaeche.IsBackground = True
         tOberflaeche.Start()
-        If Not bereit.WaitOne(180000) Then Throw New TimeoutException("main did not open")
+        If Not bereit.WaitOne(180000) Then
+            Throw New TimeoutException("main did not open: " & String.Join(" | ", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().Name & " " & x.Text)))
+        End If
         Startbild = Ausfuehren(Function() {Fenster.SplitContainer1.Visible, Fenster.Button1000.Visible, Fenster.Button79.Visible, Fenster.ToolStrip1.Visible, Fenster.ToolStrip2.Visible})
     End Sub
 
@@ -90,7 +92,7 @@ Public Class Programm
     Public Shared Function Bestaetigen(ByVal fDialog As Form) As Boolean
         Dim btErster As Button = Alle(fDialog).OfType(Of Button)().FirstOrDefault()
         If btErster Is Nothing Then Return False
-        btErster.PerformClick()
+        fDialog.BeginInvoke(New Action(AddressOf btErster.PerformClick))
         Return True
     End Function
 
@@ -113,7 +115,7 @@ Public Class Programm
                        cbName.Text = Path.GetDirectoryName(sDatei)
                    End If
                    bImOrdner = True
-                   btOK.PerformClick()
+                   fDialog.BeginInvoke(New Action(AddressOf btOK.PerformClick))
                    Return bFertig
                End Function
     End Function
@@ -130,6 +132,8 @@ Public Class Programm
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Directory.Delete(Arbeitsordner, True)
     End Sub
 End Class
 

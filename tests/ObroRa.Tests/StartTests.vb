@@ -97,4 +97,32 @@ Public Class StartTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The language file tools: Button10 exports every control's text as a template, Button5
+    ''' writes the loaded texts back to c:\Telviro\Sprachen.xml.
+    ''' </summary>
+    <Fact>
+    Public Sub Sprachdatei_Vorlage_und_Sprachen_xml_schreiben()
+        Dim f As main = Programm.Fenster
+        Dim sVorlage As String = Path.Combine(Programm.Arbeitsordner, "vorlage.xml")
+        Dim sSprachen As String = Programm.Telviro("Sprachen.xml")
+        Dim dtVorher As Date = File.GetLastWriteTime(sSprachen)
+
+        Programm.Seite(f.TabPage3)
+        Programm.MitDialogen(Sub() f.Button10.PerformClick(), Programm.Datei_waehlen(sVorlage))
+        Dim asVorlage = DirectCast(New Xml.Serialization.XmlSerializer(GetType(cSprachen())).Deserialize(New StreamReader(sVorlage)), cSprachen())
+        Assert.Contains(asVorlage, Function(s) s IsNot Nothing AndAlso s.Control = "btn_A_Ventile_OK" AndAlso s.Deutsch = "OK")
+
+        Threading.Thread.Sleep(1100)
+        Programm.Seite(f.TabPage2)
+        Programm.Ausfuehren(Sub()
+                                f.TabControl1.SelectedTab = f.TabPage12
+                                f.Button5.PerformClick()
+                            End Sub)
+        Assert.True(File.GetLastWriteTime(sSprachen) > dtVorher)
+        Dim asSprachen = DirectCast(New Xml.Serialization.XmlSerializer(GetType(cSprachen())).Deserialize(New StreamReader(sSprachen)), cSprachen())
+        Assert.Equal(3051, asSprachen.Length)
+        Assert.Equal("Keine Verbindung zur Steuerung.", asSprachen(80).Deutsch)
+    End Sub
+
 End Class
