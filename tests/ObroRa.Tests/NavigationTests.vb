@@ -37,4 +37,36 @@ Public Class NavigationTests
                             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Startseite_Warmwasser_und_Kaltwasser_wechseln_die_Ansicht()
+        Programm.Ausfuehren(Sub()
+                                If Not f.SplitContainer1.Visible Then f.ToolStripButton15.PerformClick()
+                                Assert.True(f.SplitContainer1.Visible)
+                                f.Button79.PerformClick()
+                                Assert.False(f.SplitContainer1.Visible)
+                                Assert.Equal({False, True, True}, {f.TreeView1.Visible, f.TreeView2.Visible, f.ToolStrip2.Visible})
+                                Assert.Equal(CByte(0), f.bTWK)
+                                f.ToolStripButton15.PerformClick()
+                                f.Button1000.PerformClick()
+                                Assert.Equal({True, False, True}, {f.TreeView1.Visible, f.TreeView2.Visible, f.ToolStrip1.Visible})
+                                Assert.Equal(CByte(1), f.bTWK)
+                            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Groesseres_Fenster_vergroessert_die_Steuerelemente_mit()
+        Programm.Seite(f.TabPage1)
+        Programm.Ausfuehren(Sub()
+                                Dim iBreite As Integer = f.tab.Width
+                                Dim szVorher As Size = f.Size
+                                Try
+                                    f.Size = New Size(szVorher.Width + 200, szVorher.Height)
+                                    Assert.True(f.tab.Width > iBreite)
+                                Finally
+                                    f.Size = szVorher
+                                End Try
+                                Assert.Equal(iBreite, f.tab.Width)
+                            End Sub)
+    End Sub
+
 End Class
