@@ -303,7 +303,7 @@ Partial Public Class main
 
             ' This block runs after the flag block above. When both conditions hold, text 138 is
             ' what remains on screen.
-            If bBetriebsartHand = 1 Then
+            If bGlobal_Hand = 1 Then
 
                 If bBlinken = 1 Then
 
@@ -325,9 +325,10 @@ Partial Public Class main
             End If
         End If
 
-        ' The text is hidden only when neither the controller flag nor bBetriebsartHand is set.
+        ' The text is hidden only when neither the controller flag nor the global manual mode
+        ' (bGlobal_Hand) is set.
         ' Offline the flag is never read and counts as 0.
-        If Handbetrieb_online = 0 And bBetriebsartHand = 0 Then
+        If Handbetrieb_online = 0 And bGlobal_Hand = 0 Then
             tb_HandbetriebAktiv.Hide()
 
         End If

@@ -185,4 +185,22 @@ Public Class SteuerungTests
         Assert.Equal(CByte(1), Steuerung("iWerkseinstellung_uebertragung", GetType(Byte)))
     End Sub
 
+    <Fact>
+    Public Sub Handbetrieb_und_Spuelung_blinken_und_sperren_die_Handschalter()
+        Online()
+        Programm.Seite(f.TabPage2)
+        Programm.Ausfuehren(Sub() f.CheckBox7.Checked = True)
+        Warten(Function() f.tb_HandbetriebAktiv.Visible AndAlso f.tb_HandbetriebAktiv.Text = f.asSpracharray(138), 5)
+        Programm.Ausfuehren(Sub() f.CheckBox7.Checked = False)
+        Warten(Function() Not f.tb_HandbetriebAktiv.Visible, 5)
+
+        Schreiben("iSpuelung_uebertragen", CByte(1))
+        Try
+            Warten(Function() f.tb_HandbetriebAktiv.Visible AndAlso f.tb_HandbetriebAktiv.Text = f.asSpracharray(139) AndAlso Not f.CheckBox1.Enabled, 5)
+        Finally
+            Schreiben("iSpuelung_uebertragen", CByte(0))
+        End Try
+        Warten(Function() f.CheckBox1.Enabled, 5)
+    End Sub
+
 End Class
