@@ -63,6 +63,13 @@ Public Class SteuerungTests
         Programm.MitDialogen(Sub() f.Button7.PerformClick(), AddressOf Programm.Bestaetigen)
         Assert.Equal("", Programm.Ausfuehren(Function() String.Join("|", f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(",", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))))))
         Assert.Equal(CByte(1), Steuerung("iQuit", GetType(Byte)))
+
+        Programm.Ausfuehren(Sub()
+                                f.Button51.PerformClick()
+                                Assert.Equal({False, True, False}, {f.ListView1.Visible, f.ListView3.Visible, f.Button7.Visible})
+                                f.Button50.PerformClick()
+                                Assert.Equal({True, False, True}, {f.ListView1.Visible, f.ListView3.Visible, f.Button7.Visible})
+                            End Sub)
     End Sub
 
     <Fact>
