@@ -21,6 +21,9 @@ Public Class Programm
         Arbeitsordner = Path.Combine(Path.GetTempPath(), "obrora-" & Guid.NewGuid().ToString("N"))
         Kopieren(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Telviro"), Path.Combine(Arbeitsordner, "c:", "Telviro"))
         Environment.CurrentDirectory = Arbeitsordner
+        ' Mono's file dialogs open in the folder they last used, or else on the desktop; with both
+        ' gone they stop on a message. The desktop is set to the working folder.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Arbeitsordner)
 
         Dim tOberflaeche As New Thread(Sub()
                                            Dim f As ObroRa.main = ObroRa.My.MyProject.Forms.main
