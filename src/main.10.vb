@@ -37,7 +37,7 @@ Partial Public Class main
                         ' The remote log is deleted only after the download call returns. The PLC
                         ' flag is written only when the delete succeeds, so a failed delete leaves
                         ' the file on the controller for the next fetch.
-                        ftp.DownloadFile("ftp\Protokoll.txt", "c:\Telviro\1.txt", True)
+                        ftp.DownloadFile("ftp\Protokoll.txt", "c:\Telviro\1.txt")
                         If ftp.DeleteFile("ftp\Protokoll.txt") = True Then
                             adsClient.WriteAny(ProtokollErstzugriff_uebertragung, CByte(1))
                         End If
