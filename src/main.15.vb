@@ -26,12 +26,10 @@ Partial Public Class main
 
 
             If bOnline = 1 Then
-                Dim FileLoeschen As New System.IO.FileInfo("c:\Telviro\2.txt")
-
                 ' The old log is deleted before the transfer starts, so the export never picks up
                 ' a log from an earlier run.
-                If FileLoeschen.Exists Then
-                    FileLoeschen.Delete()
+                If Len(Dir("c:\Telviro\2.txt", FileAttribute.Normal)) > 0 Then
+                    Kill("c:\Telviro\2.txt")
 
                 End If
 

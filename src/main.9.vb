@@ -115,13 +115,11 @@ Partial Public Class main
                 ' The previous log at this fixed path is deleted before the download is started,
                 ' so an old log left from an earlier run is not kept as the result of this one.
                 ' Nothing is deleted when the controller is offline.
-                Dim file As New System.IO.FileInfo("c:\Telviro\1.txt")
-
                 Cursor = Cursors.WaitCursor
                 PbKwProtokollLaden.Style = ProgressBarStyle.Marquee
 
-                If file.Exists Then
-                    file.Delete()
+                If Len(Dir("c:\Telviro\1.txt", FileAttribute.Normal)) > 0 Then
+                    Kill("c:\Telviro\1.txt")
                 End If
 
                 ' The timer is enabled and the flag is set to 1 only after the old file is gone.
