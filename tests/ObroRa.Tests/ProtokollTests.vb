@@ -1,0 +1,210 @@
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+Imports TwinCAT.Ads
+
+''' <summary>
+''' The cold- and hot-water logs: fetched by FTP from the controller (a local FTP server on
+''' 127.0.0.1:21, the address the PLC stand-in gives), shown, and saved as .xls and .txt.
+''' </summary>
+<Collection("Programm")>
+Public Class ProtokollTests
+    Implements IDisposable
+
+    Private Const sZeile1 As String = "01.03.2024;10:00:00;A-Ventil 1;Spuelung;"
+    Private Const sZeile2 As String = "01.03.2024;11:00:00;A-Ventil 2;Spuelung;"
+    Private ReadOnly sServer As String = Path.Combine(Programm.Arbeitsordner, "steuerung-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly pServer As Process
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(sServer, "ftp"))
+        Dim sSkript As String = sServer & ".py"
+        File.WriteAllText(sSkript, "import ctypes, logging, sys" & vbLf &
+            "ctypes.CDLL(None).prctl(1, 15)" & vbLf &
+            "from pyftpdlib.authorizers import DummyAuthorizer" & vbLf &
+            "from pyftpdlib.handlers import FTPHandler" & vbLf &
+            "from pyftpdlib.servers import FTPServer" & vbLf &
+            "logging.basicConfig(level=logging.ERROR)" & vbLf &
+            "FTPHandler.authorizer = DummyAuthorizer()" & vbLf &
+            "FTPHandler.authorizer.add_user('Anonymous', 'Pass', sys.argv[1], perm='elradfmw')" & vbLf &
+            "FTPServer(('127.0.0.1', 21), FTPHandler).serve_forever()" & vbLf)
+        pServer = Process.Start(New ProcessStartInfo("/usr/bin/python3", sSkript & " " & sServer) With {.UseShellExecute = False})
+        Dim dtEnde As Date = Now.AddSeconds(20)
+        Do
+            Try
+                Using c As New TcpClient("127.0.0.1", 21)
+                End Using
+                Exit Do
+            Catch ex As SocketException When Now < dtEnde
+                Thread.Sleep(100)
+            End Try
+        Loop
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        pServer.Kill()
+        pServer.WaitForExit()
+    End Sub
+
+    Private Shared Function Protokoll(ByVal ParamArray asZeilen As String()) As String
+        Return "Datum;Uhrzeit;Ventil;Meldung;" & vbCrLf & String.Join(vbCrLf, asZeilen) & vbCrLf
+    End Function
+
+    ''' <summary>Goes online or offline with ToolStripButton9 unless the program already is.</summary>
+    Friend Shared Sub Online(ByVal bOnline As Boolean)
+        Dim f As main = Programm.Fenster
+        If (f.bOnline = 1) <> bOnline Then Programm.Ausfuehren(Sub() f.ToolStripButton9.PerformClick())
+        Assert.Equal(bOnline, f.bOnline = 1)
+    End Sub
+
+    ''' <summary>Opens a page as the user does: start screen, cold- or hot-water view, toolbar button.</summary>
+    Private Shared Sub Seite(ByVal btAnsicht As Button, ByVal tsbSeite As ToolStripButton)
+        Dim f As main = Programm.Fenster
+        Programm.Ausfuehren(Sub()
+                                f.ToolStripButton15.PerformClick()
+                                btAnsicht.PerformClick()
+                                tsbSeite.PerformClick()
+                            End Sub)
+    End Sub
+
+    ''' <summary>Runs a, answers each message box with its first button (Yes, OK) and returns their texts.</summary>
+    Friend Shared Function Meldungen(ByVal a As Action) As List(Of String)
+        Dim lsTexte As New List(Of String)
+        Programm.MitDialogen(a, Function(fDialog)
+                                    lsTexte.Add(CStr(fDialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fDialog)))
+                                    Return Programm.Bestaetigen(fDialog)
+                                End Function)
+        Return lsTexte
+    End Function
+
+    ''' <summary>Clicks a fetch button, answers Yes, and lets the ftpThread timer tick until it stops.</summary>
+    Private Shared Function Holen(ByVal btHolen As Button) As List(Of String)
+        Dim f As main = Programm.Fenster
+        Programm.Ausfuehren(Sub() f.ftpThread.Interval = 2000)
+        Dim lsTexte As List(Of String) = Meldungen(Sub() btHolen.PerformClick())
+        Dim dtEnde As Date = Now.AddSeconds(30)
+        Do While Programm.Ausfuehren(Function() f.ftpThread.Enabled)
+            Assert.True(Now < dtEnde, "the fetch did not end")
+            Thread.Sleep(200)
+        Loop
+        Programm.Ausfuehren(Sub() f.ftpThread.Interval = 40000)
+        Return lsTexte
+    End Function
+
+    Private Shared Function Steuerung(ByVal sVariable As String, Optional ByVal bNeu As Byte = 0) As Byte
+        Using c As New TcAdsClient()
+            c.Connect("127.0.0.1.1.1", 801)
+            Dim iHandle As Integer = c.CreateVariableHandle("MAIN." & sVariable)
+            Steuerung = CByte(c.ReadAny(iHandle, GetType(Byte)))
+            c.WriteAny(iHandle, bNeu)
+        End Using
+    End Function
+
+    Private Shared Function Zeilen(ByVal lv As ListView) As String()
+        Return Programm.Ausfuehren(Function() lv.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(";", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))).ToArray())
+    End Function
+
+    ''' <summary>Saves through a button whose dialogs are the save dialog alone; returns the lines saved.</summary>
+    Private Shared Function Speichern(ByVal btSpeichern As Button, ByVal sName As String) As String()
+        Dim sDatei As String = Path.Combine(Programm.Arbeitsordner, Guid.NewGuid().ToString("N") & sName)
+        Assert.Single(Programm.MitDialogen(Sub() btSpeichern.PerformClick(), Programm.Datei_waehlen(sDatei)))
+        Return File.ReadAllLines(sDatei)
+    End Function
+
+    <Fact>
+    Public Sub Kaltwasser_holen_zeigt_jedes_Mal_das_ganze_neue_Protokoll()
+        Dim f As main = Programm.Fenster
+        Dim sLog As String = Path.Combine(sServer, "ftp", "Protokoll.txt")
+        Online(True)
+        Seite(f.Button1000, f.ToolStripButton12)
+
+        File.WriteAllText(sLog, Protokoll(sZeile1, sZeile2))
+        Assert.Single(Holen(f.Button59))
+        Assert.Equal({sZeile1, sZeile2}, Zeilen(f.ListView4))
+        Assert.False(File.Exists(sLog))
+        Assert.Equal(CByte(1), Steuerung("ProtokollErstzugriff_uebertragung"))
+
+        File.WriteAllText(sLog, Protokoll("02.03.2024;09:00:00;C-Ventil 4;Spuelung;"))
+        Holen(f.Button59)
+        Assert.Equal({"02.03.2024;09:00:00;C-Ventil 4;Spuelung;"}, Zeilen(f.ListView4))
+    End Sub
+
+    <Fact>
+    Public Sub Warmwasser_holen_zeigt_das_Protokoll_der_Steuerung()
+        Dim f As main = Programm.Fenster
+        Dim sLog As String = Path.Combine(sServer, "ftp", "Protokoll2.txt")
+        Online(True)
+        Seite(f.Button79, f.ToolStripButton16)
+
+        File.WriteAllText(sLog, Protokoll(sZeile2))
+        Assert.Single(Holen(f.Button77))
+        Assert.Equal({sZeile2}, Zeilen(f.ListView7))
+        Assert.False(File.Exists(sLog))
+        Assert.Equal(CByte(1), Steuerung("iProtokollErstzugriff_uebertragung2"))
+    End Sub
+
+    <Fact>
+    Public Sub Holen_ohne_Verbindung_meldet_sie_und_ohne_Protokoll_der_Steuerung_bleibt_kein_altes()
+        Dim f As main = Programm.Fenster
+        File.WriteAllText(Programm.Telviro("1.txt"), Protokoll(sZeile1))
+        File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
+        Online(False)
+        Seite(f.Button1000, f.ToolStripButton12)
+        Assert.Equal({f.asSpracharray(167), f.asSpracharray(79)}, Meldungen(Sub() f.Button59.PerformClick()))
+        Seite(f.Button79, f.ToolStripButton16)
+        Assert.Equal({f.asSpracharray(167), f.asSpracharray(79)}, Meldungen(Sub() f.Button77.PerformClick()))
+
+        Online(True)
+        Holen(f.Button77)
+        Assert.Empty(Zeilen(f.ListView7))
+        Seite(f.Button1000, f.ToolStripButton12)
+        Holen(f.Button59)
+        Assert.Empty(Zeilen(f.ListView4))
+    End Sub
+
+    <Fact>
+    Public Sub Fehlt_das_Protokoll_bleiben_die_Listen_leer()
+        Dim f As main = Programm.Fenster
+        File.Delete(Programm.Telviro("1.txt"))
+        File.Delete(Programm.Telviro("2.txt"))
+        Seite(f.Button1000, f.ToolStripButton12)
+        Programm.Ausfuehren(Sub() f.Button58.PerformClick())
+        Seite(f.Button79, f.ToolStripButton16)
+        Programm.Ausfuehren(Sub() f.Button78.PerformClick())
+        Assert.Empty(Zeilen(f.ListView4))
+        Assert.Empty(Zeilen(f.ListView7))
+    End Sub
+
+    <Fact>
+    Public Sub Nach_Excel_steht_das_Protokoll_unter_der_Vorlage()
+        Dim f As main = Programm.Fenster
+        File.WriteAllText(Programm.Telviro("1.txt"), Protokoll(sZeile1, sZeile2))
+        File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
+
+        Seite(f.Button1000, f.ToolStripButton12)
+        Dim asKw As String() = Speichern(f.Button48, "kw.xls")
+        Assert.Equal("Protokoll Kaltwasser", asKw(0).Split(ControlChars.Tab)(0))
+        Assert.Equal({"01.03.2024", "10:00:00", "A-Ventil 1", "Spuelung"}, asKw(14).Split(ControlChars.Tab))
+        Assert.Equal({"01.03.2024", "11:00:00", "A-Ventil 2", "Spuelung"}, asKw(15).Split(ControlChars.Tab))
+        Assert.Equal(16, asKw.Length)
+
+        Seite(f.Button79, f.ToolStripButton16)
+        Dim asWw As String() = Speichern(f.Button76, "ww.xls")
+        Assert.Equal("Protokoll Warmwasser", asWw(0).Split(ControlChars.Tab)(0))
+        Assert.Equal({"01.03.2024", "11:00:00", "A-Ventil 2", "Spuelung"}, asWw(23).Split(ControlChars.Tab))
+        Assert.Equal(24, asWw.Length)
+    End Sub
+
+    <Fact>
+    Public Sub Als_Text_gespeichert_ist_das_Protokoll_wie_geholt()
+        Dim f As main = Programm.Fenster
+        File.WriteAllText(Programm.Telviro("1.txt"), Protokoll(sZeile1, sZeile2))
+        File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
+
+        Seite(f.Button1000, f.ToolStripButton12)
+        Assert.Equal(Protokoll(sZeile1, sZeile2), String.Join(vbCrLf, Speichern(f.BtnKwProtSpeichernTxt, "kw.txt")) & vbCrLf)
+        Seite(f.Button79, f.ToolStripButton16)
+        Assert.Equal(Protokoll(sZeile2), String.Join(vbCrLf, Speichern(f.btnWWProtSpeichernTxt, "ww.txt")) & vbCrLf)
+    End Sub
+
+End Class
