@@ -208,7 +208,7 @@ Partial Class main
     ''' <summary>
     ''' Compares the fault values that Fehler() read with the previous ones: each fault that came
     ''' or went is added to ListView1, bStoermeldung stays 1 while a fault stands, and a fault that
-    ''' comes sets bSMS_Alarm for the SMS timer.
+    ''' comes sets bSMS_Alarm and the SMS text (device and name) for the SMS timer.
     ''' </summary>
     Public Sub Fehler_erkennen()
         Dim iNr As Integer
@@ -242,6 +242,7 @@ Partial Class main
                 lviFehler.SubItems.Add(asSpracharray(181))
                 lviFehler.ForeColor = Color.Red
                 bSMS_Alarm = 1
+                sSMS_Texte = Trim(sGeraet & " " & sName)
             Else
                 lviFehler.SubItems.Add(asSpracharray(182))
             End If
