@@ -240,7 +240,7 @@ Partial Public Class main
             strText = txtTx.Text
 
             If chkAddCR.Checked Then
-                sBuffer = sBuffer & vbCr
+                sSmsText = sSmsText & vbCr
             End If
 
             moRS232.Write(sSmsText)
