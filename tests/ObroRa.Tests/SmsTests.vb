@@ -1,0 +1,121 @@
+Imports System.Threading
+
+''' <summary>
+''' SMS by modem (TabPage43): through the serial port to a pty pair from socat that stands in for
+''' the modem; the test reads the modem's end.
+''' </summary>
+<Collection("Programm")>
+Public Class SmsTests
+    Implements IDisposable
+
+    Private ReadOnly sModem As String = Path.Combine(Programm.Arbeitsordner, "modem-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly sPort As String = "/dev/ttyS" & (Programm.Fenster.iComPort - 1)
+    Private ReadOnly pSocat As Process
+    Private ReadOnly sbEmpfangen As New Text.StringBuilder
+
+    Public Sub New()
+        Dim f As main = Programm.Fenster
+        pSocat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & sPort & " pty,raw,echo=0,link=" & sModem) With {.UseShellExecute = False})
+        Dim dtEnde As Date = Now.AddSeconds(10)
+        Do Until File.Exists(sModem) AndAlso File.Exists(sPort)
+            Assert.True(Now < dtEnde, "socat made no pty pair")
+            Thread.Sleep(50)
+        Loop
+        Dim tLesen As New Thread(Sub()
+                                     Try
+                                         Using fsModem As New FileStream(sModem, FileMode.Open, FileAccess.Read)
+                                             Do
+                                                 Dim iByte As Integer = fsModem.ReadByte()
+                                                 If iByte < 0 Then Exit Do
+                                                 SyncLock sbEmpfangen
+                                                     sbEmpfangen.Append(ChrW(iByte))
+                                                 End SyncLock
+                                             Loop
+                                         End Using
+                                     Catch ex As IOException
+                                     End Try
+                                 End Sub)
+        tLesen.IsBackground = True
+        tLesen.Start()
+        Programm.Ausfuehren(Sub()
+                                f.ToolStripButton15.PerformClick()
+                                f.Button1000.PerformClick()
+                                f.tab.SelectedTab = f.TabPage43
+                                f.rb_Com_1_SMS.Checked = True
+                                f.tb_BaudRate_SMS.Text = "9600"
+                                f.tb_Timeout_SMS.Text = "1000"
+                                f.tb_Empaenger_SMS.Text = "01701234567"
+                                f.tb_Absender_SMS.Text = "Telviro"
+                            End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        pSocat.Kill()
+        pSocat.WaitForExit()
+        If File.Exists(sPort) Then File.Delete(sPort)
+    End Sub
+
+    ''' <summary>What the modem received, once it ends with sEnde or 10 s have passed.</summary>
+    Private Function Empfangen(ByVal sEnde As String) As String
+        Dim dtEnde As Date = Now.AddSeconds(10)
+        Do
+            SyncLock sbEmpfangen
+                If sbEmpfangen.ToString().EndsWith(sEnde) OrElse Now > dtEnde Then Return sbEmpfangen.ToString()
+            End SyncLock
+            Thread.Sleep(50)
+        Loop
+    End Function
+
+    <Fact>
+    Public Sub Ein_Alarm_waehlt_und_sendet_die_Meldung_an_das_Modem()
+        Dim f As main = Programm.Fenster
+        Dim lsMeldungen As List(Of String)
+        Programm.Ausfuehren(Sub() f.sms.Interval = 100)
+        Try
+            lsMeldungen = ProtokollTests.Meldungen(
+                Sub()
+                    f.ST_Archiv.astFehlermeldungen_Allgemein.bStoerung = 1
+                    f.Fehler_erkennen()
+                    Dim dtEnde As Date = Now.AddSeconds(20)
+                    Do While f.bSMS_Alarm = 1 AndAlso Now < dtEnde
+                        Application.DoEvents()
+                        Thread.Sleep(20)
+                    Loop
+                End Sub)
+        Finally
+            Programm.Ausfuehren(Sub()
+                                    f.sms.Interval = 12000
+                                    f.ST_Archiv.astFehlermeldungen_Allgemein.bStoerung = 0
+                                    f.Fehler_erkennen()
+                                End Sub)
+        End Try
+        Assert.Empty(lsMeldungen)
+        Assert.Equal(CByte(0), f.bSMS_Alarm)
+        Dim sText As String = String.Concat(f.asSpracharray(104).Select(Function(c) Hex(AscW(c))))
+        Assert.Matches("^atdt001722278020\r\x0201/\d{5}/O/01/01701234567/Telviro//3/" & sText & "/[0-9A-F]{1,2}\x03\r$", Empfangen(ChrW(3) & vbCr))
+    End Sub
+
+    ''' <summary>The port's own buttons sit on Panel67, which the program hides at start (Parameter); shown here.</summary>
+    <Fact>
+    Public Sub Von_Hand_wird_der_Port_geprueft_geoeffnet_gewaehlt_gesendet_und_geschlossen()
+        Dim f As main = Programm.Fenster
+        Dim sRahmen As String = ChrW(2) & "01/00048/O/01/01701234567/Telviro//3/54657374/A9" & ChrW(3)
+        Programm.Ausfuehren(Sub()
+                                f.Panel67.Show()
+                                f.txtPortNum.Text = CStr(f.iComPort)
+                                f.txt.Text = "Test"
+                            End Sub)
+        Assert.Equal({"Port available"}, ProtokollTests.Meldungen(Sub() f.btnTest.PerformClick()))
+        Assert.Empty(ProtokollTests.Meldungen(Sub() f.btnOpenCom.PerformClick()))
+        Programm.Ausfuehren(Sub() f.Button66.PerformClick())
+        Assert.Equal({"Laenge 47", "Cks :2728", "Cks Hex: 168", sRahmen}, ProtokollTests.Meldungen(Sub() f.btnTx.PerformClick()))
+        Programm.Ausfuehren(Sub()
+                                f.btnCloseCom.PerformClick()
+                                f.Panel67.Hide()
+                            End Sub)
+
+        Assert.Equal("atdt001700000000" & vbCr & sRahmen & vbCr, Empfangen(sRahmen & vbCr))
+        Assert.True(Programm.Ausfuehren(Function() f.btnOpenCom.Enabled AndAlso Not f.btnTx.Enabled))
+    End Sub
+
+End Class
