@@ -19,8 +19,8 @@ Public Class ProtokollTests
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(sServer, "ftp"))
         Dim sSkript As String = sServer & ".py"
-        File.WriteAllText(sSkript, "import ctypes, logging, sys" & vbLf &
-            "ctypes.CDLL(None).prctl(1, 15)" & vbLf &
+        File.WriteAllText(sSkript, "import logging, os, sys, threading" & vbLf &
+            "threading.Thread(target=lambda: (sys.stdin.read(), os._exit(0))).start()" & vbLf &
             "from pyftpdlib.authorizers import DummyAuthorizer" & vbLf &
             "from pyftpdlib.handlers import FTPHandler" & vbLf &
             "from pyftpdlib.servers import FTPServer" & vbLf &
@@ -28,7 +28,8 @@ Public Class ProtokollTests
             "FTPHandler.authorizer = DummyAuthorizer()" & vbLf &
             "FTPHandler.authorizer.add_user('Anonymous', 'Pass', sys.argv[1], perm='elradfmw')" & vbLf &
             "FTPServer(('127.0.0.1', 21), FTPHandler).serve_forever()" & vbLf)
-        pServer = Process.Start(New ProcessStartInfo("/usr/bin/python3", sSkript & " " & sServer) With {.UseShellExecute = False})
+        ' The server ends with the test process too: it stops when its standard input closes.
+        pServer = Process.Start(New ProcessStartInfo("/usr/bin/python3", sSkript & " " & sServer) With {.UseShellExecute = False, .RedirectStandardInput = True})
         Dim dtEnde As Date = Now.AddSeconds(20)
         Do
             Try
@@ -42,6 +43,7 @@ Public Class ProtokollTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Online(False)
         pServer.Kill()
         pServer.WaitForExit()
     End Sub
