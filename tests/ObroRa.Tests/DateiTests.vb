@@ -11,6 +11,7 @@ Public Class DateiTests
                                 f.ST_Archiv.astA_Ventil(3).sName = "Strang 3"
                                 f.ST_Archiv.astA_Ventil(3).audiStartzeitenDienstag(2) = 61500
                                 f.ST_Archiv.astB_Ventil(2).audiDauerFreitag(4) = 90
+                                f.ST_Archiv.astB_Ventil(2).audiSpuelzeitFreitag(4) = 450
                                 f.ST_Archiv.astC_Ventil(5).audiSpuelmengeSamstag(1) = 25
                                 f.ST_Archiv.astEntwaesserungen(7).audiStartzeitenMontag(0) = 120000
                                 f.ST_Archiv.astTemperaturSensorWarmWasser(9).audiMesszeitenSonntag(5) = 230000
@@ -21,7 +22,11 @@ Public Class DateiTests
         Assert.True(File.Exists(sDatei & ".xml"))
 
         Programm.Ausfuehren(Sub()
-                                f.ST_Archiv = New cArchiv
+                                f.ST_Archiv.astA_Ventil(3) = New cA_Ventil
+                                f.ST_Archiv.astB_Ventil(2) = New cB_Ventil
+                                f.ST_Archiv.astC_Ventil(5) = New cC_Ventil
+                                f.ST_Archiv.astEntwaesserungen(7) = New cEntwaesserungen
+                                f.ST_Archiv.astTemperaturSensorWarmWasser(9) = New cTemperaturSensorWarmWasser
                                 f.TextBox1.Text = ""
                             End Sub)
         Programm.MitDialogen(Sub() f.ÖffnenToolStripMenuItem.PerformClick(), Programm.Datei_waehlen(sDatei & ".xml"))
@@ -30,7 +35,7 @@ Public Class DateiTests
                                 Assert.Equal("Strang 3", f.ST_Archiv.astA_Ventil(3).sName)
                                 Assert.Equal(61500, f.ST_Archiv.astA_Ventil(3).audiStartzeitenDienstag(2))
                                 Assert.Equal(CShort(90), f.ST_Archiv.astB_Ventil(2).audiDauerFreitag(4))
-                                Assert.Equal(CShort(600), f.ST_Archiv.astB_Ventil(2).audiSpuelzeitFreitag(4))
+                                Assert.Equal(CShort(450), f.ST_Archiv.astB_Ventil(2).audiSpuelzeitFreitag(4))
                                 Assert.Equal(CShort(25), f.ST_Archiv.astC_Ventil(5).audiSpuelmengeSamstag(1))
                                 Assert.Equal(120000, f.ST_Archiv.astEntwaesserungen(7).audiStartzeitenMontag(0))
                                 Assert.Equal(230000, f.ST_Archiv.astTemperaturSensorWarmWasser(9).audiMesszeitenSonntag(5))
