@@ -209,4 +209,29 @@ Public Class ProtokollTests
         Assert.Equal(Protokoll(sZeile2), String.Join(vbCrLf, Speichern(f.btnWWProtSpeichernTxt, "ww.txt")) & vbCrLf)
     End Sub
 
+    ''' <summary>Button20 fetches the plant configuration 1.xml from the controller by FTP and opens it.</summary>
+    <Fact>
+    Public Sub Anlage_von_der_Steuerung_holen_oeffnet_ihre_1_xml()
+        Dim f As main = Programm.Fenster
+        Dim xs As New Xml.Serialization.XmlSerializer(GetType(cArchiv))
+        Programm.Ausfuehren(Sub()
+                                Dim sProjekt As String = f.ST_Archiv.sProjekt
+                                Dim sName As String = f.ST_Archiv.astC_Ventil(17).sName
+                                f.ST_Archiv.sProjekt = "Projekt Steuerung"
+                                f.ST_Archiv.astC_Ventil(17).sName = "Dach"
+                                Using sw As New StreamWriter(Path.Combine(sServer, "1.xml"))
+                                    xs.Serialize(sw, f.ST_Archiv)
+                                End Using
+                                f.ST_Archiv.sProjekt = sProjekt
+                                f.ST_Archiv.astC_Ventil(17).sName = sName
+                            End Sub)
+        Online(True)
+        Programm.Seite(f.TabPage2)
+        Assert.Empty(Meldungen(Sub() f.Button20.PerformClick()))
+        Programm.Ausfuehren(Sub()
+                                Assert.Equal("Dach", f.ST_Archiv.astC_Ventil(17).sName)
+                                Assert.Equal("Projekt Steuerung", f.TextBox1.Text)
+                            End Sub)
+    End Sub
+
 End Class
