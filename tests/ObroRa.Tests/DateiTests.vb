@@ -21,6 +21,7 @@ Public Class DateiTests
         Assert.True(File.Exists(sDatei & ".xml"))
 
         Programm.Ausfuehren(Sub()
+                                f.Stoermeldungen.Enabled = False
                                 f.ST_Archiv = New cArchiv
                                 f.TextBox1.Text = ""
                             End Sub)
@@ -34,6 +35,7 @@ Public Class DateiTests
                                 Assert.Equal(CShort(25), f.ST_Archiv.astC_Ventil(5).audiSpuelmengeSamstag(1))
                                 Assert.Equal(120000, f.ST_Archiv.astEntwaesserungen(7).audiStartzeitenMontag(0))
                                 Assert.Equal(230000, f.ST_Archiv.astTemperaturSensorWarmWasser(9).audiMesszeitenSonntag(5))
+                                f.Stoermeldungen.Enabled = True
                                 Assert.Equal("Projekt X", f.TextBox1.Text)
                             End Sub)
     End Sub
