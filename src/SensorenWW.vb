@@ -500,7 +500,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
         End If
 
-        Wochentag_Index_Aenderung()
+        Ventil_Index_Aenderung()
 
     End Sub
 
@@ -567,7 +567,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSamstag(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSamstag(4)
 
-        Wochentag_Index_Aenderung()
+        Ventil_Index_Aenderung()
 
     End Sub
 

@@ -194,6 +194,17 @@ Partial Public Class main
 
         End If
 
+        ' The guard keeps a missing selection (-1) from indexing the array. The values are written
+        ' to the entry cleared above, before the selection change below sets iZaehler to the entry
+        ' it moves to.
+        If iZaehler >= 0 Then
+            ' Default thresholds: minimum 55, maximum 60, thermal disinfection 70. They must stay
+            ' equal to the values put into the controls below.
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMinTemperaturschwelle = 55
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMaxTemperaturschwelle = 60
+            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bThermischeDesinfektion = 70
+        End If
+
         ' Moves the selection one entry back, but only from index 2 upward; indexes 0 and 1 stay
         ' selected. Setting SelectedIndex raises SelectedIndexChanged, so Ventil_Index_Aenderung
         ' runs before the lines below.
@@ -225,15 +236,6 @@ Partial Public Class main
         nud_Startzeit_5Intervall_Minuten_SensorenWW.Value = 0
         nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value = 0
 
-        ' The guard keeps a missing selection (-1) from indexing the array. The values are written
-        ' to the entry cleared above, through the index read at the start of this method.
-        If iZaehler >= 0 Then
-            ' Default thresholds: minimum 55, maximum 60, thermal disinfection 70. They must stay
-            ' equal to the values put into the controls below.
-            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMinTemperaturschwelle = 55
-            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMaxTemperaturschwelle = 60
-            ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bThermischeDesinfektion = 70
-        End If
         ' The controls get the defaults even when no sensor was selected.
         tb_Min_SensorWW.Value = 55
         tb_Max_SensorWW.Value = 60
