@@ -6,7 +6,7 @@ Module Volumen_Sensor
     ''' </summary>
     Public Sub Sensor_ok()
         Dim iKanal As Integer, ii As Integer, bData As Byte = 0
-        If main.Kanal_Nummer_Volumen_Sensoren.SelectedItem = "------" Or main.Kanal_Nummer_Volumen_Sensoren.SelectedItem = "" Then
+        If main.Kanal_Nummer_Volumen_Sensoren.SelectedItem = "--------" Or main.Kanal_Nummer_Volumen_Sensoren.SelectedItem = "" Then
             MsgBox(main.asSpracharray(29))
             main.Kanal_Nummer_Volumen_Sensoren.BackColor = Color.Red
             bData = 1

@@ -373,4 +373,33 @@ Public Class SensorTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Sensor_auf_belegtem_Kanal_wird_abgewiesen()
+        Ansicht(f.Button1000, f.ToolStripButton5)
+        ' Sensor 40 takes channel 30; sensor 41 then finds it masked and is refused.
+        Dim Pruefen = Sub(cbSensor As ComboBox, cbKanal As ComboBox, btOK As Button, fGespeichert As Func(Of Boolean))
+                          Programm.Ausfuehren(Sub()
+                                                  cbSensor.SelectedIndex = 40
+                                                  cbKanal.SelectedIndex = 30
+                                              End Sub)
+                          Assert.Empty(Klick(btOK))
+                          Programm.Ausfuehren(Sub()
+                                                  cbSensor.SelectedIndex = 41
+                                                  cbKanal.SelectedIndex = 30
+                                                  Assert.Equal("--------", cbKanal.SelectedItem)
+                                              End Sub)
+                          Assert.Single(Klick(btOK))
+                          Assert.False(Programm.Ausfuehren(fGespeichert))
+                          Assert.Equal(Color.Red, Programm.Ausfuehren(Function() cbKanal.BackColor))
+                      End Sub
+        Pruefen(f.cb_Sensor_Nummer_Volumen_Sensoren, f.Kanal_Nummer_Volumen_Sensoren, f.okV_sensor, Function() f.ST_Archiv.astVolumen_Sensoren(41).bSensorNummer > 0)
+        Pruefen(f.tb_Sensor_Nummer_Temperatur_Sensoren, f.cb_Kanal_Nummer_Temperatur_Sensoren, f.okt_sensor, Function() f.ST_Archiv.astTemperatur_Sensoren(41).bSensorNummer > 0)
+        Try
+            Ansicht(f.Button79, f.ToolStripButton5)
+            Pruefen(f.cb_SensorenWW_Nummer, f.cb_SensorenWW_Kanal, f.btnOK_SensorWW, Function() f.ST_Archiv.astTemperaturSensorWarmWasser(41).bSensorNummer > 0)
+        Finally
+            Kaltwasser()
+        End Try
+    End Sub
+
 End Class
