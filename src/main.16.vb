@@ -93,8 +93,9 @@ Partial Public Class main
             End If
         End If
 
-		' If no sensor or no weekday is selected, nothing is stored and no message is shown.
-		If iZaehler >= 0 And iZaehler2 >= 0 And iFehler = 0 Then
+		' If no sensor (-1, or entry 0, which asks for one) or no weekday is selected, nothing is
+		' stored and no message is shown.
+		If iZaehler > 0 And iZaehler2 >= 0 And iFehler = 0 Then
 
             cb_SensorenWW_Kanal.BackColor = Color.White
 
@@ -204,8 +205,8 @@ Partial Public Class main
                 cb_SensorenWW_Nummer.SelectedIndex = cb_SensorenWW_Nummer.SelectedIndex + 1
             End If
             ' The channel advances together with the sensor, so sensors saved in a row get
-            ' consecutive channel positions, up to position 160.
-            If cb_SensorenWW_Kanal.SelectedIndex < 160 Then
+            ' consecutive channel positions, up to position 110, the last in the list.
+            If cb_SensorenWW_Kanal.SelectedIndex < 110 Then
                 cb_SensorenWW_Kanal.SelectedIndex = cb_SensorenWW_Kanal.SelectedIndex + 1
             End If
             ' These run after both indexes have moved, so they act on the new sensor and channel.

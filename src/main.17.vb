@@ -27,11 +27,12 @@ Partial Public Class main
     Private Sub Button80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK_Wochentag_SensorWW.Click
 
         ' iZaehler and iZaehler2 are form-wide fields, so this overwrites whatever they held.
-        ' SelectedIndex is -1 when nothing is chosen, which the check below filters out.
+        ' SelectedIndex is -1 when nothing is chosen and 0 for the entry that asks for a sensor,
+        ' which the check below filters out.
         iZaehler = cb_SensorenWW_Nummer.SelectedIndex
         iZaehler2 = cb_SensorenWW_Wochentag.SelectedIndex
 
-        If iZaehler >= 0 And iZaehler2 >= 0 Then
+        If iZaehler > 0 And iZaehler2 >= 0 Then
 
 
             ' Sensor type codes: Pt1000 = 0, Pt100 = 1, Pt200 = 2, Pt500 = 3, Ni100 = 4, Ni120 =
@@ -130,7 +131,7 @@ Partial Public Class main
     Private Sub Button82_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEntfernen_SensorWW.Click
 
         iZaehler = cb_SensorenWW_Nummer.SelectedIndex
-        If iZaehler >= 0 Then
+        If iZaehler > 0 Then
             tb_Name_SensorWW.Text = ""
             tb_Kommentar_SensorWW.Text = ""
 
@@ -194,10 +195,10 @@ Partial Public Class main
 
         End If
 
-        ' The guard keeps a missing selection (-1) from indexing the array. The values are written
-        ' to the entry cleared above, before the selection change below sets iZaehler to the entry
-        ' it moves to.
-        If iZaehler >= 0 Then
+        ' The guard keeps a missing selection (-1 or 0) from indexing the array. The values are
+        ' written to the entry cleared above, before the selection change below sets iZaehler to
+        ' the entry it moves to.
+        If iZaehler > 0 Then
             ' Default thresholds: minimum 55, maximum 60, thermal disinfection 70. They must stay
             ' equal to the values put into the controls below.
             ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bMinTemperaturschwelle = 55

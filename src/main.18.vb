@@ -24,10 +24,10 @@ Partial Public Class main
 
         iZaehler = cb_SensorenWW_Nummer.SelectedIndex
         iZaehler2 = cb_SensorenWW_Wochentag.SelectedIndex
-        ' SelectedIndex is -1 while a combo has no selection, so nothing happens until both a
-        ' sensor and a weekday are chosen. iZaehler indexes astTemperaturSensorWarmWasser
-        ' directly, so the sensor list must follow the array order.
-        If iZaehler >= 0 And iZaehler2 >= 0 Then
+        ' SelectedIndex is -1 while a combo has no selection, and sensor entry 0 asks for a sensor,
+        ' so nothing happens until both a sensor and a weekday are chosen. iZaehler indexes
+        ' astTemperaturSensorWarmWasser directly, so the sensor list must follow the array order.
+        If iZaehler > 0 And iZaehler2 >= 0 Then
             ' Weekday index 0 is Sonntag, and Montag to Samstag follow as 1 to 6. Any other value
             ' matches no branch.
             If iZaehler2 = 0 Then

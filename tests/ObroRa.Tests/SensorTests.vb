@@ -402,4 +402,57 @@ Public Class SensorTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Warmwassersensor_mit_zu_nahen_Zeiten_wird_nicht_gespeichert()
+        Try
+            Ansicht(f.Button79, f.ToolStripButton5)
+            ' Each time must start more than 4 minutes after the one before it.
+            Programm.Ausfuehren(Sub()
+                                    f.cb_SensorenWW_Nummer.SelectedIndex = 32
+                                    f.cb_SensorenWW_Kanal.SelectedIndex = 60
+                                    Zeiten_eingeben(Zeitfelder(), 100000, 100400, 0, 110000, 110401, 110300)
+                                End Sub)
+            Assert.Equal(2, Klick(f.btnOK_SensorWW).Count)
+            Assert.Equal(0, Programm.Ausfuehren(Function() f.ST_Archiv.astTemperaturSensorWarmWasser(32).bSensorNummer))
+        Finally
+            Kaltwasser()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Warmwassersensor_Eintrag_ohne_Sensor_aendert_nichts()
+        Try
+            Ansicht(f.Button79, f.ToolStripButton5)
+            For Each bt As Button In {f.btnOK_SensorWW, f.btnOK_Wochentag_SensorWW, f.btnEntfernen_Wochentag_SensorWW, f.btnEntfernen_SensorWW}
+                Programm.Ausfuehren(Sub()
+                                        f.cb_SensorenWW_Nummer.SelectedIndex = 0
+                                        f.cb_SensorenWW_Kanal.SelectedIndex = 70
+                                    End Sub)
+                Assert.Empty(Klick(bt))
+                Assert.Equal(0, Programm.Ausfuehren(Function() f.cb_SensorenWW_Nummer.SelectedIndex))
+            Next
+        Finally
+            Kaltwasser()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Warmwassersensor_auf_dem_letzten_Kanal_wird_gespeichert()
+        Try
+            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ausfuehren(Sub()
+                                    f.cb_SensorenWW_Nummer.SelectedIndex = 45
+                                    f.cb_SensorenWW_Kanal.SelectedIndex = f.cb_SensorenWW_Kanal.Items.Count - 1
+                                End Sub)
+            Assert.Empty(Klick(f.btnOK_SensorWW))
+            Programm.Ausfuehren(Sub()
+                                    Assert.Equal(110, f.ST_Archiv.astTemperaturSensorWarmWasser(45).bKanalNummer)
+                                    Assert.Equal(46, f.cb_SensorenWW_Nummer.SelectedIndex)
+                                End Sub)
+            Assert.Equal("210", Knoten(f.TreeView2, "\WW Sensor 45\Kanal").Nodes(0).Text)
+        Finally
+            Kaltwasser()
+        End Try
+    End Sub
+
 End Class
