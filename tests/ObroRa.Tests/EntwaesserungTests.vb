@@ -118,4 +118,30 @@ Public Class EntwaesserungTests
                             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Entwaesserung_ohne_oder_auf_belegtem_Kanal_wird_nicht_gespeichert()
+        Seite()
+        Programm.Ausfuehren(Sub()
+                                f.cb_Geberit_Nummer_Entwaesserung.SelectedIndex = 40
+                                f.cb_Geberit_Kanal_Nummer_Entwaesserung.SelectedIndex = 35
+                            End Sub)
+        Try
+            Assert.Empty(Programm.MitDialogen(Sub() f.Button63.PerformClick(), AddressOf Programm.Bestaetigen))
+            For Each iKanal As Integer In {35, 0}
+                Programm.Ausfuehren(Sub()
+                                        f.cb_Geberit_Nummer_Entwaesserung.SelectedIndex = 41
+                                        f.cb_Geberit_Kanal_Nummer_Entwaesserung.SelectedIndex = iKanal
+                                    End Sub)
+                Assert.Single(Programm.MitDialogen(Sub() f.Button63.PerformClick(), AddressOf Programm.Bestaetigen))
+                Programm.Ausfuehren(Sub()
+                                        Assert.Equal(0, f.ST_Archiv.astEntwaesserungen(41).bVentilNummer)
+                                        Assert.Equal(41, f.cb_Geberit_Nummer_Entwaesserung.SelectedIndex)
+                                        Assert.Equal(Color.Red, f.cb_Geberit_Kanal_Nummer_Entwaesserung.BackColor)
+                                    End Sub)
+            Next
+        Finally
+            Programm.Ausfuehren(Sub() f.ST_Archiv.astEntwaesserungen(40) = New cEntwaesserungen)
+        End Try
+    End Sub
+
 End Class

@@ -342,6 +342,7 @@ Public Class SensorTests
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(21).sName = "Bad"
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(22).bSensorNummer = 22
                                 End Sub)
+            Schreiben("aiFehler_TemperaturSensorenWarmWasser_uebertragung[21]", 48.5F)
             Schreiben("bMinTemperaturschwelle_ue_TWW[21]", CByte(1))
             Schreiben("bThermischeDesinfektion_ue_TWW[22]", CByte(1))
             Dim dtEnde As Date = Now.AddSeconds(10)
@@ -354,6 +355,7 @@ Public Class SensorTests
             Programm.Ausfuehren(Sub()
                                     f.cbFilter.SelectedIndex = 1
                                     Assert.Equal("Sensor  21;Bad;Blue", Liste())
+                                    Assert.Equal(CStr(48.5F), f.ListView8.Items(0).SubItems(3).Text)
                                     f.cbFilter.SelectedIndex = 3
                                     Assert.Equal("Sensor  22;;Red", Liste())
                                     f.cbFilter.SelectedIndex = 4
@@ -364,6 +366,7 @@ Public Class SensorTests
         Finally
             Schreiben("bMinTemperaturschwelle_ue_TWW[21]", CByte(0))
             Schreiben("bThermischeDesinfektion_ue_TWW[22]", CByte(0))
+            Schreiben("aiFehler_TemperaturSensorenWarmWasser_uebertragung[21]", 0F)
             Programm.Ausfuehren(Sub()
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(21) = New cTemperaturSensorWarmWasser
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(22) = New cTemperaturSensorWarmWasser
