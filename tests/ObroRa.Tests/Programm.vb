@@ -13,6 +13,8 @@ Public Class Programm
     ''' <summary>What the window showed when it had opened: start screen, its two buttons, toolbars.</summary>
     Public Shared Startbild As Boolean()
     Public Shared Arbeitsordner As String
+    ''' <summary>Set when an exception ended the program's thread: every later test then fails at once.</summary>
+    Public Shared Beendet As Boolean
 
     Public Sub New()
         If Fenster IsNot Nothing Then Return
@@ -28,8 +30,16 @@ Public Class Programm
         Dim tOberflaeche As New Thread(Sub()
                                            Dim f As ObroRa.main = ObroRa.My.MyProject.Forms.main
                                            AddHandler f.Shown, Sub() bereit.Set()
+                                           ' An exception that a handler of the program lets through is written out, as the
+                                           ' program's own start would show it, and the window goes on.
+                                           AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine("UNHANDLED " & e.Exception.ToString())
                                            Fenster = f
-                                           Application.Run(f)
+                                           Try
+                                               Application.Run(f)
+                                           Catch ex As Exception
+                                               Console.WriteLine("The program's thread ended: " & ex.ToString())
+                                               Beendet = True
+                                           End Try
                                        End Sub)
         tOberflaeche.SetApartmentState(ApartmentState.STA)
         tOberflaeche.IsBackground = True
@@ -54,11 +64,18 @@ Public Class Programm
 
     ''' <summary>Runs a on the program's thread and waits for it.</summary>
     Public Shared Sub Ausfuehren(ByVal a As Action)
-        Fenster.Invoke(a)
+        Ausfuehren(Function()
+                       a()
+                       Return True
+                   End Function)
     End Sub
 
+    ''' <summary>Runs f on the program's thread and returns its result; fails if the thread is stuck.</summary>
     Public Shared Function Ausfuehren(Of T)(ByVal f As Func(Of T)) As T
-        Return DirectCast(Fenster.Invoke(f), T)
+        If Beendet Then Throw New InvalidOperationException("the program's thread has ended")
+        Dim ar As IAsyncResult = Fenster.BeginInvoke(f)
+        If Not ar.AsyncWaitHandle.WaitOne(120000) Then Throw New TimeoutException("the program's thread does not answer")
+        Return DirectCast(Fenster.EndInvoke(ar), T)
     End Function
 
     ''' <summary>

@@ -182,7 +182,7 @@ Public Class VentilTests
     Public Sub A_Temperatur_zwischen_Differenz_und_absolut_umschalten()
         Programm.Ausfuehren(Sub()
                                 With f.ST_Archiv.astA_Ventil(28)
-                                    .bVentilNummer = 28 : .bProgramm = 3 : .iTAbsolut = 1 : .bStartdeltaTemperatur = 12 : .bStoppdeltaTemperatur = 6
+                                    .bVentilNummer = 28 : .bProgramm = 3 : .bSensor_Temperatur_Eingang = 1 : .bSensor_Temperatur_Ausgang = 1 : .iTAbsolut = 1 : .bStartdeltaTemperatur = 12 : .bStoppdeltaTemperatur = 6
                                 End With
                             End Sub)
         Programm.Seite(f.TabPage3)
@@ -494,7 +494,7 @@ Public Class VentilTests
     Public Sub C_Temperatur_zwischen_absolut_und_Differenz_umschalten()
         Programm.Ausfuehren(Sub()
                                 With f.ST_Archiv.astC_Ventil(28)
-                                    .bVentilNummer = 28 : .Program = 3 : .iTAbsolut = 2 : .bStartdeltaTemperatur = 30 : .bStoppdeltaTemperatur = 28
+                                    .bVentilNummer = 28 : .Program = 3 : .bSensor_Temperatur_Eingang = 1 : .bSensor_Temperatur_Ausgang = 1 : .iTAbsolut = 2 : .bStartdeltaTemperatur = 30 : .bStoppdeltaTemperatur = 28
                                 End With
                             End Sub)
         Programm.Seite(f.TabPage5)
