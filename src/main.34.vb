@@ -177,6 +177,11 @@ Partial Class main
     Public Sub Übertragen()
         If bOnline = 1 Then
             Try
+                ' The header fields go into the archive first, as Datei › Speichern takes them.
+                ST_Archiv.sAMS_NET_ID = ip.Text
+                ST_Archiv.sProjekt = TextBox1.Text
+                ST_Archiv.sAnlage = TextBox2.Text
+                ST_Archiv.sBearbeiter = TextBox4.Text
                 For iZaehler = 1 To 50
                     adsClient.WriteAny(aiA_Ventile_uebertragung(iZaehler), ST_Archiv.astA_Ventil(iZaehler))
                     adsClient.WriteAny(aiC_Ventile_uebertragung(iZaehler), ST_Archiv.astC_Ventil(iZaehler))

@@ -87,10 +87,10 @@ Public Class SteuerungTests
                                 f.ST_Archiv.astTemperatur_Sensoren(51).sName = "T51"
                                 f.ST_Archiv.astVolumen_Sensoren(6).shMessbereich = 4
                                 f.ST_Archiv.astTemperaturSensorWarmWasser(100).bMaxTemperaturschwelle = 65
-                                f.ST_Archiv.sProjekt = "Projekt Y"
+                                f.TextBox1.Text = "Projekt Y"
                             End Sub)
 
-        Programm.MitDialogen(Sub() f.ÜbertragenToolStripMenuItem.PerformClick(), AddressOf Programm.Bestaetigen)
+        Assert.Empty(Programm.MitDialogen(Sub() f.ÜbertragenToolStripMenuItem.PerformClick(), AddressOf Programm.Bestaetigen))
         Assert.Equal("Zulauf", DirectCast(Steuerung("aiA_Ventile_uebertragung[2]", GetType(cA_Ventil)), cA_Ventil).sName)
 
         Programm.Ausfuehren(Sub()
@@ -101,6 +101,7 @@ Public Class SteuerungTests
                                 f.ST_Archiv.astTemperatur_Sensoren(51).sName = ""
                                 f.ST_Archiv.astVolumen_Sensoren(6).shMessbereich = 0
                                 f.ST_Archiv.astTemperaturSensorWarmWasser(100).bMaxTemperaturschwelle = 60
+                                f.TextBox1.Text = ""
                             End Sub)
         Dim lsMeldungen = Programm.MitDialogen(Sub() f.ToolStripMenuItem2.PerformClick(), AddressOf Programm.Bestaetigen)
 
