@@ -311,8 +311,8 @@ Public Class SensorTests
             Dim iKanaele As Integer = Uebersicht_Hoehe(1)
             Dim iVentile As Integer = Uebersicht_Hoehe(2)
             Programm.Ausfuehren(Sub()
-                                    f.ST_Archiv.astEntwaesserungen(33).bVentilNummer = 33 : f.ST_Archiv.astEntwaesserungen(33).sName = "E33"
-                                    f.ST_Archiv.astVolumen_Sensoren(33).bSensorNummer = 33 : f.ST_Archiv.astVolumen_Sensoren(33).sName = "V33"
+                                    f.ST_Archiv.astEntwaesserungen(33).bVentilNummer = 33
+                                    f.ST_Archiv.astVolumen_Sensoren(33).bSensorNummer = 33
                                 End Sub)
             Assert.Equal(iKanaele + 40, Uebersicht_Hoehe(1))
             Assert.Equal(iVentile + 360, Uebersicht_Hoehe(2))
