@@ -14,7 +14,7 @@ Public Class EntwaesserungTests
     End Function
 
     Private Shared Sub Seite()
-        SensorTests.Ansicht(f.Button1000, f.ToolStripButton7)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton7)
     End Sub
 
     <Fact>
@@ -98,7 +98,7 @@ Public Class EntwaesserungTests
 
     <Fact>
     Public Sub Baum_zeigt_Entwaesserungen_und_ein_Klick_waehlt_Seite_und_Entwaesserung()
-        SensorTests.Ansicht(f.Button1000, f.ToolStripButton18)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton18)
         Programm.Ausfuehren(Sub()
                                 With f.ST_Archiv.astEntwaesserungen(7)
                                     .bVentilNummer = 7

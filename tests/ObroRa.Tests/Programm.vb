@@ -78,6 +78,29 @@ Public Class Programm
         Return DirectCast(Fenster.EndInvoke(ar), T)
     End Function
 
+    ''' <summary>Goes online or offline with ToolStripButton9, answering its messages, unless the program already is.</summary>
+    Public Shared Sub Online(ByVal bOnline As Boolean)
+        If (Ausfuehren(Function() Fenster.bOnline) = 1) <> bOnline Then MitDialogen(Sub() Fenster.ToolStripButton9.PerformClick(), AddressOf Bestaetigen)
+        Assert.Equal(bOnline, Ausfuehren(Function() Fenster.bOnline) = 1)
+    End Sub
+
+    ''' <summary>Reads a variable of the controller, as the device holds it.</summary>
+    Public Shared Function Steuerung(ByVal sSymbol As String, ByVal tTyp As Type, Optional ByVal aiArgs As Integer() = Nothing) As Object
+        Using ads As New TwinCAT.Ads.TcAdsClient()
+            ads.Connect("127.0.0.1.1.1", 801)
+            If aiArgs Is Nothing Then Return ads.ReadAny(ads.CreateVariableHandle("MAIN." & sSymbol), tTyp)
+            Return ads.ReadAny(ads.CreateVariableHandle("MAIN." & sSymbol), tTyp, aiArgs)
+        End Using
+    End Function
+
+    ''' <summary>Writes a variable of the controller, as the device would set it.</summary>
+    Public Shared Sub Schreiben(ByVal sSymbol As String, ByVal oWert As Object)
+        Using ads As New TwinCAT.Ads.TcAdsClient()
+            ads.Connect("127.0.0.1.1.1", 801)
+            ads.WriteAny(ads.CreateVariableHandle("MAIN." & sSymbol), oWert)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Runs a on the program's thread without waiting, and answers each dialog it opens with
     ''' antwort (which gets the dialog's form and returns True once it closed it), until a is done.
@@ -105,6 +128,18 @@ Public Class Programm
         Ausfuehren(Sub()
                        If Fenster.SplitContainer1.Visible Then Fenster.Button1000.PerformClick()
                        Fenster.tab.SelectedTab = tp
+                   End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the view of btAnsicht (Button1000 cold water, Button79 hot water) from the start
+    ''' screen, then the page of the toolbar button tsb.
+    ''' </summary>
+    Public Shared Sub Ansicht(ByVal btAnsicht As Button, ByVal tsb As ToolStripButton)
+        Ausfuehren(Sub()
+                       If Not Fenster.SplitContainer1.Visible Then Fenster.ToolStripButton15.PerformClick()
+                       btAnsicht.PerformClick()
+                       tsb.PerformClick()
                    End Sub)
     End Sub
 

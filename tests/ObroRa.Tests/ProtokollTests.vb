@@ -1,7 +1,6 @@
 Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading
-Imports TwinCAT.Ads
 
 ''' <summary>
 ''' The cold- and hot-water logs: fetched by FTP from the controller (a local FTP server on
@@ -43,7 +42,7 @@ Public Class ProtokollTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Online(False)
+        Programm.Online(False)
         pServer.Kill()
         pServer.WaitForExit()
     End Sub
@@ -51,23 +50,6 @@ Public Class ProtokollTests
     Private Shared Function Protokoll(ByVal ParamArray asZeilen As String()) As String
         Return "Datum;Uhrzeit;Ventil;Meldung;" & vbCrLf & String.Join(vbCrLf, asZeilen) & vbCrLf
     End Function
-
-    ''' <summary>Goes online or offline with ToolStripButton9 unless the program already is.</summary>
-    Friend Shared Sub Online(ByVal bOnline As Boolean)
-        Dim f As main = Programm.Fenster
-        If (f.bOnline = 1) <> bOnline Then Programm.Ausfuehren(Sub() f.ToolStripButton9.PerformClick())
-        Assert.Equal(bOnline, f.bOnline = 1)
-    End Sub
-
-    ''' <summary>Opens a page as the user does: start screen, cold- or hot-water view, toolbar button.</summary>
-    Private Shared Sub Seite(ByVal btAnsicht As Button, ByVal tsbSeite As ToolStripButton)
-        Dim f As main = Programm.Fenster
-        Programm.Ausfuehren(Sub()
-                                f.ToolStripButton15.PerformClick()
-                                btAnsicht.PerformClick()
-                                tsbSeite.PerformClick()
-                            End Sub)
-    End Sub
 
     ''' <summary>Runs a, answers each message box with its first button (Yes, OK) and returns their texts.</summary>
     Friend Shared Function Meldungen(ByVal a As Action) As List(Of String)
@@ -93,13 +75,10 @@ Public Class ProtokollTests
         Return lsTexte
     End Function
 
-    Private Shared Function Steuerung(ByVal sVariable As String, Optional ByVal bNeu As Byte = 0) As Byte
-        Using c As New TcAdsClient()
-            c.Connect("127.0.0.1.1.1", 801)
-            Dim iHandle As Integer = c.CreateVariableHandle("MAIN." & sVariable)
-            Steuerung = CByte(c.ReadAny(iHandle, GetType(Byte)))
-            c.WriteAny(iHandle, bNeu)
-        End Using
+    ''' <summary>Reads a flag of the controller and clears it, as the device does once it has served it.</summary>
+    Private Shared Function Steuerung(ByVal sVariable As String) As Byte
+        Steuerung = CByte(Programm.Steuerung(sVariable, GetType(Byte)))
+        Programm.Schreiben(sVariable, CByte(0))
     End Function
 
     Private Shared Function Zeilen(ByVal lv As ListView) As String()
@@ -117,8 +96,8 @@ Public Class ProtokollTests
     Public Sub Kaltwasser_holen_zeigt_jedes_Mal_das_ganze_neue_Protokoll()
         Dim f As main = Programm.Fenster
         Dim sLog As String = Path.Combine(sServer, "ftp", "Protokoll.txt")
-        Online(True)
-        Seite(f.Button1000, f.ToolStripButton12)
+        Programm.Online(True)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton12)
 
         File.WriteAllText(sLog, Protokoll(sZeile1, sZeile2))
         Assert.Single(Holen(f.Button59))
@@ -135,8 +114,8 @@ Public Class ProtokollTests
     Public Sub Warmwasser_holen_zeigt_das_Protokoll_der_Steuerung()
         Dim f As main = Programm.Fenster
         Dim sLog As String = Path.Combine(sServer, "ftp", "Protokoll2.txt")
-        Online(True)
-        Seite(f.Button79, f.ToolStripButton16)
+        Programm.Online(True)
+        Programm.Ansicht(f.Button79, f.ToolStripButton16)
 
         File.WriteAllText(sLog, Protokoll(sZeile2))
         Assert.Single(Holen(f.Button77))
@@ -150,16 +129,16 @@ Public Class ProtokollTests
         Dim f As main = Programm.Fenster
         File.WriteAllText(Programm.Telviro("1.txt"), Protokoll(sZeile1))
         File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
-        Online(False)
-        Seite(f.Button1000, f.ToolStripButton12)
+        Programm.Online(False)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton12)
         Assert.Equal({f.asSpracharray(167), f.asSpracharray(79)}, Meldungen(Sub() f.Button59.PerformClick()))
-        Seite(f.Button79, f.ToolStripButton16)
+        Programm.Ansicht(f.Button79, f.ToolStripButton16)
         Assert.Equal({f.asSpracharray(167), f.asSpracharray(79)}, Meldungen(Sub() f.Button77.PerformClick()))
 
-        Online(True)
+        Programm.Online(True)
         Holen(f.Button77)
         Assert.Empty(Zeilen(f.ListView7))
-        Seite(f.Button1000, f.ToolStripButton12)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton12)
         Holen(f.Button59)
         Assert.Empty(Zeilen(f.ListView4))
     End Sub
@@ -169,9 +148,9 @@ Public Class ProtokollTests
         Dim f As main = Programm.Fenster
         File.Delete(Programm.Telviro("1.txt"))
         File.Delete(Programm.Telviro("2.txt"))
-        Seite(f.Button1000, f.ToolStripButton12)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton12)
         Programm.Ausfuehren(Sub() f.Button58.PerformClick())
-        Seite(f.Button79, f.ToolStripButton16)
+        Programm.Ansicht(f.Button79, f.ToolStripButton16)
         Programm.Ausfuehren(Sub() f.Button78.PerformClick())
         Assert.Empty(Zeilen(f.ListView4))
         Assert.Empty(Zeilen(f.ListView7))
@@ -183,14 +162,14 @@ Public Class ProtokollTests
         File.WriteAllText(Programm.Telviro("1.txt"), Protokoll(sZeile1, sZeile2))
         File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
 
-        Seite(f.Button1000, f.ToolStripButton12)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton12)
         Dim asKw As String() = Speichern(f.Button48, "kw.xls")
         Assert.Equal("Protokoll Kaltwasser", asKw(0).Split(ControlChars.Tab)(0))
         Assert.Equal({"01.03.2024", "10:00:00", "A-Ventil 1", "Spuelung"}, asKw(14).Split(ControlChars.Tab))
         Assert.Equal({"01.03.2024", "11:00:00", "A-Ventil 2", "Spuelung"}, asKw(15).Split(ControlChars.Tab))
         Assert.Equal(16, asKw.Length)
 
-        Seite(f.Button79, f.ToolStripButton16)
+        Programm.Ansicht(f.Button79, f.ToolStripButton16)
         Dim asWw As String() = Speichern(f.Button76, "ww.xls")
         Assert.Equal("Protokoll Warmwasser", asWw(0).Split(ControlChars.Tab)(0))
         Assert.Equal({"01.03.2024", "11:00:00", "A-Ventil 2", "Spuelung"}, asWw(23).Split(ControlChars.Tab))
@@ -203,9 +182,9 @@ Public Class ProtokollTests
         File.WriteAllText(Programm.Telviro("1.txt"), Protokoll(sZeile1, sZeile2))
         File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
 
-        Seite(f.Button1000, f.ToolStripButton12)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton12)
         Assert.Equal(Protokoll(sZeile1, sZeile2), String.Join(vbCrLf, Speichern(f.BtnKwProtSpeichernTxt, "kw.txt")) & vbCrLf)
-        Seite(f.Button79, f.ToolStripButton16)
+        Programm.Ansicht(f.Button79, f.ToolStripButton16)
         Assert.Equal(Protokoll(sZeile2), String.Join(vbCrLf, Speichern(f.btnWWProtSpeichernTxt, "ww.txt")) & vbCrLf)
     End Sub
 
@@ -225,7 +204,7 @@ Public Class ProtokollTests
                                 f.ST_Archiv.sProjekt = sProjekt
                                 f.ST_Archiv.astC_Ventil(17).sName = sName
                             End Sub)
-        Online(True)
+        Programm.Online(True)
         Programm.Seite(f.TabPage2)
         Assert.Empty(Meldungen(Sub() f.Button20.PerformClick()))
         Programm.Ausfuehren(Sub()

@@ -1,5 +1,3 @@
-Imports TwinCAT.Ads
-
 ''' <summary>
 ''' The sensor page (TabPage8): volume, cold-water temperature and hot-water sensors, the hot-water
 ''' copy and paste, the hot-water list with its filter, the overview graphic and the trees.
@@ -9,21 +7,9 @@ Public Class SensorTests
 
     Private Shared ReadOnly f As main = Programm.Fenster
 
-    ''' <summary>
-    ''' Opens the view of btAnsicht (Button1000 cold water, Button79 hot water) from the start
-    ''' screen, then the page of the toolbar button tsb.
-    ''' </summary>
-    Friend Shared Sub Ansicht(ByVal btAnsicht As Button, ByVal tsb As ToolStripButton)
-        Programm.Ausfuehren(Sub()
-                                If Not f.SplitContainer1.Visible Then f.ToolStripButton15.PerformClick()
-                                btAnsicht.PerformClick()
-                                tsb.PerformClick()
-                            End Sub)
-    End Sub
-
     ''' <summary>Back to the cold-water view, in which the other tests open their pages.</summary>
     Friend Shared Sub Kaltwasser()
-        Ansicht(f.Button1000, f.ToolStripButton18)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton18)
     End Sub
 
     Private Shared Function Klick(ByVal bt As Button) As List(Of String)
@@ -32,7 +18,7 @@ Public Class SensorTests
 
     <Fact>
     Public Sub Volumensensor_speichern_anzeigen_und_entfernen()
-        Ansicht(f.Button1000, f.ToolStripButton5)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton5)
         Programm.Ausfuehren(Sub()
                                 f.cb_Sensor_Nummer_Volumen_Sensoren.SelectedIndex = 7
                                 f.Kanal_Nummer_Volumen_Sensoren.SelectedIndex = 12
@@ -65,7 +51,7 @@ Public Class SensorTests
 
     <Fact>
     Public Sub Temperatursensor_speichern_anzeigen_und_entfernen()
-        Ansicht(f.Button1000, f.ToolStripButton5)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton5)
         Programm.Ausfuehren(Sub()
                                 f.tb_Sensor_Nummer_Temperatur_Sensoren.SelectedIndex = 4
                                 f.cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex = 9
@@ -118,7 +104,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Warmwassersensor_speichern_anzeigen_Tag_und_entfernen()
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             Programm.Ausfuehren(Sub()
                                     f.cb_SensorenWW_Nummer.SelectedIndex = 5
                                     f.cb_SensorenWW_Wochentag.SelectedIndex = 2
@@ -165,7 +151,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Warmwasser_Grenzbalken_folgen_den_Temperaturen()
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             Programm.Ausfuehren(Sub()
                                     f.tb_Max_SensorWW.Value = 70
                                     f.tb_Min_SensorWW.Value = 55
@@ -186,7 +172,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Warmwasser_Tag_und_Woche_kopieren_und_einfuegen()
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             Programm.Ausfuehren(Sub()
                                     With f.ST_Archiv.astTemperaturSensorWarmWasser(8)
                                         .audiMesszeitenMontag = {61500, 93000, 141500, 180000, 220000, 0}
@@ -229,7 +215,7 @@ Public Class SensorTests
 
     <Fact>
     Public Sub Baum_zeigt_Sensoren_und_ein_Klick_waehlt_Seite_und_Sensor()
-        Ansicht(f.Button1000, f.ToolStripButton18)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton18)
         Programm.Ausfuehren(Sub()
                                 With f.ST_Archiv.astVolumen_Sensoren(9)
                                     .bSensorNummer = 9
@@ -262,7 +248,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Warmwasserbaum_zeigt_Sensoren_und_ein_Klick_waehlt_den_Sensor()
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             Programm.Ausfuehren(Sub()
                                     With f.ST_Archiv.astTemperaturSensorWarmWasser(14)
                                         .bSensorNummer = 14
@@ -306,7 +292,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Uebersicht_waechst_mit_jeder_Entwaesserung_und_jedem_Sensor()
         Dim bVorher As Byte = Programm.Ausfuehren(Function() f.bUebersicht)
-        Ansicht(f.Button1000, f.ToolStripButton14)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton14)
         Try
             Dim iKanaele As Integer = Uebersicht_Hoehe(1)
             Dim iVentile As Integer = Uebersicht_Hoehe(2)
@@ -325,32 +311,25 @@ Public Class SensorTests
         End Try
     End Sub
 
-    Private Shared Sub Schreiben(ByVal sSymbol As String, ByVal oWert As Object)
-        Using ads As New TcAdsClient()
-            ads.Connect("127.0.0.1.1.1", 801)
-            ads.WriteAny(ads.CreateVariableHandle("MAIN." & sSymbol), oWert)
-        End Using
-    End Sub
-
     <Fact>
     Public Sub Warmwasserliste_zeigt_die_Sensoren_des_Filters()
         Dim bOnline As Byte = Programm.Ausfuehren(Function() f.bOnline)
-        If bOnline = 0 Then Programm.MitDialogen(Sub() f.ToolStripButton9.PerformClick(), AddressOf Programm.Bestaetigen)
+        Programm.Online(True)
         Try
             Programm.Ausfuehren(Sub()
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(21).bSensorNummer = 21
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(21).sName = "Bad"
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(22).bSensorNummer = 22
                                 End Sub)
-            Schreiben("aiFehler_TemperaturSensorenWarmWasser_uebertragung[21]", 48.5F)
-            Schreiben("bMinTemperaturschwelle_ue_TWW[21]", CByte(1))
-            Schreiben("bThermischeDesinfektion_ue_TWW[22]", CByte(1))
+            Programm.Schreiben("aiFehler_TemperaturSensorenWarmWasser_uebertragung[21]", 48.5F)
+            Programm.Schreiben("bMinTemperaturschwelle_ue_TWW[21]", CByte(1))
+            Programm.Schreiben("bThermischeDesinfektion_ue_TWW[22]", CByte(1))
             Dim dtEnde As Date = Now.AddSeconds(10)
             Do Until Programm.Ausfuehren(Function() f.bThermischeDesinfektion_WarmWasser(22) = 1 And f.bMinTemperaturschwelle_WarmWasser(21) = 1)
                 If Now > dtEnde Then Throw New TimeoutException()
                 Threading.Thread.Sleep(100)
             Loop
-            Ansicht(f.Button79, f.ToolStripButton6)
+            Programm.Ansicht(f.Button79, f.ToolStripButton6)
             Dim Liste = Function() String.Join("|", f.ListView8.Items.Cast(Of ListViewItem)().Select(Function(x) x.Text & ";" & x.SubItems(1).Text & ";" & x.BackColor.Name))
             Programm.Ausfuehren(Sub()
                                     f.cbFilter.SelectedIndex = 1
@@ -364,21 +343,21 @@ Public Class SensorTests
                                     Assert.Contains("Sensor  21;Bad;Blue|Sensor  22;;Red", Liste())
                                 End Sub)
         Finally
-            Schreiben("bMinTemperaturschwelle_ue_TWW[21]", CByte(0))
-            Schreiben("bThermischeDesinfektion_ue_TWW[22]", CByte(0))
-            Schreiben("aiFehler_TemperaturSensorenWarmWasser_uebertragung[21]", 0F)
+            Programm.Schreiben("bMinTemperaturschwelle_ue_TWW[21]", CByte(0))
+            Programm.Schreiben("bThermischeDesinfektion_ue_TWW[22]", CByte(0))
+            Programm.Schreiben("aiFehler_TemperaturSensorenWarmWasser_uebertragung[21]", 0F)
             Programm.Ausfuehren(Sub()
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(21) = New cTemperaturSensorWarmWasser
                                     f.ST_Archiv.astTemperaturSensorWarmWasser(22) = New cTemperaturSensorWarmWasser
                                 End Sub)
             Kaltwasser()
-            If bOnline = 0 Then Programm.MitDialogen(Sub() f.ToolStripButton9.PerformClick(), AddressOf Programm.Bestaetigen)
+            If bOnline = 0 Then Programm.Online(False)
         End Try
     End Sub
 
     <Fact>
     Public Sub Sensor_auf_belegtem_Kanal_wird_abgewiesen()
-        Ansicht(f.Button1000, f.ToolStripButton5)
+        Programm.Ansicht(f.Button1000, f.ToolStripButton5)
         ' Sensor 40 takes channel 30; sensor 41 then finds it masked and is refused.
         Dim Pruefen = Sub(cbSensor As ComboBox, cbKanal As ComboBox, btOK As Button, fGespeichert As Func(Of Boolean))
                           Programm.Ausfuehren(Sub()
@@ -398,7 +377,7 @@ Public Class SensorTests
         Pruefen(f.cb_Sensor_Nummer_Volumen_Sensoren, f.Kanal_Nummer_Volumen_Sensoren, f.okV_sensor, Function() f.ST_Archiv.astVolumen_Sensoren(41).bSensorNummer > 0)
         Pruefen(f.tb_Sensor_Nummer_Temperatur_Sensoren, f.cb_Kanal_Nummer_Temperatur_Sensoren, f.okt_sensor, Function() f.ST_Archiv.astTemperatur_Sensoren(41).bSensorNummer > 0)
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             Pruefen(f.cb_SensorenWW_Nummer, f.cb_SensorenWW_Kanal, f.btnOK_SensorWW, Function() f.ST_Archiv.astTemperaturSensorWarmWasser(41).bSensorNummer > 0)
         Finally
             Kaltwasser()
@@ -408,7 +387,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Warmwassersensor_mit_zu_nahen_Zeiten_wird_nicht_gespeichert()
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             ' Each time must start more than 4 minutes after the one before it.
             Programm.Ausfuehren(Sub()
                                     f.cb_SensorenWW_Nummer.SelectedIndex = 32
@@ -425,7 +404,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Warmwassersensor_Eintrag_ohne_Sensor_aendert_nichts()
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             For Each bt As Button In {f.btnOK_SensorWW, f.btnOK_Wochentag_SensorWW, f.btnEntfernen_Wochentag_SensorWW, f.btnEntfernen_SensorWW}
                 Programm.Ausfuehren(Sub()
                                         f.cb_SensorenWW_Nummer.SelectedIndex = 0
@@ -442,7 +421,7 @@ Public Class SensorTests
     <Fact>
     Public Sub Warmwassersensor_auf_dem_letzten_Kanal_wird_gespeichert()
         Try
-            Ansicht(f.Button79, f.ToolStripButton5)
+            Programm.Ansicht(f.Button79, f.ToolStripButton5)
             Programm.Ausfuehren(Sub()
                                     f.cb_SensorenWW_Nummer.SelectedIndex = 45
                                     f.cb_SensorenWW_Kanal.SelectedIndex = f.cb_SensorenWW_Kanal.Items.Count - 1

@@ -76,7 +76,7 @@ Public Class StartTests
                                                           bGeschlossen = True
                                                           e.Cancel = True
                                                       End Sub
-        If Programm.Ausfuehren(Function() f.bOnline) = 1 Then Programm.Ausfuehren(Sub() f.ToolStripButton9.PerformClick())
+        Programm.Online(False)
         Try
             Programm.Ausfuehren(Sub()
                                     AddHandler f.FormClosing, Offen_halten

@@ -1,31 +1,8 @@
-Imports TwinCAT.Ads
-
 ''' <summary>The jobs with the controller (the PLC stand-in): online, send and load, faults, manual modes.</summary>
 <Collection("Programm")>
 Public Class SteuerungTests
 
     Private ReadOnly f As main = Programm.Fenster
-
-    Private Sub Online()
-        If Programm.Ausfuehren(Function() f.bOnline) = 1 Then Return
-        Programm.MitDialogen(Sub() f.ToolStripButton9.PerformClick(), AddressOf Programm.Bestaetigen)
-        Assert.Equal(CByte(1), Programm.Ausfuehren(Function() f.bOnline))
-    End Sub
-
-    ''' <summary>Reads a variable of the controller, as the device holds it.</summary>
-    Private Shared Function Steuerung(ByVal sSymbol As String, ByVal tTyp As Type) As Object
-        Using ads As New TcAdsClient()
-            ads.Connect("127.0.0.1.1.1", 801)
-            Return ads.ReadAny(ads.CreateVariableHandle("MAIN." & sSymbol), tTyp)
-        End Using
-    End Function
-
-    Private Shared Sub Schreiben(ByVal sSymbol As String, ByVal oWert As Object)
-        Using ads As New TcAdsClient()
-            ads.Connect("127.0.0.1.1.1", 801)
-            ads.WriteAny(ads.CreateVariableHandle("MAIN." & sSymbol), oWert)
-        End Using
-    End Sub
 
     Private Shared Sub Warten(ByVal fBedingung As Func(Of Boolean), ByVal iSekunden As Integer)
         Dim dtEnde As Date = Now.AddSeconds(iSekunden)
@@ -37,14 +14,14 @@ Public Class SteuerungTests
 
     <Fact>
     Public Sub Eine_Stoerung_der_Steuerung_kommt_in_die_Liste_und_Quittieren_leert_sie()
-        Online()
+        Programm.Online(True)
         Programm.Ausfuehren(Sub()
                                 f.sms.Enabled = False
                                 f.ST_Archiv.astA_Ventil(6).bVentilNummer = 6
                                 f.ListView1.Items.Clear()
                             End Sub)
-        Schreiben("aiFehler_A_Ventil_ueberagung[6]", CByte(1))
-        Schreiben("iverbindung_AktuelleZeit", 143005)
+        Programm.Schreiben("aiFehler_A_Ventil_ueberagung[6]", CByte(1))
+        Programm.Schreiben("iverbindung_AktuelleZeit", 143005)
 
         Warten(Function() f.ListView1.Items.Count > 0, 25)
         Programm.Ausfuehren(Sub()
@@ -57,12 +34,12 @@ Public Class SteuerungTests
                                 f.sms.Enabled = True
                             End Sub)
 
-        Schreiben("aiFehler_A_Ventil_ueberagung[6]", CByte(0))
+        Programm.Schreiben("aiFehler_A_Ventil_ueberagung[6]", CByte(0))
         Warten(Function() f.ST_Archiv.astFehlermeldungen_A_Ventil(6).bStoerung = 0, 5)
         Programm.Seite(f.TabPage9)
         Programm.MitDialogen(Sub() f.Button7.PerformClick(), AddressOf Programm.Bestaetigen)
         Assert.Equal("", Programm.Ausfuehren(Function() String.Join("|", f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(",", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))))))
-        Assert.Equal(CByte(1), Steuerung("iQuit", GetType(Byte)))
+        Assert.Equal(CByte(1), Programm.Steuerung("iQuit", GetType(Byte)))
 
         Programm.Ausfuehren(Sub()
                                 f.Button51.PerformClick()
@@ -74,7 +51,7 @@ Public Class SteuerungTests
 
     <Fact>
     Public Sub Uebertragen_und_Laden_von_der_Steuerung_bringen_die_Anlage_zurueck()
-        Online()
+        Programm.Online(True)
         Programm.Ausfuehren(Sub()
                                 Assert.True(f.ÜbertragenToolStripMenuItem.Enabled)
                                 Assert.Equal("Online", f.ToolStripButton9.Text)
@@ -91,7 +68,7 @@ Public Class SteuerungTests
                             End Sub)
 
         Assert.Empty(Programm.MitDialogen(Sub() f.ÜbertragenToolStripMenuItem.PerformClick(), AddressOf Programm.Bestaetigen))
-        Assert.Equal("Zulauf", DirectCast(Steuerung("aiA_Ventile_uebertragung[2]", GetType(cA_Ventil)), cA_Ventil).sName)
+        Assert.Equal("Zulauf", DirectCast(Programm.Steuerung("aiA_Ventile_uebertragung[2]", GetType(cA_Ventil)), cA_Ventil).sName)
 
         Programm.Ausfuehren(Sub()
                                 f.ST_Archiv.astA_Ventil(2) = New cA_Ventil
@@ -121,7 +98,7 @@ Public Class SteuerungTests
 
     <Fact>
     Public Sub Handbetrieb_zeigt_die_Handknoepfe_und_schaltet_ein_Ventil_an_der_Steuerung()
-        Online()
+        Programm.Online(True)
         Programm.Seite(f.TabPage2)
         Programm.Ausfuehren(Sub()
                                 f.ST_Archiv.astA_Ventil(7).bVentilNummer = 7
@@ -143,10 +120,10 @@ Public Class SteuerungTests
                                 f.cb_C_Ventil_Hand.SelectedIndex = 9
                                 f.Button21.PerformClick()
                             End Sub)
-        Assert.Equal(CByte(1), Steuerung("iGlobalHand_uebertragung", GetType(Byte)))
-        Assert.Equal(CByte(1), DirectCast(Steuerung("aiA_Ventile_uebertragung[7]", GetType(cA_Ventil)), cA_Ventil).bHand)
-        Assert.Equal(CByte(1), DirectCast(Steuerung("aiB_Ventile_uebertragung_Fuer_Steuerung[5]", GetType(cB_Ventil)), cB_Ventil).bHand)
-        Assert.Equal(CByte(1), DirectCast(Steuerung("aiC_Ventile_uebertragung[9]", GetType(cC_Ventil)), cC_Ventil).bHand)
+        Assert.Equal(CByte(1), Programm.Steuerung("iGlobalHand_uebertragung", GetType(Byte)))
+        Assert.Equal(CByte(1), DirectCast(Programm.Steuerung("aiA_Ventile_uebertragung[7]", GetType(cA_Ventil)), cA_Ventil).bHand)
+        Assert.Equal(CByte(1), DirectCast(Programm.Steuerung("aiB_Ventile_uebertragung_Fuer_Steuerung[5]", GetType(cB_Ventil)), cB_Ventil).bHand)
+        Assert.Equal(CByte(1), DirectCast(Programm.Steuerung("aiC_Ventile_uebertragung[9]", GetType(cC_Ventil)), cC_Ventil).bHand)
 
         Programm.Ausfuehren(Sub()
                                 f.CheckBox1.Checked = False
@@ -154,28 +131,28 @@ Public Class SteuerungTests
                                 f.CheckBox7.Checked = False
                                 Assert.False(f.Panel20.Visible)
                             End Sub)
-        Assert.Equal(CByte(0), Steuerung("iGlobalHand_uebertragung", GetType(Byte)))
-        Assert.Equal(CByte(0), DirectCast(Steuerung("aiA_Ventile_uebertragung[7]", GetType(cA_Ventil)), cA_Ventil).bHand)
-        Assert.Equal(CByte(0), DirectCast(Steuerung("aiC_Ventile_uebertragung[9]", GetType(cC_Ventil)), cC_Ventil).bHand)
+        Assert.Equal(CByte(0), Programm.Steuerung("iGlobalHand_uebertragung", GetType(Byte)))
+        Assert.Equal(CByte(0), DirectCast(Programm.Steuerung("aiA_Ventile_uebertragung[7]", GetType(cA_Ventil)), cA_Ventil).bHand)
+        Assert.Equal(CByte(0), DirectCast(Programm.Steuerung("aiC_Ventile_uebertragung[9]", GetType(cC_Ventil)), cC_Ventil).bHand)
     End Sub
 
     <Fact>
     Public Sub Handbetrieb_offline_meldet_keine_Verbindung_und_bleibt_aus()
         Dim bOnline As Byte = Programm.Ausfuehren(Function() f.bOnline)
-        If bOnline = 1 Then Programm.Ausfuehren(Sub() f.ToolStripButton9.PerformClick())
+        If bOnline = 1 Then Programm.Online(False)
         Try
             Programm.Seite(f.TabPage2)
             Dim lsMeldungen = Programm.MitDialogen(Sub() f.CheckBox22.Checked = True, AddressOf Programm.Bestaetigen)
             Assert.Equal({": Keine Verbindung zur Steuerung."}, lsMeldungen)
             Assert.False(Programm.Ausfuehren(Function() f.CheckBox22.Checked Or f.Panel60.Visible))
         Finally
-            If bOnline = 1 Then Online()
+            If bOnline = 1 Then Programm.Online(True)
         End Try
     End Sub
 
     <Fact>
     Public Sub Netzwerk_und_Werkseinstellungen_gehen_nach_der_Rueckfrage_an_die_Steuerung()
-        Online()
+        Programm.Online(True)
         Programm.Seite(f.TabPage2)
         Programm.Ausfuehren(Sub()
                                 f.tb_IP_AdresseNeu.Text = "127.0.0.9"
@@ -184,29 +161,26 @@ Public Class SteuerungTests
         Assert.Single(Programm.MitDialogen(Sub() f.Button46.PerformClick(), AddressOf Programm.Bestaetigen))
         Assert.Single(Programm.MitDialogen(Sub() f.Werkseinstellungen.PerformClick(), AddressOf Programm.Bestaetigen))
 
-        Using ads As New TcAdsClient()
-            ads.Connect("127.0.0.1.1.1", 801)
-            Assert.Equal("127.0.0.9", ads.ReadAny(ads.CreateVariableHandle("MAIN.iIp_AdresseNeu_uebertragung"), GetType(String), {20}))
-            Assert.Equal("127.0.0.9.1.1", ads.ReadAny(ads.CreateVariableHandle("MAIN.iAMSNeu_uebertragung"), GetType(String), {20}))
-        End Using
-        Assert.Equal(CByte(1), Steuerung("bIpUebernehmen_ueber", GetType(Byte)))
-        Assert.Equal(CByte(1), Steuerung("iWerkseinstellung_uebertragung", GetType(Byte)))
+        Assert.Equal("127.0.0.9", Programm.Steuerung("iIp_AdresseNeu_uebertragung", GetType(String), {20}))
+        Assert.Equal("127.0.0.9.1.1", Programm.Steuerung("iAMSNeu_uebertragung", GetType(String), {20}))
+        Assert.Equal(CByte(1), Programm.Steuerung("bIpUebernehmen_ueber", GetType(Byte)))
+        Assert.Equal(CByte(1), Programm.Steuerung("iWerkseinstellung_uebertragung", GetType(Byte)))
     End Sub
 
     <Fact>
     Public Sub Handbetrieb_und_Spuelung_blinken_und_sperren_die_Handschalter()
-        Online()
+        Programm.Online(True)
         Programm.Seite(f.TabPage2)
         Programm.Ausfuehren(Sub() f.CheckBox7.Checked = True)
         Warten(Function() f.tb_HandbetriebAktiv.Visible AndAlso f.tb_HandbetriebAktiv.Text = f.asSpracharray(138), 5)
         Programm.Ausfuehren(Sub() f.CheckBox7.Checked = False)
         Warten(Function() Not f.tb_HandbetriebAktiv.Visible, 5)
 
-        Schreiben("iSpuelung_uebertragen", CByte(1))
+        Programm.Schreiben("iSpuelung_uebertragen", CByte(1))
         Try
             Warten(Function() f.tb_HandbetriebAktiv.Visible AndAlso f.tb_HandbetriebAktiv.Text = f.asSpracharray(139) AndAlso Not f.CheckBox1.Enabled, 5)
         Finally
-            Schreiben("iSpuelung_uebertragen", CByte(0))
+            Programm.Schreiben("iSpuelung_uebertragen", CByte(0))
         End Try
         Warten(Function() f.CheckBox1.Enabled, 5)
     End Sub
