@@ -78,69 +78,42 @@ Partial Class main
     End Sub
 
     Private Sub Routine_Startzeit_stunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Routine_Startzeit_stunden_b.ValueChanged
-        If Routine_Startzeit_stunden_b.Value > 23 Then
-            Routine_Startzeit_stunden_b.BackColor = Color.Red
-            MsgBox(asSpracharray(82), MsgBoxStyle.OkOnly, "")
-            Routine_Startzeit_stunden_b.Value = 0
-            Exit Sub
-        End If
-
-        Routine_Startzeit_stunden_b.BackColor = Color.White
+        Zeitfeld_pruefen(Routine_Startzeit_stunden_b, 23, 82)
     End Sub
 
     Private Sub Routine_Startzeit_sekunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Routine_Startzeit_sekunden_b.ValueChanged
-        If Routine_Startzeit_sekunden_b.Value > 59 Then
-            Routine_Startzeit_sekunden_b.BackColor = Color.Red
-            MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
-            Routine_Startzeit_sekunden_b.Value = 0
-            Exit Sub
-        End If
-
-        Routine_Startzeit_sekunden_b.BackColor = Color.White
+        Zeitfeld_pruefen(Routine_Startzeit_sekunden_b, 59, 84)
     End Sub
 
     Private Sub Routine_Dauer_sekunden_b_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Routine_Dauer_sekunden_b.ValueChanged
-        If Routine_Dauer_sekunden_b.Value > 59 Then
-            Routine_Dauer_sekunden_b.BackColor = Color.Red
-            MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
-            Routine_Dauer_sekunden_b.Value = 0
-            Exit Sub
-        End If
-
-        Routine_Dauer_sekunden_b.BackColor = Color.White
+        Zeitfeld_pruefen(Routine_Dauer_sekunden_b, 59, 84)
     End Sub
 
     Private Sub nud_Routine_Dauer_Minuten_A_Ventile_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Routine_Dauer_Minuten_A_Ventile.ValueChanged
-        If nud_Routine_Dauer_Minuten_A_Ventile.Value > 59 Then
-            nud_Routine_Dauer_Minuten_A_Ventile.BackColor = Color.Red
-            MsgBox(asSpracharray(83), MsgBoxStyle.OkOnly, "")
-            nud_Routine_Dauer_Minuten_A_Ventile.Value = 0
-            Exit Sub
-        End If
-
-        nud_Routine_Dauer_Minuten_A_Ventile.BackColor = Color.White
+        Zeitfeld_pruefen(nud_Routine_Dauer_Minuten_A_Ventile, 59, 83)
     End Sub
 
     Private Sub nud_Routine_Dauer_Sekunden_A_Ventile_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Routine_Dauer_Sekunden_A_Ventile.ValueChanged
-        If nud_Routine_Dauer_Sekunden_A_Ventile.Value > 59 Then
-            nud_Routine_Dauer_Sekunden_A_Ventile.BackColor = Color.Red
-            MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
-            nud_Routine_Dauer_Sekunden_A_Ventile.Value = 0
-            Exit Sub
-        End If
-
-        nud_Routine_Dauer_Sekunden_A_Ventile.BackColor = Color.White
+        Zeitfeld_pruefen(nud_Routine_Dauer_Sekunden_A_Ventile, 59, 84)
     End Sub
 
     Private Sub nud_Routine_Startzeit_Sekunden_A_Ventile_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Routine_Startzeit_Sekunden_A_Ventile.ValueChanged
-        If nud_Routine_Startzeit_Sekunden_A_Ventile.Value > 59 Then
-            nud_Routine_Startzeit_Sekunden_A_Ventile.BackColor = Color.Red
-            MsgBox(asSpracharray(84), MsgBoxStyle.OkOnly, "")
-            nud_Routine_Startzeit_Sekunden_A_Ventile.Value = 0
+        Zeitfeld_pruefen(nud_Routine_Startzeit_Sekunden_A_Ventile, 59, 84)
+    End Sub
+
+    ''' <summary>
+    ''' The range check of a time field, as its siblings in main.5.vb: above iMax the field turns
+    ''' red, shows message iMeldung and goes back to 0; else it is white.
+    ''' </summary>
+    Private Sub Zeitfeld_pruefen(ByVal nud As NumericUpDown, ByVal iMax As Integer, ByVal iMeldung As Integer)
+        If nud.Value > iMax Then
+            nud.BackColor = Color.Red
+            MsgBox(asSpracharray(iMeldung), MsgBoxStyle.OkOnly, "")
+            nud.Value = 0
             Exit Sub
         End If
 
-        nud_Routine_Startzeit_Sekunden_A_Ventile.BackColor = Color.White
+        nud.BackColor = Color.White
     End Sub
 #End Region
 
