@@ -444,6 +444,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5)
         End If
 
         ' Monday is the same copy as Sunday, from slot 1's Sunday array.
@@ -453,6 +454,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5)
         End If
 
         ' Tuesday is the same copy as Sunday, from slot 1's Sunday array.
@@ -462,6 +464,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5)
         End If
 
         ' Wednesday is the same copy as Sunday, from slot 1's Sunday array.
@@ -471,6 +474,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5)
         End If
 
         ' Thursday is the same copy as Sunday, from slot 1's Sunday array.
@@ -480,6 +484,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5)
         End If
 
         ' Friday is the same copy as Sunday, from slot 1's Sunday array.
@@ -489,6 +494,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5)
         End If
 
         ' Saturday is the same copy as Sunday, from slot 1's Sunday array.
@@ -498,6 +504,7 @@ Module SensorenWW
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3)
             main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4)
+            main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5)
         End If
 
         Ventil_Index_Aenderung()
@@ -524,6 +531,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSonntag(2)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSonntag(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSonntag(4)
+        main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSonntag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSonntag(5)
 
         ' Monday is copied from slot 2 in the same way as Sunday.
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMontag(0)
@@ -531,6 +539,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMontag(2)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMontag(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMontag(4)
+        main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMontag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMontag(5)
 
         ' Tuesday is copied from slot 2 in the same way as Sunday.
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDienstag(0)
@@ -538,6 +547,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDienstag(2)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDienstag(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDienstag(4)
+        main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDienstag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDienstag(5)
 
         ' Wednesday is copied from slot 2 in the same way as Sunday.
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMittwoch(0)
@@ -545,6 +555,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMittwoch(2)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMittwoch(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMittwoch(4)
+        main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenMittwoch(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenMittwoch(5)
 
         ' Thursday is copied from slot 2 in the same way as Sunday.
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDonnerstag(0)
@@ -552,6 +563,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDonnerstag(2)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDonnerstag(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDonnerstag(4)
+        main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenDonnerstag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenDonnerstag(5)
 
         ' Friday is copied from slot 2 in the same way as Sunday.
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenFreitag(0)
@@ -559,6 +571,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenFreitag(2)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenFreitag(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenFreitag(4)
+        main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenFreitag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenFreitag(5)
 
         ' Saturday is copied from slot 2 in the same way as Sunday, and is the last day written.
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(0) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSamstag(0)
@@ -566,6 +579,7 @@ Module SensorenWW
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(2) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSamstag(2)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(3) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSamstag(3)
         main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(4) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSamstag(4)
+        main.ST_Archiv.astTemperaturSensorWarmWasser(main.iZaehler).audiMesszeitenSamstag(5) = main.astTemperaturSensorWW_ZeitenSpeicher_Tag(2).audiMesszeitenSamstag(5)
 
         Ventil_Index_Aenderung()
 

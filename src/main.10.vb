@@ -360,8 +360,8 @@ Partial Public Class main
     End Sub
 
     Private Sub ProtokollTxtSpeichern(ByVal Quelldatei As String, ByVal Zieldatei As String)
-        ' File.Copy without the overwrite argument throws if Zieldatei already exists.
-        File.Copy(Quelldatei, Zieldatei)
+        ' The save dialog has already asked whether an existing Zieldatei is to be replaced.
+        File.Copy(Quelldatei, Zieldatei, True)
     End Sub
 
 

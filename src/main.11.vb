@@ -83,6 +83,12 @@ Partial Public Class main
 
             End Try
 
+            ' A port that did not open ends the sequence here; the next alarm starts again at step 1.
+            If Not moRS232.IsOpen Then
+                bSMS_HilfsVariable = 0
+                bSMS_Alarm = 0
+            End If
+
         End If
 
         If bSMS_HilfsVariable = 2 Then

@@ -423,8 +423,8 @@ Partial Public Class main
     ''' the PLC when online.
     ''' </summary>
     Private Sub Button1_Click_4(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Index 0 and the "------" entry are not valid choices in ComboBox20.
-        If ComboBox20.SelectedIndex = 0 Or ComboBox20.SelectedItem = "------" Then
+        ' Index 0 and the "------" entry are not valid choices in ComboBox59.
+        If ComboBox59.SelectedIndex = 0 Or ComboBox59.SelectedItem = "------" Then
             MsgBox(asSpracharray(93), MsgBoxStyle.OkOnly, "")
         Else
 
@@ -432,7 +432,7 @@ Partial Public Class main
 
                 ' The button text changes before the online check, so it also changes when nothing
                 ' is sent.
-                Button21.Text = asSpracharray(92)
+                Button1.Text = asSpracharray(92)
 
                 For iZaehler = 1 To 50
                     ST_Archiv.astEntwaesserungen(iZaehler).bHand = 0

@@ -220,28 +220,42 @@ Partial Class main
     ''' <summary>
     ''' Compares the fault values that Fehler() read with the previous ones: each fault that came
     ''' or went is added to ListView1, bStoermeldung stays 1 while a fault stands, and a fault that
-    ''' comes sets bSMS_Alarm and the SMS text (device and name) for the SMS timer.
+    ''' comes sets bSMS_Alarm and the SMS text (device and name) for the SMS timer. While the
+    ''' archive is shown (sStoermeldungen_Archiv = 1), ListView3 is refilled from the come and go
+    ''' time stamps that the controller keeps for each device that is set up.
     ''' </summary>
     Public Sub Fehler_erkennen()
         Dim iNr As Integer
 
+        If sStoermeldungen_Archiv = 1 Then
+            ListView3.Clear()
+            ListView3.GridLines = True
+            For Each chSpalte As ColumnHeader In ListView1.Columns
+                ListView3.Columns.Add(chSpalte.Text, chSpalte.Width, chSpalte.TextAlign)
+            Next
+        End If
         bStoermeldung = 0
         For iNr = 1 To 50
-            Fehler_pruefen(ST_Archiv.astFehlermeldungen_A_Ventil(iNr).bStoerung, Fehler_alt_a(iNr), asSpracharray(4) & iNr, ST_Archiv.astA_Ventil(iNr).sName)
-            Fehler_pruefen(ST_Archiv.astFehlermeldungen_C_Ventil(iNr).bStoerung, aiFehler_C_Ventil_alterWert(iNr), asSpracharray(5) & iNr, ST_Archiv.astC_Ventil(iNr).sName)
-            Fehler_pruefen(ST_Archiv.astFehlermeldungen_Entwaesserungen(iNr).bStoerung, aiFehler_Entwaesserungen_alterWert(iNr), asSpracharray(87) & iNr, ST_Archiv.astEntwaesserungen(iNr).sName)
+            Fehler_pruefen(ST_Archiv.astFehlermeldungen_A_Ventil(iNr), ST_Archiv.astA_Ventil(iNr).bVentilNummer > 0, Fehler_alt_a(iNr), asSpracharray(4) & iNr, ST_Archiv.astA_Ventil(iNr).sName)
+            Fehler_pruefen(ST_Archiv.astFehlermeldungen_C_Ventil(iNr), ST_Archiv.astC_Ventil(iNr).bVentilNummer > 0, aiFehler_C_Ventil_alterWert(iNr), asSpracharray(5) & iNr, ST_Archiv.astC_Ventil(iNr).sName)
+            Fehler_pruefen(ST_Archiv.astFehlermeldungen_Entwaesserungen(iNr), ST_Archiv.astEntwaesserungen(iNr).bVentilNummer > 0, aiFehler_Entwaesserungen_alterWert(iNr), asSpracharray(87) & iNr, ST_Archiv.astEntwaesserungen(iNr).sName)
         Next
         For iNr = 1 To 10
-            Fehler_pruefen(ST_Archiv.astFehlermeldungen_B_Ventil(iNr).bStoerung, aiFehler_B_Ventil_alterWert(iNr), asSpracharray(3) & iNr, ST_Archiv.astB_Ventil(iNr).sName)
+            Fehler_pruefen(ST_Archiv.astFehlermeldungen_B_Ventil(iNr), ST_Archiv.astB_Ventil(iNr).bVentilNummer > 0, aiFehler_B_Ventil_alterWert(iNr), asSpracharray(3) & iNr, ST_Archiv.astB_Ventil(iNr).sName)
         Next
         For iNr = 1 To 51
-            Fehler_pruefen(ST_Archiv.astFehlermeldungen_TemperaturSensoren(iNr).bStoerung, aiFehler_TemperaturSensorenl_alterWert(iNr), "T-" & asSpracharray(6) & " " & (iNr - 1), ST_Archiv.astTemperatur_Sensoren(iNr).sName)
+            Fehler_pruefen(ST_Archiv.astFehlermeldungen_TemperaturSensoren(iNr), ST_Archiv.astTemperatur_Sensoren(iNr).bSensorNummer > 0, aiFehler_TemperaturSensorenl_alterWert(iNr), "T-" & asSpracharray(6) & " " & (iNr - 1), ST_Archiv.astTemperatur_Sensoren(iNr).sName)
         Next
-        Fehler_pruefen(ST_Archiv.astFehlermeldungen_Allgemein.bStoerung, aiFehler_Allgemeinl_alterWert, asSpracharray(104), "")
+        Fehler_pruefen(ST_Archiv.astFehlermeldungen_Allgemein, True, aiFehler_Allgemeinl_alterWert, asSpracharray(104), "")
     End Sub
 
-    Private Sub Fehler_pruefen(ByVal bStoerung As Byte, ByRef iAlterWert As Integer, ByVal sGeraet As String, ByVal sName As String)
+    ''' <summary>
+    ''' oFehler is one astFehlermeldungen_* record; bEingerichtet tells whether its device is set up.
+    ''' </summary>
+    Private Sub Fehler_pruefen(ByVal oFehler As Object, ByVal bEingerichtet As Boolean, ByRef iAlterWert As Integer, ByVal sGeraet As String, ByVal sName As String)
         Dim lviFehler As ListViewItem
+        Dim bStoerung As Byte = oFehler.bStoerung
+        Dim iStempel As Integer
 
         If bStoerung <> 0 Then bStoermeldung = 1
         If bStoerung <> iAlterWert Then
@@ -263,6 +277,22 @@ Partial Class main
             iFehler_nummer = iFehler_nummer + 1
             iAlterWert = bStoerung
         End If
+
+        If sStoermeldungen_Archiv = 1 And bEingerichtet Then
+            For iStempel = 0 To 7
+                Archiv_Eintrag(oFehler.asZeitstempelKommt_D(iStempel), oFehler.asZeitstempelKommt_T(iStempel), asSpracharray(181), sGeraet, sName)
+                Archiv_Eintrag(oFehler.asZeitstempelGeht_D(iStempel), oFehler.asZeitstempelGeht_T(iStempel), asSpracharray(182), sGeraet, sName)
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Adds one time stamp of the controller (date DDMMYYYY, time HHMMSS) to ListView3 with the
+    ''' columns of ListView1; a stamp of 0 is empty and adds nothing.
+    ''' </summary>
+    Private Sub Archiv_Eintrag(ByVal iDatum As Integer, ByVal iZeit As Integer, ByVal sArt As String, ByVal sGeraet As String, ByVal sName As String)
+        If iDatum = 0 And iZeit = 0 Then Exit Sub
+        ListView3.Items.Add(New ListViewItem({"", CStr(ListView3.Items.Count + 1), sGeraet, Format(iDatum, "00\.00\.0000"), Format(iZeit, "00\:00\:00"), sArt, sName}))
     End Sub
 #End Region
 

@@ -73,6 +73,7 @@ Partial Public Class main
         ' code. French is code 3.
         Parameter.parameter()
         bAktuelleSprache = 3
+        Baum_Aktuallisieren()
     End Sub
     Private Sub SpanischToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SpanischToolStripMenuItem.Click
         Dim ctlCtrol As Control
@@ -100,6 +101,7 @@ Partial Public Class main
         ' As with French, parameter() runs before the code is set. Spanish is code 4.
         Parameter.parameter()
         bAktuelleSprache = 4
+        Baum_Aktuallisieren()
     End Sub
     
 

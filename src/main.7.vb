@@ -49,6 +49,9 @@ Partial Public Class main
 
         For Each ctrl In Me.CollectedControls(Me)
 
+            ' Only controls stored under their own name are scaled; the unnamed inner parts of a
+            ' control (a NumericUpDown's text box and spinner) follow that control's own layout.
+            If ctrl.Name = "" OrElse Not Me.htControls.ContainsKey(ctrl.Name) Then Continue For
             ' An error on one control is swallowed so the rest are still resized.
             Try
                 oRect = Me.htControls.Item(ctrl.Name)

@@ -28,6 +28,7 @@ Partial Public Class main
             astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(2) = CInt((nud_Startzeit_3Intervall_Stunden_SensorenWW.Value * 10000) + (nud_Startzeit_3Intervall_Minuten_SensorenWW.Value * 100) + nud_Startzeit_3Intervall_Sekunden_SensorenWW.Value)
             astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(3) = CInt((nud_Startzeit_4Intervall_Stunden_SensorenWW.Value * 10000) + (nud_Startzeit_4Intervall_Minuten_SensorenWW.Value * 100) + nud_Startzeit_4Intervall_Sekunden_SensorenWW.Value)
             astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(4) = CInt((nud_Startzeit_5Intervall_Stunden_SensorenWW.Value * 10000) + (nud_Startzeit_5Intervall_Minuten_SensorenWW.Value * 100) + nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value)
+            astTemperaturSensorWW_ZeitenSpeicher_Tag(1).audiMesszeitenSonntag(5) = CInt((nud_Startzeit_6Intervall_Stunden_SensorenWW.Value * 10000) + (nud_Startzeit_6Intervall_Minuten_SensorenWW.Value * 100) + nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value)
         End If
 
     End Sub

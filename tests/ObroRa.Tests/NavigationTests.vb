@@ -53,15 +53,26 @@ Public Class NavigationTests
                             End Sub)
     End Sub
 
+    ''' <summary>Whether the inner parts of every number field lie on it, none of them covering its text box.</summary>
+    Private Function Zahlenfelder_lesbar() As Boolean
+        Return Programm.Alle(f).OfType(Of NumericUpDown)().All(Function(nud)
+                                                                   Dim tbText As Control = nud.Controls.OfType(Of TextBox)().Single()
+                                                                   Return nud.Controls.Cast(Of Control)().All(Function(c) New Rectangle(Point.Empty, nud.Size).Contains(c.Bounds) AndAlso
+                                                                                                                 (c Is tbText OrElse Not c.Bounds.Contains(tbText.Bounds)))
+                                                               End Function)
+    End Function
+
     <Fact>
     Public Sub Groesseres_Fenster_vergroessert_die_Steuerelemente_mit()
         Programm.Seite(f.TabPage1)
         Programm.Ausfuehren(Sub()
                                 Dim iBreite As Integer = f.tab.Width
                                 Dim szVorher As Size = f.Size
+                                Assert.True(Zahlenfelder_lesbar())
                                 Try
                                     f.Size = New Size(szVorher.Width + 200, szVorher.Height)
                                     Assert.True(f.tab.Width > iBreite)
+                                    Assert.True(Zahlenfelder_lesbar())
                                 Finally
                                     f.Size = szVorher
                                 End Try

@@ -85,11 +85,18 @@ Public Class ProtokollTests
         Return Programm.Ausfuehren(Function() lv.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join(";", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))).ToArray())
     End Function
 
-    ''' <summary>Saves through a button whose dialogs are the save dialog alone; returns the lines saved.</summary>
-    Private Shared Function Speichern(ByVal btSpeichern As Button, ByVal sName As String) As String()
-        Dim sDatei As String = Path.Combine(Programm.Arbeitsordner, Guid.NewGuid().ToString("N") & sName)
-        Assert.Single(Programm.MitDialogen(Sub() btSpeichern.PerformClick(), Programm.Datei_waehlen(sDatei)))
+    ''' <summary>
+    ''' Saves through a button whose dialogs are the save dialog alone, and its question whether to
+    ''' replace a file that exists; returns the lines saved.
+    ''' </summary>
+    Private Shared Function Speichern(ByVal btSpeichern As Button, ByVal sDatei As String) As String()
+        Dim iDialoge As Integer = If(File.Exists(sDatei), 2, 1)
+        Assert.Equal(iDialoge, Programm.MitDialogen(Sub() btSpeichern.PerformClick(), Programm.Datei_waehlen(sDatei)).Count)
         Return File.ReadAllLines(sDatei)
+    End Function
+
+    Private Shared Function Neue_Datei(ByVal sName As String) As String
+        Return Path.Combine(Programm.Arbeitsordner, Guid.NewGuid().ToString("N") & sName)
     End Function
 
     <Fact>
@@ -163,14 +170,14 @@ Public Class ProtokollTests
         File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
 
         Programm.Ansicht(f.Button1000, f.ToolStripButton12)
-        Dim asKw As String() = Speichern(f.Button48, "kw.xls")
+        Dim asKw As String() = Speichern(f.Button48, Neue_Datei("kw.xls"))
         Assert.Equal("Protokoll Kaltwasser", asKw(0).Split(ControlChars.Tab)(0))
         Assert.Equal({"01.03.2024", "10:00:00", "A-Ventil 1", "Spuelung"}, asKw(14).Split(ControlChars.Tab))
         Assert.Equal({"01.03.2024", "11:00:00", "A-Ventil 2", "Spuelung"}, asKw(15).Split(ControlChars.Tab))
         Assert.Equal(16, asKw.Length)
 
         Programm.Ansicht(f.Button79, f.ToolStripButton16)
-        Dim asWw As String() = Speichern(f.Button76, "ww.xls")
+        Dim asWw As String() = Speichern(f.Button76, Neue_Datei("ww.xls"))
         Assert.Equal("Protokoll Warmwasser", asWw(0).Split(ControlChars.Tab)(0))
         Assert.Equal({"01.03.2024", "11:00:00", "A-Ventil 2", "Spuelung"}, asWw(23).Split(ControlChars.Tab))
         Assert.Equal(24, asWw.Length)
@@ -182,10 +189,12 @@ Public Class ProtokollTests
         File.WriteAllText(Programm.Telviro("1.txt"), Protokoll(sZeile1, sZeile2))
         File.WriteAllText(Programm.Telviro("2.txt"), Protokoll(sZeile2))
 
+        Dim sDatei As String = Neue_Datei("protokoll.txt")
         Programm.Ansicht(f.Button1000, f.ToolStripButton12)
-        Assert.Equal(Protokoll(sZeile1, sZeile2), String.Join(vbCrLf, Speichern(f.BtnKwProtSpeichernTxt, "kw.txt")) & vbCrLf)
+        Assert.Equal(Protokoll(sZeile1, sZeile2), String.Join(vbCrLf, Speichern(f.BtnKwProtSpeichernTxt, sDatei)) & vbCrLf)
+        ' The same name again: the file is replaced.
         Programm.Ansicht(f.Button79, f.ToolStripButton16)
-        Assert.Equal(Protokoll(sZeile2), String.Join(vbCrLf, Speichern(f.btnWWProtSpeichernTxt, "ww.txt")) & vbCrLf)
+        Assert.Equal(Protokoll(sZeile2), String.Join(vbCrLf, Speichern(f.btnWWProtSpeichernTxt, sDatei)) & vbCrLf)
     End Sub
 
     ''' <summary>Button20 fetches the plant configuration 1.xml from the controller by FTP and opens it.</summary>

@@ -175,7 +175,7 @@ Public Class SensorTests
             Programm.Ansicht(f.Button79, f.ToolStripButton5)
             Programm.Ausfuehren(Sub()
                                     With f.ST_Archiv.astTemperaturSensorWarmWasser(8)
-                                        .audiMesszeitenMontag = {61500, 93000, 141500, 180000, 220000, 0}
+                                        .audiMesszeitenMontag = {61500, 93000, 141500, 180000, 220000, 233000}
                                         .audiMesszeitenDonnerstag = {10000, 0, 0, 0, 0, 0}
                                         .audiMesszeitenSamstag = {70000, 0, 0, 0, 0, 0}
                                     End With
@@ -186,18 +186,18 @@ Public Class SensorTests
                                     f.btKopieren_T_S.PerformClick()
                                     f.cb_SensorenWW_Wochentag.SelectedIndex = 4
                                     f.btEinfuegen_T_S.PerformClick()
-                                    Assert.Equal({61500, 93000, 141500, 180000, 220000, 0}, f.ST_Archiv.astTemperaturSensorWarmWasser(8).audiMesszeitenDonnerstag)
-                                    Assert.Equal({61500, 93000, 141500, 180000, 220000, 0}, Zeiten_angezeigt(Zeitfelder()))
+                                    Assert.Equal({61500, 93000, 141500, 180000, 220000, 233000}, f.ST_Archiv.astTemperaturSensorWarmWasser(8).audiMesszeitenDonnerstag)
+                                    Assert.Equal({61500, 93000, 141500, 180000, 220000, 233000}, Zeiten_angezeigt(Zeitfelder()))
 
                                     f.btKopieren_W_S.PerformClick()
                                     Assert.False(f.btEinfuegen_T_S.Enabled)
                                     f.cb_SensorenWW_Nummer.SelectedIndex = 9
                                     f.btEinfuegen_W_S.PerformClick()
                                     With f.ST_Archiv.astTemperaturSensorWarmWasser(9)
-                                        Assert.Equal({61500, 93000, 141500, 180000, 220000, 0}, .audiMesszeitenMontag)
+                                        Assert.Equal({61500, 93000, 141500, 180000, 220000, 233000}, .audiMesszeitenMontag)
                                         Assert.Equal({70000, 0, 0, 0, 0, 0}, .audiMesszeitenSamstag)
                                     End With
-                                    Assert.Equal({61500, 93000, 141500, 180000, 220000, 0}, Zeiten_angezeigt(Zeitfelder()))
+                                    Assert.Equal({61500, 93000, 141500, 180000, 220000, 233000}, Zeiten_angezeigt(Zeitfelder()))
                                 End Sub)
         Finally
             Kaltwasser()

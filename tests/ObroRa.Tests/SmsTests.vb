@@ -2,7 +2,7 @@ Imports System.Threading
 
 ''' <summary>
 ''' SMS by modem (TabPage43): through the serial port to a pty pair from socat that stands in for
-''' the modem; the test reads the modem's end.
+''' the modem; the test reads the modem's end. Port, baud rate and timeout are the page's own.
 ''' </summary>
 <Collection("Programm")>
 Public Class SmsTests
@@ -41,9 +41,6 @@ Public Class SmsTests
                                 f.ToolStripButton15.PerformClick()
                                 f.Button1000.PerformClick()
                                 f.tab.SelectedTab = f.TabPage43
-                                f.rb_Com_1_SMS.Checked = True
-                                f.tb_BaudRate_SMS.Text = "9600"
-                                f.tb_Timeout_SMS.Text = "1000"
                                 f.tb_Empaenger_SMS.Text = "01701234567"
                                 f.tb_Absender_SMS.Text = "Telviro"
                             End Sub)

@@ -18,16 +18,23 @@ Public Class StartTests
     <Fact>
     Public Sub Sprache_schaltet_Menues_Meldungen_und_Beschriftungen_um()
         Dim f As main = Programm.Fenster
+        ' The tree keeps its valve in every language.
+        Dim iKnoten As Integer = Programm.Ausfuehren(Function()
+                                                         f.ST_Archiv.astA_Ventil(3).bVentilNummer = 3
+                                                         f.Baum_Aktuallisieren()
+                                                         Return f.TreeView1.GetNodeCount(True)
+                                                     End Function)
         Dim Umschalten = Function(mi As ToolStripMenuItem) Programm.Ausfuehren(Function()
                                                                                  mi.PerformClick()
-                                                                                 Return f.DateiStripMenuItem.Text & "|" & f.asSpracharray(79) & "|" & f.Button9.Text & "|" & f.bAktuelleSprache
+                                                                                 Return f.DateiStripMenuItem.Text & "|" & f.asSpracharray(79) & "|" & f.Button9.Text & "|" & f.bAktuelleSprache & "|" & f.TreeView1.GetNodeCount(True)
                                                                              End Function)
         Try
-            Assert.Equal("File|No connection to the controller.|View 2|2", Umschalten(f.EngischToolStripMenuItem))
-            Assert.Equal("File|Pas de connexion à l'automate.|Vue 2|3", Umschalten(f.FranzösichToolStripMenuItem))
-            Assert.Equal("File|Sin conexión con el controlador.|Vista 2|4", Umschalten(f.SpanischToolStripMenuItem))
+            Assert.Equal("File|No connection to the controller.|View 2|2|" & iKnoten, Umschalten(f.EngischToolStripMenuItem))
+            Assert.Equal("File|Pas de connexion à l'automate.|Vue 2|3|" & iKnoten, Umschalten(f.FranzösichToolStripMenuItem))
+            Assert.Equal("File|Sin conexión con el controlador.|Vista 2|4|" & iKnoten, Umschalten(f.SpanischToolStripMenuItem))
         Finally
-            Assert.Equal("Datei|Keine Verbindung zur Steuerung.|Ansicht 2|1", Umschalten(f.DeutschToolStripMenuItem))
+            Assert.Equal("Datei|Keine Verbindung zur Steuerung.|Ansicht 2|1|" & iKnoten, Umschalten(f.DeutschToolStripMenuItem))
+            Programm.Ausfuehren(Sub() f.ST_Archiv.astA_Ventil(3).bVentilNummer = 0)
         End Try
     End Sub
 

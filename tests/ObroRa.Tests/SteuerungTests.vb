@@ -49,6 +49,108 @@ Public Class SteuerungTests
                             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' With no modem on the SMS page's port, the alarm's first step reports the port and ends the
+    ''' send; the program goes on.
+    ''' </summary>
+    <Fact>
+    Public Sub Ein_Alarm_ohne_Modem_meldet_den_Port_und_das_Programm_laeuft_weiter()
+        Dim lsMeldungen As List(Of String)
+        ' A tick comes only after the port's message is answered.
+        Programm.Ausfuehren(Sub() f.sms.Interval = 1000)
+        Try
+            lsMeldungen = ProtokollTests.Meldungen(
+                Sub()
+                    f.ST_Archiv.astFehlermeldungen_Allgemein.bStoerung = 1
+                    f.Fehler_erkennen()
+                    Dim dtEnde As Date = Now.AddSeconds(20)
+                    Do While (f.bSMS_Alarm = 1 Or f.bSMS_HilfsVariable <> 1) AndAlso Now < dtEnde
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(20)
+                    Loop
+                    ' Later ticks find no alarm and touch no port.
+                    For i As Integer = 1 To 10
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(20)
+                    Next
+                End Sub)
+        Finally
+            Programm.Ausfuehren(Sub()
+                                    f.sms.Interval = 12000
+                                    f.ST_Archiv.astFehlermeldungen_Allgemein.bStoerung = 0
+                                    f.Fehler_erkennen()
+                                End Sub)
+        End Try
+        Assert.Single(lsMeldungen)
+        Assert.Equal({CByte(0), CByte(1)}, Programm.Ausfuehren(Function() {f.bSMS_Alarm, f.bSMS_HilfsVariable}))
+        Assert.Contains(f.asSpracharray(104), Programm.Ausfuehren(Function() String.Join("|", f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(x) x.SubItems(2).Text))))
+    End Sub
+
+    ''' <summary>The archive view lists the come and go time stamps that the controller keeps for two devices.</summary>
+    <Fact>
+    Public Sub Das_Archiv_zeigt_die_Zeitstempel_der_Steuerung()
+        Programm.Online(True)
+        Programm.Ausfuehren(Sub()
+                                f.ST_Archiv.astB_Ventil(3).bVentilNummer = 3
+                                f.ST_Archiv.astEntwaesserungen(5).bVentilNummer = 5
+                            End Sub)
+        Programm.Schreiben("aiFehler_B_Ventil_ZeitKommt_D[3]", New Integer() {14122026, 15122026, 0, 0, 0, 0, 0, 0})
+        Programm.Schreiben("aiFehler_B_Ventil_ZeitKommt_T[3]", New Integer() {80000, 143005, 0, 0, 0, 0, 0, 0})
+        Programm.Schreiben("aiFehler_B_Ventil_ZeitGeht_D[3]", New Integer() {14122026, 0, 0, 0, 0, 0, 0, 0})
+        Programm.Schreiben("aiFehler_B_Ventil_ZeitGeht_T[3]", New Integer() {93010, 0, 0, 0, 0, 0, 0, 0})
+        Programm.Schreiben("aiFehler_Entwaesserungen_ZeitKommt_D[5]", New Integer() {1122026, 0, 0, 0, 0, 0, 0, 0})
+        Programm.Schreiben("aiFehler_Entwaesserungen_ZeitKommt_T[5]", New Integer() {70000, 0, 0, 0, 0, 0, 0, 0})
+        Programm.Seite(f.TabPage9)
+        Try
+            Programm.Ausfuehren(Sub() f.Button51.PerformClick())
+            Warten(Function() f.ListView3.Items.Count = 4, 25)
+            Assert.Equal({"|1|" & f.asSpracharray(87) & "5|01.12.2026|07:00:00|Störung kommt|",
+                          "|2|" & f.asSpracharray(3) & "3|14.12.2026|08:00:00|Störung kommt|",
+                          "|3|" & f.asSpracharray(3) & "3|14.12.2026|09:30:10|Störung geht|",
+                          "|4|" & f.asSpracharray(3) & "3|15.12.2026|14:30:05|Störung kommt|"},
+                         Programm.Ausfuehren(Function() f.ListView3.Items.Cast(Of ListViewItem)().Select(Function(x) String.Join("|", x.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(y) y.Text))).ToArray()))
+            Assert.Equal(Programm.Ausfuehren(Function() f.ListView1.Columns.Count), Programm.Ausfuehren(Function() f.ListView3.Columns.Count))
+        Finally
+            Programm.Ausfuehren(Sub()
+                                    f.Button50.PerformClick()
+                                    f.ST_Archiv.astB_Ventil(3).bVentilNummer = 0
+                                    f.ST_Archiv.astEntwaesserungen(5).bVentilNummer = 0
+                                End Sub)
+        End Try
+    End Sub
+
+    ''' <summary>Manual mode of a drainage: one that is not set up gets a message and nothing is sent.</summary>
+    <Fact>
+    Public Sub Handbetrieb_schaltet_eine_eingerichtete_Entwaesserung_an_der_Steuerung()
+        Programm.Online(True)
+        Programm.Seite(f.TabPage2)
+        Programm.Ausfuehren(Sub()
+                                f.ST_Archiv.astEntwaesserungen(4).bVentilNummer = 4
+                                Handsteuerung.Hand()
+                                f.CheckBox20.Checked = True
+                                Assert.True(f.Button1.Visible)
+                                f.ComboBox59.SelectedIndex = 9
+                            End Sub)
+        Try
+            Assert.Equal({": " & f.asSpracharray(93)}, Programm.MitDialogen(Sub() f.Button1.PerformClick(), AddressOf Programm.Bestaetigen))
+            Assert.Equal(CByte(0), DirectCast(Programm.Steuerung("aiEntwaesserungen_uebertragung[9]", GetType(cEntwaesserungen)), cEntwaesserungen).bHand)
+            Dim sButton21 As String = Programm.Ausfuehren(Function() f.Button21.Text)
+            Programm.Ausfuehren(Sub()
+                                    f.ComboBox59.SelectedIndex = 4
+                                    f.Button1.PerformClick()
+                                    Assert.Equal(f.asSpracharray(92), f.Button1.Text)
+                                    Assert.Equal(sButton21, f.Button21.Text)
+                                End Sub)
+            Assert.Equal(CByte(1), DirectCast(Programm.Steuerung("aiEntwaesserungen_uebertragung[4]", GetType(cEntwaesserungen)), cEntwaesserungen).bHand)
+        Finally
+            Programm.Ausfuehren(Sub()
+                                    f.CheckBox20.Checked = False
+                                    f.ST_Archiv.astEntwaesserungen(4).bVentilNummer = 0
+                                End Sub)
+        End Try
+        Assert.Equal(CByte(0), DirectCast(Programm.Steuerung("aiEntwaesserungen_uebertragung[4]", GetType(cEntwaesserungen)), cEntwaesserungen).bHand)
+    End Sub
+
     <Fact>
     Public Sub Uebertragen_und_Laden_von_der_Steuerung_bringen_die_Anlage_zurueck()
         Programm.Online(True)
