@@ -63,18 +63,20 @@ Public Class SmsTests
         Loop
     End Function
 
-    <Fact>
-    Public Sub Ein_Alarm_waehlt_und_sendet_die_Meldung_an_das_Modem()
+    ''' <summary>
+    ''' A general fault comes, the sms timer (ticking every iIntervall ms) runs the send until the
+    ''' alarm ends, then the fault goes; returns the texts of the messages shown.
+    ''' </summary>
+    Friend Shared Function Alarm(ByVal iIntervall As Integer) As List(Of String)
         Dim f As main = Programm.Fenster
-        Dim lsMeldungen As List(Of String)
-        Programm.Ausfuehren(Sub() f.sms.Interval = 100)
+        Programm.Ausfuehren(Sub() f.sms.Interval = iIntervall)
         Try
-            lsMeldungen = ProtokollTests.Meldungen(
+            Return ProtokollTests.Meldungen(
                 Sub()
                     f.ST_Archiv.astFehlermeldungen_Allgemein.bStoerung = 1
                     f.Fehler_erkennen()
                     Dim dtEnde As Date = Now.AddSeconds(20)
-                    Do While f.bSMS_Alarm = 1 AndAlso Now < dtEnde
+                    Do While (f.bSMS_Alarm = 1 Or f.bSMS_HilfsVariable <> 1) AndAlso Now < dtEnde
                         Application.DoEvents()
                         Thread.Sleep(20)
                     Loop
@@ -86,6 +88,12 @@ Public Class SmsTests
                                     f.Fehler_erkennen()
                                 End Sub)
         End Try
+    End Function
+
+    <Fact>
+    Public Sub Ein_Alarm_waehlt_und_sendet_die_Meldung_an_das_Modem()
+        Dim f As main = Programm.Fenster
+        Dim lsMeldungen As List(Of String) = Alarm(100)
         Assert.Empty(lsMeldungen)
         Assert.Equal(CByte(0), f.bSMS_Alarm)
         Dim sText As String = String.Concat(f.asSpracharray(104).Select(Function(c) Hex(AscW(c))))

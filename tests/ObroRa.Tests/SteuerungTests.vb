@@ -55,32 +55,8 @@ Public Class SteuerungTests
     ''' </summary>
     <Fact>
     Public Sub Ein_Alarm_ohne_Modem_meldet_den_Port_und_das_Programm_laeuft_weiter()
-        Dim lsMeldungen As List(Of String)
         ' A tick comes only after the port's message is answered.
-        Programm.Ausfuehren(Sub() f.sms.Interval = 1000)
-        Try
-            lsMeldungen = ProtokollTests.Meldungen(
-                Sub()
-                    f.ST_Archiv.astFehlermeldungen_Allgemein.bStoerung = 1
-                    f.Fehler_erkennen()
-                    Dim dtEnde As Date = Now.AddSeconds(20)
-                    Do While (f.bSMS_Alarm = 1 Or f.bSMS_HilfsVariable <> 1) AndAlso Now < dtEnde
-                        Application.DoEvents()
-                        Threading.Thread.Sleep(20)
-                    Loop
-                    ' Later ticks find no alarm and touch no port.
-                    For i As Integer = 1 To 10
-                        Application.DoEvents()
-                        Threading.Thread.Sleep(20)
-                    Next
-                End Sub)
-        Finally
-            Programm.Ausfuehren(Sub()
-                                    f.sms.Interval = 12000
-                                    f.ST_Archiv.astFehlermeldungen_Allgemein.bStoerung = 0
-                                    f.Fehler_erkennen()
-                                End Sub)
-        End Try
+        Dim lsMeldungen As List(Of String) = SmsTests.Alarm(1000)
         Assert.Single(lsMeldungen)
         Assert.Equal({CByte(0), CByte(1)}, Programm.Ausfuehren(Function() {f.bSMS_Alarm, f.bSMS_HilfsVariable}))
         Assert.Contains(f.asSpracharray(104), Programm.Ausfuehren(Function() String.Join("|", f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(x) x.SubItems(2).Text))))
