@@ -61,6 +61,7 @@ Partial Module A_Ventile
                 main.nud_Routine_Startzeit_Stunden_A_Ventile.Value = Stunden
             Else
                 Stunden = 0
+                main.nud_Routine_Startzeit_Stunden_A_Ventile.Value = 0
             End If
 
             If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(TagOffset) > 99 Then
@@ -68,9 +69,10 @@ Partial Module A_Ventile
                 main.nud_Routine_Startzeit_Minuten_A_Ventile.Value = Minuten
             Else
                 Minuten = 0
+                main.nud_Routine_Startzeit_Minuten_A_Ventile.Value = 0
             End If
 
-            If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(TagOffset) > 99 Then
+            If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(TagOffset) > 0 Then
                 main.nud_Routine_Startzeit_Sekunden_A_Ventile.Value = Fix(main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(TagOffset) - Stunden * 10000 - Minuten * 100)
             End If
         Else
