@@ -58,12 +58,12 @@ Partial Module A_Ventile
                 ' skipped.
                 If (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1) > 0 Then
 
-                    ' The next slot must start more than 100 (one encoded minute) after the
+                    ' The next slot must start more than one minute after the
                     ' previous one ends. For example, start 60000 (06:00:00) with a duration of 10
-                    ' min 0 s gives 60000 + 100 + 1000 = 61100. Slot 2 must therefore be at least
-                    ' 61101. The sum is compared as a plain number, with no carry from seconds
-                    ' into minutes: 60050 plus 30 s gives 60080.
-                    If (main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value * 1 + 100 + main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value * 100 + main.nud_Dauer_Sekunden_1Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1) Then
+                    ' min 0 s ends at 06:11:00 including that minute. Slot 2 must therefore be at least
+                    ' 61101. The times are compared in seconds, so seconds carry into minutes
+                    ' and minutes into hours: 60050 plus 30 s gives 06:01:20.
+                    If (main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value * 1 + 60 + main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value * 60 + main.nud_Dauer_Sekunden_1Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1) Then
                         'alles OK
                     Else
                         'Startzeiten überlappen
@@ -99,7 +99,7 @@ Partial Module A_Ventile
                     ' naming styles for the same fields.
                     If (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1) > 0 Then
 
-                        If (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1 + 100 + main.nud_Dauer_Minuten_2Intervall_A_Ventile.Value * 100 + main.nud_Dauer_Sekunden_2Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1) Then
+                        If (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1 + 60 + main.nud_Dauer_Minuten_2Intervall_A_Ventile.Value * 60 + main.nud_Dauer_Sekunden_2Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_3.Value * 1) Then
                             'alles OK
                         Else
                             'Startzeiten überlappen
@@ -122,14 +122,14 @@ Partial Module A_Ventile
 
 
             ' Same pattern for slot 3: it must be non-zero to be checked, must pass the range
-            ' rule, and must end more than 100 before slot 4 starts.
+            ' rule, and must end more than one minute before slot 4 starts.
             If (iFehler = 0 And (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1) > 0) Then
 
                 If (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1) > 100 And (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1 + main.nud_Dauer_Minuten_3Intervall_A_Ventile.Value * 100 + main.nud_Dauer_Sekunden_3Intervall_A_Ventile.Value * 1 + 145) < 235900 Then
 
                     If (main.Startzeit_stunden_a_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_4.Value * 1) > 0 Then
 
-                        If (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1 + 100 + main.nud_Dauer_Minuten_3Intervall_A_Ventile.Value * 100 + main.nud_Dauer_Sekunden_3Intervall_A_Ventile.Value * 1) < (main.Startzeit_stunden_a_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_4.Value * 1) Then
+                        If (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_3.Value * 1 + 60 + main.nud_Dauer_Minuten_3Intervall_A_Ventile.Value * 60 + main.nud_Dauer_Sekunden_3Intervall_A_Ventile.Value * 1) < (main.Startzeit_stunden_a_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_4.Value * 1) Then
                             'alles OK
                         Else
                             'Startzeiten überlappen
@@ -157,7 +157,7 @@ Partial Module A_Ventile
 
                     If (main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_5.Value * 1) > 0 Then
 
-                        If (main.Startzeit_stunden_a_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_4.Value * 1 + 100 + main.nud_Dauer_Minuten_4Intervall_A_Ventile.Value * 100 + main.nud_Dauer_Sekunden_4Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_5.Value * 1) Then
+                        If (main.Startzeit_stunden_a_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_4.Value * 1 + 60 + main.nud_Dauer_Minuten_4Intervall_A_Ventile.Value * 60 + main.nud_Dauer_Sekunden_4Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_5.Value * 1) Then
                             'alles OK
                         Else
                             'Startzeiten überlappen
@@ -211,7 +211,7 @@ Partial Module A_Ventile
                     ' If this overlap check fails, slot 1's start is zeroed. A repeated save then
                     ' fails slot 1's range check (start not above 100) until a new start is
                     ' entered.
-                    If (main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value * 1 + 100 + main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1) Then
+                    If (main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value * 1 + 60 + main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1) Then
                         'alles OK
                     Else
                         'Startzeiten überlappen
@@ -246,7 +246,7 @@ Partial Module A_Ventile
 
                         ' If this overlap check fails, slot 2's start is zeroed. On the next save
                         ' slot 2 counts as unused, so this clash no longer blocks the save.
-                        If (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1 + 100 + main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1) Then
+                        If (main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value * 1 + 60 + main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_3.Value * 1) Then
                             'alles OK
                         Else
                             'Startzeiten überlappen
@@ -280,7 +280,7 @@ Partial Module A_Ventile
 
                     If (main.Startzeit_stunden_a_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_4.Value * 1) > 0 Then
 
-                        If (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_3.Value * 1 + 100 + main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value * 1) < (main.Startzeit_stunden_a_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_4.Value * 1) Then
+                        If (main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_3.Value * 1 + 60 + main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value * 1) < (main.Startzeit_stunden_a_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_4.Value * 1) Then
                             'alles OK
                         Else
                             'Startzeiten überlappen
@@ -314,7 +314,7 @@ Partial Module A_Ventile
 
                     If (main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_5.Value * 1) > 0 Then
 
-                        If (main.Startzeit_stunden_a_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_4.Value * 1 + 100 + main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value * 100 + main.Startzeit_sekunden_a_5.Value * 1) Then
+                        If (main.Startzeit_stunden_a_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_4.Value * 1 + 60 + main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value * 1) < (main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value * 60 + main.Startzeit_sekunden_a_5.Value * 1) Then
                             'alles OK
                         Else
                             'Startzeiten überlappen

@@ -86,12 +86,12 @@ Module C_Ventile
                 ' 00:00:00 switches it off and skips all of its checks.
                 If (main.Startzeit_stunden_c_2.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value) > 0 Then
                     '2.Intervall Startzeit > Ende 1.Intervall
-                    If (main.nud_Startzeit_Stunden_1Intervall_C_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_1Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_1Intervall_C_Ventile.Value + 100 + main.nud_Dauer_Minuten_1Intervall_C_Ventile.Value * 100 + main.nud_Dauer_Sekunden_1Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_2.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value) Then
+                    If (main.nud_Startzeit_Stunden_1Intervall_C_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_1Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_1Intervall_C_Ventile.Value + 60 + main.nud_Dauer_Minuten_1Intervall_C_Ventile.Value * 60 + main.nud_Dauer_Sekunden_1Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_2.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value) Then
                     Else
                         ' Reached when interval 2 does not start after the end of interval 1 plus
-                        ' 100, which is one minute in the packed form. With interval 1 at 06:00:00
-                        ' lasting 10:30, the limit is 60000+100+1030 = 61130. Interval 2 must then
-                        ' start at 06:11:31 (61131) or later.
+                        ' one minute, counted in seconds. With interval 1 at 06:00:00 lasting 10:30,
+                        ' the limit is 06:11:30. Interval 2 must then start at 06:11:31 (61131) or
+                        ' later.
                         Fehlerzaehler = 1
                         MsgBox(main.asSpracharray(125) & "1 & 2", MsgBoxStyle.OkOnly, "")
                     End If
@@ -117,7 +117,7 @@ Module C_Ventile
                     ' interval 2.
                     If (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value) > 0 Then
                         '3.Intervall Startzeit > Ende 2.Intervall
-                        If (main.Startzeit_stunden_c_2.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value + 100 + main.nud_Dauer_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Dauer_Sekunden_2Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value) Then
+                        If (main.Startzeit_stunden_c_2.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value + 60 + main.nud_Dauer_Minuten_2Intervall_C_Ventile.Value * 60 + main.nud_Dauer_Sekunden_2Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_3.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value) Then
                         Else
                             Fehlerzaehler = 1
                             MsgBox(main.asSpracharray(125) & "2 & 3", MsgBoxStyle.OkOnly, "")
@@ -136,7 +136,7 @@ Module C_Ventile
                    (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value + main.nud_Dauer_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Dauer_Sekunden_3Intervall_C_Ventile.Value + 130) < 235900 Then
                     If (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value) > 0 Then
                         '4.Intervall Startzeit > Ende 3.Intervall
-                        If (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value + 100 + main.nud_Dauer_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Dauer_Sekunden_3Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value) Then
+                        If (main.Startzeit_stunden_c_3.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value + 60 + main.nud_Dauer_Minuten_3Intervall_C_Ventile.Value * 60 + main.nud_Dauer_Sekunden_3Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value) Then
                         Else
                             Fehlerzaehler = 1
                             MsgBox(main.asSpracharray(125) & "3 & 4", MsgBoxStyle.OkOnly, "")
@@ -155,7 +155,7 @@ Module C_Ventile
                    (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value + main.nud_Dauer_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Dauer_Sekunden_4Intervall_C_Ventile.Value + 130) < 235900 Then
                     If (main.Startzeit_stunden_c_5.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_5Intervall_C_Ventile.Value) > 0 Then
                         '5.Intervall Startzeit > Ende 4.Intervall
-                        If (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value + 100 + main.nud_Dauer_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Dauer_Sekunden_4Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_5.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_5Intervall_C_Ventile.Value) Then
+                        If (main.Startzeit_stunden_c_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value + 60 + main.nud_Dauer_Minuten_4Intervall_C_Ventile.Value * 60 + main.nud_Dauer_Sekunden_4Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_5.Value * 3600 + main.nud_Startzeit_Minuten_5Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_5Intervall_C_Ventile.Value) Then
                         Else
                             Fehlerzaehler = 1
                             MsgBox(main.asSpracharray(125) & "4 & 5", MsgBoxStyle.OkOnly, "")
@@ -190,10 +190,10 @@ Module C_Ventile
                (main.nud_Startzeit_Stunden_1Intervall_C_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_1Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_1Intervall_C_Ventile.Value + main.nud_maxSpuelzeit_Minuten_1Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_1Intervall_C_Ventile.Value + 130) < 235900 Then
                 ' Type 2 repeats the type 1 checks, but uses each interval's maximum flush time
                 ' instead of its duration to find where the interval ends. The same packing and
-                ' the same margins of 130 and 100 apply.
+                ' the same margins apply.
                 If (main.Startzeit_stunden_c_2.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value) > 0 Then
                     '2.Intervall Startzeit > Ende 1.Intervall
-                    If (main.nud_Startzeit_Stunden_1Intervall_C_Ventile.Value * 10000 + main.nud_Startzeit_Minuten_1Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_1Intervall_C_Ventile.Value + 100 + main.nud_maxSpuelzeit_Minuten_1Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_1Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_2.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value) Then
+                    If (main.nud_Startzeit_Stunden_1Intervall_C_Ventile.Value * 3600 + main.nud_Startzeit_Minuten_1Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_1Intervall_C_Ventile.Value + 60 + main.nud_maxSpuelzeit_Minuten_1Intervall_C_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_1Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_2.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value) Then
                     Else
                         Fehlerzaehler = 1
                         MsgBox(main.asSpracharray(125) & "1 & 2", MsgBoxStyle.OkOnly, "")
@@ -213,7 +213,7 @@ Module C_Ventile
                    (main.Startzeit_stunden_c_2.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value + main.nud_maxSpuelzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_2Intervall_C_Ventile.Value + 130) < 235900 Then
                     If (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value) > 0 Then
                         '3.Intervall Startzeit > Ende 2.Intervall
-                        If (main.Startzeit_stunden_c_2.Value * 10000 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value + 100 + main.nud_maxSpuelzeit_Minuten_2Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_2Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value) Then
+                        If (main.Startzeit_stunden_c_2.Value * 3600 + main.nud_Startzeit_Minuten_2Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_2Intervall_C_Ventile.Value + 60 + main.nud_maxSpuelzeit_Minuten_2Intervall_C_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_2Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_3.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value) Then
                         Else
                             Fehlerzaehler = 1
                             MsgBox(main.asSpracharray(125) & "2 & 3", MsgBoxStyle.OkOnly, "")
@@ -232,7 +232,7 @@ Module C_Ventile
                    (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value + main.nud_maxSpuelzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_3Intervall_C_Ventile.Value + 130) < 235900 Then
                     If (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value) > 0 Then
                         '4.Intervall Startzeit > Ende 3.Intervall
-                        If (main.Startzeit_stunden_c_3.Value * 10000 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value + 100 + main.nud_maxSpuelzeit_Minuten_3Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_3Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value) Then
+                        If (main.Startzeit_stunden_c_3.Value * 3600 + main.nud_Startzeit_Minuten_3Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_3Intervall_C_Ventile.Value + 60 + main.nud_maxSpuelzeit_Minuten_3Intervall_C_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_3Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value) Then
                         Else
                             Fehlerzaehler = 1
                             MsgBox(main.asSpracharray(125) & "3 & 4", MsgBoxStyle.OkOnly, "")
@@ -251,7 +251,7 @@ Module C_Ventile
                    (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value + main.nud_maxSpuelzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_4Intervall_C_Ventile.Value + 130) < 235900 Then
                     If (main.Startzeit_stunden_c_5.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_5Intervall_C_Ventile.Value) > 0 Then
                         '5.Intervall Startzeit > Ende 4.Intervall
-                        If (main.Startzeit_stunden_c_4.Value * 10000 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value + 100 + main.nud_maxSpuelzeit_Minuten_4Intervall_C_Ventile.Value * 100 + main.nud_maxSpuelzeit_Sekunden_4Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_5.Value * 10000 + main.nud_Startzeit_Minuten_5Intervall_C_Ventile.Value * 100 + main.nud_Startzeit_Sekunden_5Intervall_C_Ventile.Value) Then
+                        If (main.Startzeit_stunden_c_4.Value * 3600 + main.nud_Startzeit_Minuten_4Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_4Intervall_C_Ventile.Value + 60 + main.nud_maxSpuelzeit_Minuten_4Intervall_C_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_4Intervall_C_Ventile.Value) < (main.Startzeit_stunden_c_5.Value * 3600 + main.nud_Startzeit_Minuten_5Intervall_C_Ventile.Value * 60 + main.nud_Startzeit_Sekunden_5Intervall_C_Ventile.Value) Then
                         Else
                             Fehlerzaehler = 1
                             MsgBox(main.asSpracharray(125) & "4 & 5", MsgBoxStyle.OkOnly, "")
