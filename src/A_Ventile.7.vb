@@ -8,12 +8,15 @@ Partial Module A_Ventile
     Public Sub einfuegen_T()
         ' The valve combo index is used directly as the index into astA_Ventil. The combo items
         ' must therefore be listed in the same order as the archive entries. When no valve is
-        ' selected, SelectedIndex is -1, and that value is passed on unchanged as the index.
+        ' selected, SelectedIndex is -1, and the method returns without copying anything.
         main.iZaehler = main.cb_Ventil_Nummer_A_Ventile.SelectedIndex
         ' Both indices are kept in shared fields on main rather than in locals. They therefore
         ' keep these values after the method returns, and any other code that reads iZaehler or
         ' iZaehler2 afterwards sees the valve and weekday chosen here.
         main.iZaehler2 = main.cb_Wochentage_A_Ventile.SelectedIndex
+        If main.iZaehler < 0 Then
+            Return
+        End If
         ' The weekday combo index picks the target day: 0 Sonntag, 1 Montag, 2 Dienstag, 3
         ' Mittwoch, 4 Donnerstag, 5 Freitag, 6 Samstag. The combo items must start with Sunday and
         ' follow this order. If the items are reordered, the schedule is written to a different
