@@ -12,7 +12,7 @@ Partial Module A_Ventile
         main.iZaehler2 = main.cb_Wochentage_A_Ventile.SelectedIndex
         ' Only slot indexes 0 to 4 match a branch below. Any other value leaves the stored
         ' schedule unchanged.
-        Dim bZaehler As Byte = main.Zeiten_A_Ventile.SelectedIndex
+        Dim bZaehler As Integer = main.Zeiten_A_Ventile.SelectedIndex
 
         ' Both a valve and a weekday must be selected before any stored data is touched. The slot
         ' selection is not checked here; an unmatched slot index simply matches no branch.
