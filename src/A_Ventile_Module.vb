@@ -61,7 +61,7 @@ Partial Module A_Ventile
 			main.iZaehler2 = main.cb_Wochentage_A_Ventile.SelectedIndex + 1
 		End If
 		main.iZaehler = main.cb_Ventil_Nummer_A_Ventile.SelectedIndex
-		main.iZaehler2 = main.cb_Wochentage_A_Ventile.SelectedIndex
+		main.iZaehler2 = Math.Max(main.cb_Wochentage_A_Ventile.SelectedIndex, 0)
 
 		' With no valve selected (index -1) the lock times, temperature mode and daily schedule
 		' are not loaded.
@@ -800,6 +800,9 @@ Partial Module A_Ventile
 		'Routine aktuallisieren
 
 		main.iZaehler = main.cb_Ventil_Nummer_A_Ventile.SelectedIndex
+		If main.iZaehler < 0 Then
+			Exit Sub
+		End If
 		' The routine weekday box has its own selection, independent of cb_Wochentage_A_Ventile.
 		' With nothing selected (-1) it is set to 0, Sunday, which raises SelectedIndexChanged on
 		' that box.
@@ -834,17 +837,19 @@ Partial Module A_Ventile
 				main.nud_Routine_Startzeit_Stunden_A_Ventile.Value = iIndex
 			Else
 				iIndex = 0
+				main.nud_Routine_Startzeit_Stunden_A_Ventile.Value = 0
 			End If
-			' Minutes and seconds are only split out when the value has at least three digits. For
+			' Minutes are only split out when the value has at least three digits. For
 			' example, 1530 gives 0 hours, 15 minutes and 30 seconds.
 			If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
 				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iIndex * 10000)) / 100))
 				main.nud_Routine_Startzeit_Minuten_A_Ventile.Value = i_dummy
 			Else
 				i_dummy = 0
+				main.nud_Routine_Startzeit_Minuten_A_Ventile.Value = 0
 			End If
 
-			If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
+			If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 0 Then
 				main.nud_Routine_Startzeit_Sekunden_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iIndex * 10000) - (i_dummy * 100)))
 			End If
 
