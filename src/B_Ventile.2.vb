@@ -18,14 +18,16 @@ Partial Module B_Ventile
                     main.Routine_Startzeit_stunden_b.Value = iStunde
                 Else
                     iStunde = 0
+                    main.Routine_Startzeit_stunden_b.Value = 0
                 End If
                 If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(index) > 99 Then
                     iMinute = Fix((main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(index) - (iStunde * 10000)) / 100)
                     main.Routine_Startzeit_minuten_b.Value = iMinute
                 Else
                     iMinute = 0
+                    main.Routine_Startzeit_minuten_b.Value = 0
                 End If
-                If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(index) > 99 Then
+                If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(index) > 0 Then
                     main.Routine_Startzeit_sekunden_b.Value = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(index) - (iStunde * 10000)) - iMinute * 100
                 End If
             Else
@@ -42,6 +44,7 @@ Partial Module B_Ventile
                     main.Routine_Dauer_minuten_b.Value = iStunde
                 Else
                     iStunde = 0
+                    main.Routine_Dauer_minuten_b.Value = 0
                 End If
                 main.Routine_Dauer_sekunden_b.Value = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).ashDauerRoutine(index) - (iStunde * 60))
             Else
