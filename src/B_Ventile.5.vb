@@ -660,6 +660,7 @@ Partial Module B_Ventile
                 ' With no hour part, the minute and second steps subtract nothing for hours. 930
                 ' gives 9 min and 30 s.
                 iStunden = 0
+                main.Routine_Startzeit_stunden_b.Value = 0
             End If
             'Minuten
             If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
@@ -669,9 +670,10 @@ Partial Module B_Ventile
                 main.Routine_Startzeit_minuten_b.Value = iMinuten
             Else
                 iMinuten = 0
+                main.Routine_Startzeit_minuten_b.Value = 0
             End If
             'Sekunden
-            If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
+            If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 0 Then
                 ' Seconds are what remains after hours and minutes. For 83015 that is 83015 -
                 ' 80000 - 3000 = 15.
                 main.Routine_Startzeit_sekunden_b.Value = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iStunden * 10000) - (iMinuten * 100))
