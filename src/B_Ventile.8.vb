@@ -270,6 +270,12 @@ Partial Module B_Ventile
             main.Label390.Hide()
             main.Label389.Hide()
 
+            main.Label404.Hide()
+            main.Label400.Hide()
+            main.Label403.Hide()
+            main.Label402.Hide()
+            main.Label401.Hide()
+
             main.nud_Spuelmenge_1Intervall_B_Ventile.Hide()
             main.nud_Spuelmenge_2Intervall_B_Ventile.Hide()
             main.nud_Spuelmenge_3Intervall_B_Ventile.Hide()
@@ -454,7 +460,7 @@ Partial Module B_Ventile
             main.Label406.Show()
             main.Label405.Show()
 
-            ' Label400 to Label404 are shown only here and hidden only by circulation.
+            ' Label400 to Label404 are shown only here and hidden by circulation and fixed duration.
             main.Label404.Show()
             main.Label400.Show()
             main.Label403.Show()
