@@ -806,6 +806,7 @@ Partial Module B_Ventile
                     ' With no hours part, the minutes step below subtracts nothing from the stored
                     ' value.
                     aiStartzeitStunden = 0
+                    main.Routine_Startzeit_stunden_b.Value = 0
                 End If
                 If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
                     ' The routine minutes are the remainder after the hours, divided by 100. For
@@ -815,8 +816,9 @@ Partial Module B_Ventile
                 Else
                     ' With no minutes part, the seconds step subtracts only the hours part.
                     aistartzeitminuten = 0
+                    main.Routine_Startzeit_minuten_b.Value = 0
                 End If
-                If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
+                If main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 0 Then
                     ' The routine seconds are the remainder after both the hours and minutes parts
                     ' are removed.
                     main.Routine_Startzeit_sekunden_b.Value = Fix(main.ST_Archiv.astB_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (aiStartzeitStunden * 10000) - (aistartzeitminuten * 100))
