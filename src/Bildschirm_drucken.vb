@@ -106,14 +106,13 @@ Module Bildschirm_drucken
         main.PrintDialog1.Document = main.PrintDocument1
         main.PrintPreviewDialog1.Document = main.PrintDocument1
 
-        ' Printing happens only if all three dialogs return OK; cancelling any of them ends
-        ' without printing.
+        ' Printing happens only if the page setup and printer dialogs return OK; cancelling either
+        ' of them ends without printing. The preview is shown before printing.
         If main.PageSetupDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             If main.PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                If main.PrintPreviewDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                main.PrintPreviewDialog1.ShowDialog()
 
-                    main.PrintDocument1.Print()
-                End If
+                main.PrintDocument1.Print()
             End If
         End If
         '----------------------------------------------------------------------------------
