@@ -605,7 +605,7 @@ Partial Module C_Ventile
                 main.nud_maxSpuelzeit_Sekunden_3Intervall_C_Ventile.Value = iSekunden
                 iMinuten = Fix(main.ST_Archiv.astC_Ventil(main.iZaehler).audiSpuelzeitSamstag(3) / 60)
                 main.nud_maxSpuelzeit_Minuten_4Intervall_C_Ventile.Value = iMinuten
-                iSekunden = Fix(main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3) Mod 60)
+                iSekunden = Fix(main.ST_Archiv.astC_Ventil(main.iZaehler).audiSpuelzeitSamstag(3) Mod 60)
                 main.nud_maxSpuelzeit_Sekunden_4Intervall_C_Ventile.Value = iSekunden
                 iMinuten = Fix(main.ST_Archiv.astC_Ventil(main.iZaehler).audiSpuelzeitSamstag(3) / 60)
                 main.nud_maxSpuelzeit_Minuten_4Intervall_C_Ventile.Value = iMinuten
@@ -643,6 +643,7 @@ Partial Module C_Ventile
                     ' iStunden is set to 0 so that the minute and second calculations below
                     ' subtract nothing for the hours.
                     iStunden = 0
+                    main.nud_Routine_Startzeit_Stunden_C_Ventile.Value = iStunden
                 End If
                 If main.ST_Archiv.astC_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
                     ' Example: 83015 gives 8 hours, then (83015 - 80000) / 100 = 30.15, truncated
@@ -651,9 +652,10 @@ Partial Module C_Ventile
                     main.nud_Routine_Startzeit_Minuten_C_Ventile.Value = iMinuten
                 Else
                     iMinuten = 0
+                    main.nud_Routine_Startzeit_Minuten_C_Ventile.Value = iMinuten
                 End If
                 ' Example: 83015 gives 83015 - 80000 - 3000 = 15 seconds.
-                If main.ST_Archiv.astC_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then main.nud_Routine_Startzeit_Sekunden_C_Ventile.Value = Fix((main.ST_Archiv.astC_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iStunden * 10000)) - (iMinuten * 100))
+                main.nud_Routine_Startzeit_Sekunden_C_Ventile.Value = Fix((main.ST_Archiv.astC_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iStunden * 10000)) - (iMinuten * 100))
                 ' The routine duration for the same weekday is a total in seconds. Example: 125
                 ' gives 2 minutes and 5 seconds.
                 main.nud_Routine_Dauer_Minuten_C_Ventile.Value = Fix(main.ST_Archiv.astC_Ventil(main.iZaehler).ashDauerRoutine(main.iZaehler2) / 60)

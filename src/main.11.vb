@@ -330,13 +330,15 @@ Partial Public Class main
                 Stunden = Fix(ST_Archiv.astC_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) / 10000)
                 nud_Routine_Startzeit_Stunden_C_Ventile.Value = Stunden
             Else : Stunden = 0
+                nud_Routine_Startzeit_Stunden_C_Ventile.Value = 0
             End If
             If ST_Archiv.astC_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) > 99 Then
                 Minuten = Fix((ST_Archiv.astC_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) - (Stunden * 10000)) / 100)
                 nud_Routine_Startzeit_Minuten_C_Ventile.Value = Minuten
             Else : Minuten = 0
+                nud_Routine_Startzeit_Minuten_C_Ventile.Value = 0
             End If
-            If ST_Archiv.astC_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) > 99 Then
+            If ST_Archiv.astC_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) > 0 Then
                 nud_Routine_Startzeit_Sekunden_C_Ventile.Value = Fix(ST_Archiv.astC_Ventil(iZaehler).aiStartzeitRoutine(iZaehler2) - (Stunden * 10000)) - (Minuten * 100)
             End If
 
