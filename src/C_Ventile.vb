@@ -26,13 +26,15 @@ Partial Module C_Ventile
         main.iZaehler2 = main.nud_Wochentag_C_Ventile.SelectedIndex
 
         '----------------Toleranz Start/Stoppzeiten --------
-        main.ST_Archiv.astC_Ventil(main.iZaehler).iMaxSpuelzeit = CShort(main.nud_maxSpuelzeit_Minuten_C_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_C_Ventile.Value)
-        ' CByte throws an OverflowException below 0 or above 255, and it rounds a fraction to the
-        ' nearest whole number with ties going to even. The control range must therefore stay
-        ' within 0 to 255.
-        main.ST_Archiv.astC_Ventil(main.iZaehler).bStartdeltaTemperatur = CByte(main.nud_Temperatur_Start_C_Ventile.Value)
-        ' The stop delta follows the same byte range and rounding as the start delta.
-        main.ST_Archiv.astC_Ventil(main.iZaehler).bStoppdeltaTemperatur = CByte(main.nud_Temperatur_Stopp_C_Ventile.Value)
+        If main.iZaehler >= 0 Then
+            main.ST_Archiv.astC_Ventil(main.iZaehler).iMaxSpuelzeit = CShort(main.nud_maxSpuelzeit_Minuten_C_Ventile.Value * 60 + main.nud_maxSpuelzeit_Sekunden_C_Ventile.Value)
+            ' CByte throws an OverflowException below 0 or above 255, and it rounds a fraction to the
+            ' nearest whole number with ties going to even. The control range must therefore stay
+            ' within 0 to 255.
+            main.ST_Archiv.astC_Ventil(main.iZaehler).bStartdeltaTemperatur = CByte(main.nud_Temperatur_Start_C_Ventile.Value)
+            ' The stop delta follows the same byte range and rounding as the start delta.
+            main.ST_Archiv.astC_Ventil(main.iZaehler).bStoppdeltaTemperatur = CByte(main.nud_Temperatur_Stopp_C_Ventile.Value)
+        End If
 
 
         '-------------------sperrzeiten-----------------------------
