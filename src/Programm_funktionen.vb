@@ -235,7 +235,7 @@ Module Programm_funktionen
         main.nud_Dauer_Minuten_1Intervall_C_Ventile.Value = 0
         main.nud_Dauer_Sekunden_1Intervall_C_Ventile.Value = 0
         main.nud_maxSpuelzeit_Minuten_1Intervall_C_Ventile.Value = 0
-        main.nud_maxSpuelzeit_Minuten_1Intervall_C_Ventile.Value = 0
+        main.nud_maxSpuelzeit_Sekunden_1Intervall_C_Ventile.Value = 0
 
         main.cb_Programmtyp_C_Ventile.SelectedIndex = 0
 
