@@ -63,7 +63,7 @@ Module Ventile_darstellen
             Next
 
             ' Berechnung der Anzahl der Darzustellenden Ventile  Part B
-            For main.iZaehler = 1 To 10
+            For main.iZaehler = 1 To 30
                 If main.ST_Archiv.astB_Ventil(main.iZaehler).bVentilNummer > 0 Then
                     iAnzahlVentile = iAnzahlVentile + 1
                 End If
@@ -184,7 +184,7 @@ Module Ventile_darstellen
                             ' Temperatur Sensoren zeichnen für A Ventil
                             '  Im Programm 3  - 16.02.2015
                             If main.ST_Archiv.astA_Ventil(i).bProgramm = 3 Then
-                                If (main.Fehler_st(i) > 0) Then
+                                If (main.Fehler_st(main.ST_Archiv.astA_Ventil(i).bSensor_Temperatur_Ausgang) > 0) Then
                                     gCanvas.DrawImage(main.ImageList3.Images.Item(4), 150, iPosY - 4)
                                 Else
                                     gCanvas.DrawImage(main.ImageList3.Images.Item(3), 150, iPosY - 4)
@@ -288,7 +288,7 @@ Module Ventile_darstellen
                                         gCanvas.DrawString(main.asVolumenSensor_volumen(main.ST_Archiv.astB_Ventil(main.iZaehler).bSensor_Volumen).ToString("#,#0.0"), New Font("Arial", 16), New SolidBrush(Color.Red), 620, iPosY + 20)
                                     End If
 
-                                    If main.Fehler_st(i) > 0 Then
+                                    If main.Fehler_sv(main.ST_Archiv.astB_Ventil(main.iZaehler).bSensor_Volumen) > 0 Then
                                         gCanvas.DrawImage(main.ImageList3.Images.Item(6), 630, iPosY - 4)
                                     Else
                                         gCanvas.DrawImage(main.ImageList3.Images.Item(5), 630, iPosY - 4)
@@ -335,7 +335,7 @@ Module Ventile_darstellen
 
                     ' This is skipped when the referenced sensor slot has no sensor number.
                     If Not main.ST_Archiv.astTemperatur_Sensoren(main.ST_Archiv.astA_Ventil(i).bSensor_Temperatur_Eingang).bSensorNummer = 0 Then
-                        If (main.Fehler_st(i) > 0) Then
+                        If (main.Fehler_st(main.ST_Archiv.astA_Ventil(i).bSensor_Temperatur_Eingang) > 0) Then
                             gCanvas.DrawImage(main.ImageList3.Images.Item(4), 10, iPosY - 4)
                         Else
                             gCanvas.DrawImage(main.ImageList3.Images.Item(3), 10, iPosY - 4)
@@ -360,7 +360,7 @@ Module Ventile_darstellen
                 If main.ST_Archiv.astC_Ventil(i).Program = 3 Then
 
                     If Not main.ST_Archiv.astTemperatur_Sensoren(main.ST_Archiv.astC_Ventil(i).bSensor_Temperatur_Eingang).bSensorNummer = 0 Then
-                        If (main.Fehler_st(i) > 0) Then
+                        If (main.Fehler_st(main.ST_Archiv.astC_Ventil(i).bSensor_Temperatur_Eingang) > 0) Then
                             gCanvas.DrawImage(main.ImageList3.Images.Item(4), 10, iPosY - 4)
                         Else
                             gCanvas.DrawImage(main.ImageList3.Images.Item(3), 10, iPosY - 4)
@@ -428,7 +428,7 @@ Module Ventile_darstellen
                         If main.asVolumenSensor_volumen(main.ST_Archiv.astC_Ventil(i).bSensor_Volumen) > 0 And main.bOnline = 1 Then
                             gCanvas.DrawString(main.asVolumenSensor_volumen(main.ST_Archiv.astC_Ventil(i).bSensor_Volumen).ToString("#,#0.0"), New Font("Arial", 16), New SolidBrush(Color.Red), 280, iPosY + 20)
                         End If
-                        If main.Fehler_sv(i) > 0 Then
+                        If main.Fehler_sv(main.ST_Archiv.astC_Ventil(i).bSensor_Volumen) > 0 Then
                             gCanvas.DrawImage(main.ImageList3.Images.Item(6), 280, iPosY - 4)
 
                         Else
@@ -439,7 +439,7 @@ Module Ventile_darstellen
 
                     ' Temperatur Sensoren bei Wärmetauscher Anlagen.
                     If main.ST_Archiv.astC_Ventil(i).Program = 3 Then
-                        If (main.Fehler_st(i) > 0) Then
+                        If (main.Fehler_st(main.ST_Archiv.astC_Ventil(i).bSensor_Temperatur_Ausgang) > 0) Then
                             gCanvas.DrawImage(main.ImageList3.Images.Item(4), 150, iPosY - 4)
                         Else
                             gCanvas.DrawImage(main.ImageList3.Images.Item(3), 150, iPosY - 4)
@@ -566,6 +566,7 @@ Module Ventile_darstellen
                 End If
             Next
 
+            gCanvas.Dispose()
         End If
 
     End Sub
