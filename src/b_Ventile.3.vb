@@ -707,6 +707,9 @@ Partial Module B_Ventile
 					' the carry loops below normalise them.
 					iZaehler_in_Minuten = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerSonntag(iZaehler_Ventil) / 60) + iKanal_Frei
 					iZaehler_in_Sekunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerSonntag(iZaehler_Ventil) Mod 60) + iKanal_Belegt_Von
+				Else
+					iZaehler_in_Minuten = 0
+					iZaehler_in_Sekunden = 0
 				End If
 
 				' Only intervals with a start are copied; empty intervals leave the A valves'
@@ -809,19 +812,18 @@ Partial Module B_Ventile
 					ausStunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerMontag(iZaehler_Ventil) / 60)
 					iZaehler_in_Minuten = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerMontag(iZaehler_Ventil) / 60) + iKanal_Frei
 					iZaehler_in_Sekunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerMontag(iZaehler_Ventil) Mod 60) + iKanal_Belegt_Von
+				Else
+					iZaehler_in_Minuten = 0
+					iZaehler_in_Sekunden = 0
 				End If
 
 				If main.ST_Archiv.astB_Ventil(main.cb_Ventil_Nummer_B_Ventile.SelectedIndex).audiStartzeitenMontag(iZaehler_Ventil) > 0 Then
-					' Monday picks A valves by their stored bzugeordnetesB_Ventil link, not by
-					' check state, and checks or unchecks each list item to match. Monday runs
-					' before Tuesday to Saturday, which pick by check state. So those days follow
-					' whatever selection this loop leaves behind.
+					' Monday picks A valves by check state, like the other days.
 					main.iZaehler = 1
 					Do
 						'teste ob Ventil_Nummer_A_Ventile zugeordnetes Ventil ist
-						If main.ST_Archiv.astA_Ventil(main.iZaehler).bzugeordnetesB_Ventil = main.cb_Ventil_Nummer_B_Ventile.SelectedIndex Then
-							' Items whose stored link names this B valve are checked here, even if
-							' they were unchecked in the list.
+						If main.cb_zugeordnetes_AVentil_B_Ventile.GetItemCheckState(main.iZaehler) = CheckState.Checked Then
+							' Checked items stay checked.
 							main.cb_zugeordnetes_AVentil_B_Ventile.SetItemChecked(main.iZaehler, True)
 							' kopieren der "zugeordneten Werte"
 
@@ -862,8 +864,7 @@ Partial Module B_Ventile
 							main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(iZaehler_Ventil) = (iZ1 * 10000) + (iZ2 * 100) + iZ3
 
 						Else
-							' Items whose stored link names another valve are unchecked here, so
-							' Tuesday to Saturday skip them.
+							' Unchecked items stay unchecked.
 							main.cb_zugeordnetes_AVentil_B_Ventile.SetItemChecked(main.iZaehler, False)
 						End If
 						main.iZaehler += 1
@@ -897,8 +898,8 @@ Partial Module B_Ventile
 					iZaehler_in_Minuten = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerDienstag(iZaehler_Ventil) / 60) + iKanal_Frei
 					iZaehler_in_Sekunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerDienstag(iZaehler_Ventil) Mod 60) + iKanal_Belegt_Von
 				Else
-					' On Tuesday a zero duration sets the offset to 0, so all linked valves get
-					' the same start time for that interval.
+					' A zero duration sets the offset to 0, so all linked valves get the same
+					' start time for that interval.
 					iZaehler_in_Minuten = 0
 					iZaehler_in_Sekunden = 0
 				End If
@@ -979,6 +980,9 @@ Partial Module B_Ventile
 					ausStunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerMittwoch(iZaehler_Ventil) / 60)
 					iZaehler_in_Minuten = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerMittwoch(iZaehler_Ventil) / 60) + iKanal_Frei
 					iZaehler_in_Sekunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerMittwoch(iZaehler_Ventil) Mod 60) + iKanal_Belegt_Von
+				Else
+					iZaehler_in_Minuten = 0
+					iZaehler_in_Sekunden = 0
 				End If
 
 				If main.ST_Archiv.astB_Ventil(main.cb_Ventil_Nummer_B_Ventile.SelectedIndex).audiStartzeitenMittwoch(iZaehler_Ventil) > 0 Then
@@ -1057,6 +1061,9 @@ Partial Module B_Ventile
 					ausStunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerDonnerstag(iZaehler_Ventil) / 60)
 					iZaehler_in_Minuten = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerDonnerstag(iZaehler_Ventil) / 60) + iKanal_Frei
 					iZaehler_in_Sekunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerDonnerstag(iZaehler_Ventil) Mod 60) + iKanal_Belegt_Von
+				Else
+					iZaehler_in_Minuten = 0
+					iZaehler_in_Sekunden = 0
 				End If
 
 				If main.ST_Archiv.astB_Ventil(main.cb_Ventil_Nummer_B_Ventile.SelectedIndex).audiStartzeitenDonnerstag(iZaehler_Ventil) > 0 Then
@@ -1135,6 +1142,9 @@ Partial Module B_Ventile
 					ausStunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerFreitag(iZaehler_Ventil) / 60)
 					iZaehler_in_Minuten = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerFreitag(iZaehler_Ventil) / 60) + iKanal_Frei
 					iZaehler_in_Sekunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerFreitag(iZaehler_Ventil) Mod 60) + iKanal_Belegt_Von
+				Else
+					iZaehler_in_Minuten = 0
+					iZaehler_in_Sekunden = 0
 				End If
 
 				If main.ST_Archiv.astB_Ventil(main.cb_Ventil_Nummer_B_Ventile.SelectedIndex).audiStartzeitenFreitag(iZaehler_Ventil) > 0 Then
@@ -1213,6 +1223,9 @@ Partial Module B_Ventile
 					ausStunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerSamstag(iZaehler_Ventil) / 60)
 					iZaehler_in_Minuten = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerSamstag(iZaehler_Ventil) / 60) + iKanal_Frei
 					iZaehler_in_Sekunden = Fix(main.ST_Archiv.astB_Ventil(iIndex_B_Ventil).audiDauerSamstag(iZaehler_Ventil) Mod 60) + iKanal_Belegt_Von
+				Else
+					iZaehler_in_Minuten = 0
+					iZaehler_in_Sekunden = 0
 				End If
 
 				If main.ST_Archiv.astB_Ventil(main.cb_Ventil_Nummer_B_Ventile.SelectedIndex).audiStartzeitenSamstag(iZaehler_Ventil) > 0 Then
