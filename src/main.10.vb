@@ -21,6 +21,8 @@ Partial Public Class main
     Public iZaehler2 As Integer
     Public ProtokollErstzugriff_uebertragung As Integer
     Public iProtokollErstzugriff_uebertragung2 As Integer
+    Private oKaltwasserThread As System.Threading.Thread
+    Private oWarmwasserThread As System.Threading.Thread
 
     Public Sub ftp_Kaltwasser()
         Try
@@ -63,6 +65,7 @@ Partial Public Class main
                 MessageBox.Show(asSpracharray(79))
             End If
         Catch ex As Exception
+            bProtokollKaltWasser = 0
         End Try
 
     End Sub
@@ -100,6 +103,7 @@ Partial Public Class main
             bThreadKill = 1
             bProtokollWarmWasser = 0
         Catch ex As Exception
+            bProtokollWarmWasser = 0
         End Try
     End Sub
 
@@ -117,9 +121,12 @@ Partial Public Class main
                     Button58.Hide()
                     Button48.Hide()
                     If iZaehler = 0 Then
-                        ' A thread is started on every call while bProtokollKaltWasser is still 1.
-                        ' Only the worker's reset to 0 ends this.
-                        ftpThread1.Start()
+                        ' A thread is started only when no earlier transfer thread is still running.
+                        ' The worker's reset to 0 ends the polling.
+                        If oKaltwasserThread Is Nothing OrElse Not oKaltwasserThread.IsAlive Then
+                            oKaltwasserThread = ftpThread1
+                            ftpThread1.Start()
+                        End If
                         iZaehler = 1
                     Else
                         ftpThread1.Abort()
@@ -151,7 +158,10 @@ Partial Public Class main
                     Button78.Hide()
                     Button76.Hide()
                     If iZaehler = 0 Then
-                        ftpThread2.Start()
+                        If oWarmwasserThread Is Nothing OrElse Not oWarmwasserThread.IsAlive Then
+                            oWarmwasserThread = ftpThread2
+                            ftpThread2.Start()
+                        End If
                         iZaehler = 1
                     Else
                         ftpThread2.Abort()
@@ -246,6 +256,8 @@ Partial Public Class main
         '*Speichert die Protokolldatei als Excel-Datei                        *
         '*------------------------------------------------------------------- *
         '**********************************************************************
+        Dim oApp As Excel.Application = Nothing
+        Dim oBooks As Excel.Workbook = Nothing
         Try
             Dim bTest As Byte
             Dim County As Integer
@@ -263,8 +275,6 @@ Partial Public Class main
             Dim R_Offset As Integer
             Const Trennzeichen As String = ";"
 
-            Dim oApp As Excel.Application
-            Dim oBooks As Excel.Workbook
             Dim oSheet As Excel.Worksheet
             Dim oRange As Excel.Range
 
@@ -275,7 +285,7 @@ Partial Public Class main
                 Case 1
                     ' Only language values 1 and 2 open a template. Any other value leaves oBooks
                     ' unset, so the access on the next line fails into the Catch and the user sees
-                    ' "Excel not found".
+                    ' the error's message.
                     oBooks = oApp.Workbooks.Open("c:\Telviro\1.xls")
                 Case 2
                     oBooks = oApp.Workbooks.Open("c:\Telviro\1_EN.xls")
@@ -335,12 +345,21 @@ Partial Public Class main
                 oBooks.SaveAs(sDateiname, , , , , , Excel.XlSaveAsAccessMode.xlNoChange)
             End If
 
-            oBooks.Close()
+            oBooks.Close(False)
             oApp.Quit()
             ProtokollKwAnzeigen()
 
-        Catch
-            MsgBox("Excel not found")
+        Catch ex As Exception
+            If oApp Is Nothing Then
+                MsgBox("Excel not found")
+            Else
+                Try
+                    If oBooks IsNot Nothing Then oBooks.Close(False)
+                Catch
+                End Try
+                oApp.Quit()
+                MsgBox(ex.Message)
+            End If
         End Try
     End Sub
 
@@ -583,9 +602,8 @@ Partial Public Class main
         End If
 
         sTx = New String(char_liste)
-        ' Hex does not pad, so a checksum below 16 adds a single character and the frame is one
-        ' character shorter.
-        sTx += Hex(iKS)      'Prüfzeichen
+        ' The checksum is padded to two hex characters, so a value below 16 gets a leading zero.
+        sTx += Hex(iKS).PadLeft(2, "0"c)      'Prüfzeichen
 
         'Version 3.5 Datei Ende
         sTx += Chr(3)

@@ -101,8 +101,8 @@ Namespace Microsoft.Office.Interop.Excel
             File.WriteAllLines(Filename, lines, New UTF8Encoding(False))
         End Sub
 
-        ''' <summary>Closes the workbook without saving; there is nothing to release.</summary>
-        Public Sub Close()
+        ''' <summary>Closes the workbook without saving, whatever SaveChanges says; there is nothing to release.</summary>
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
         End Sub
     End Class
 
