@@ -10,11 +10,11 @@ Partial Public Class main
     ''' on the form to the same values.
     ''' </summary>
     Private Sub Button56_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button56.Click
-        Dim iStunden As Byte
+        Dim iStunden As Integer
 
         iZaehler = cb_Ventil_Nummer_C_Ventile.SelectedIndex
         iZaehler2 = nud_Wochentag_C_Ventile.SelectedIndex
-        ' Zeiten_c needs a selection, because iStunden is a Byte and cannot hold -1.
+        ' Without a selection in Zeiten_c, iStunden is -1 and no slot in the archive is reset.
         iStunden = Zeiten_c.SelectedIndex
 
 
@@ -349,7 +349,11 @@ Partial Public Class main
                 ' B_Zyklen_aufzeichen is a Byte, so one byte is written, and the PLC variable
                 ' behind the handle must match that width. When offline, nothing is sent and no
                 ' message is shown.
-                adsClient.WriteAny(iWerkseinstellung_uebertragung, B_Zyklen_aufzeichen)
+                Try
+                    adsClient.WriteAny(iWerkseinstellung_uebertragung, B_Zyklen_aufzeichen)
+                Catch ex As Exception
+                    MessageBox.Show(asSpracharray(78))
+                End Try
             End If
 
         End If
