@@ -62,10 +62,11 @@ Partial Public Class main
 
     Private Sub Button76_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button76.Click
 
+        Dim xlsWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing    'Deklaration für xls
+        Dim xlsApp As Microsoft.Office.Interop.Excel.Application = Nothing      'Deklaration für xls
         Try
-            Dim xlsWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing    'Deklaration für xls
             Dim xlsSheet As Microsoft.Office.Interop.Excel.Worksheet                'Deklaration für xls
-            Dim xlsApp As New Microsoft.Office.Interop.Excel.Application            'Deklaration für xls
+            xlsApp = New Microsoft.Office.Interop.Excel.Application                 'Deklaration für xls
             Dim xlsRange As Microsoft.Office.Interop.Excel.Range                    'Deklaration für xls
             Dim iRowcount As Integer                                              'Deklaration für xls
             xlsApp.Visible = False                                                  'EXCELDATEI UNSICHTBAR
@@ -145,12 +146,21 @@ Partial Public Class main
             End If
 
 
-            xlsWorkBook.Close()                                                    'Workbook schließen
+            xlsWorkBook.Close(False)                                               'Workbook schließen
             xlsApp.Quit()                                                          'EXCEL SCHLIESSEN
 
-        Catch
+        Catch ex As Exception
 
-            MsgBox(asSpracharray(173))                                              'EXCEL NICHT INSTALLIERT
+            If xlsApp Is Nothing Then
+                MsgBox(asSpracharray(173))                                          'EXCEL NICHT INSTALLIERT
+            Else
+                Try
+                    If xlsWorkBook IsNot Nothing Then xlsWorkBook.Close(False)
+                Catch
+                End Try
+                xlsApp.Quit()
+                MsgBox(ex.Message)
+            End If
 
         End Try
 
@@ -355,7 +365,7 @@ Partial Public Class main
         If MessageBox.Show(asSpracharray(171), "", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
 
             If bOnline = 1 Then
-                ' If one write throws, the writes after it are skipped and nothing is shown to the
+                ' If one write throws, the writes after it are skipped and the error is shown to the
                 ' user.
                 Try
 
@@ -398,7 +408,7 @@ Partial Public Class main
                     adsClient.Write(iAMSNeu_uebertragung, AdsStr)
 
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
 
             End If
