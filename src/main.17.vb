@@ -206,16 +206,9 @@ Partial Public Class main
             ST_Archiv.astTemperaturSensorWarmWasser(iZaehler).bThermischeDesinfektion = 70
         End If
 
-        ' Moves the selection one entry back, but only from index 2 upward; indexes 0 and 1 stay
-        ' selected. Setting SelectedIndex raises SelectedIndexChanged, so Ventil_Index_Aenderung
-        ' runs before the lines below.
-        If cb_SensorenWW_Nummer.SelectedIndex > 1 Then
-            cb_SensorenWW_Nummer.SelectedIndex -= 1
-        End If
-
-        ' This runs whether or not a sensor was selected, and after the selection change above. It
-        ' overwrites what the controls showed at that point. Only the controls for start times 1
-        ' to 5 are reset here.
+        ' This runs whether or not a sensor was selected, and before the selection change below. It
+        ' overwrites what the controls showed at that point. The controls for all six start times
+        ' are reset here.
         nud_Startzeit_1Intervall_Stunden_SensorenWW.Value = 0
         nud_Startzeit_1Intervall_Minuten_SensorenWW.Value = 0
         nud_Startzeit_1Intervall_Sekunden_SensorenWW.Value = 0
@@ -237,10 +230,21 @@ Partial Public Class main
         nud_Startzeit_5Intervall_Minuten_SensorenWW.Value = 0
         nud_Startzeit_5Intervall_Sekunden_SensorenWW.Value = 0
 
+        nud_Startzeit_6Intervall_Stunden_SensorenWW.Value = 0
+        nud_Startzeit_6Intervall_Minuten_SensorenWW.Value = 0
+        nud_Startzeit_6Intervall_Sekunden_SensorenWW.Value = 0
+
         ' The controls get the defaults even when no sensor was selected.
         tb_Min_SensorWW.Value = 55
         tb_Max_SensorWW.Value = 60
         tb_Thermische_SensorWW.Value = 70
+
+        ' Moves the selection one entry back, but only from index 2 upward; indexes 0 and 1 stay
+        ' selected. Setting SelectedIndex raises SelectedIndexChanged, so Ventil_Index_Aenderung
+        ' runs before the lines below.
+        If cb_SensorenWW_Nummer.SelectedIndex > 1 Then
+            cb_SensorenWW_Nummer.SelectedIndex -= 1
+        End If
 
         ' Redraws the sensor tree so that the cleared name and data show there.
         Treeview.SensorWW_anzeigen()
