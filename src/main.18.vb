@@ -311,14 +311,14 @@ Partial Public Class main
                     tb_HandbetriebAktiv.Show()
 
                     tb_HandbetriebAktiv.ForeColor = Color.Red
-                    bBlinken = 0
+                    If Handbetrieb_online = 0 Then bBlinken = 0
                 Else
 
                     tb_HandbetriebAktiv.Text = asSpracharray(138)
                     tb_HandbetriebAktiv.Show()
 
                     tb_HandbetriebAktiv.ForeColor = Color.Yellow
-                    bBlinken = 1
+                    If Handbetrieb_online = 0 Then bBlinken = 1
                 End If
 
 
@@ -498,6 +498,8 @@ Partial Public Class main
                     reader.Close()
                 Catch ex As Exception
                     MessageBox.Show(asSpracharray(23))
+                Finally
+                    If reader IsNot Nothing Then reader.Close()
                 End Try
                 ' The views are refreshed only after the archive is replaced. The combo handlers
                 ' are called directly so that the detail fields show the reloaded data.
