@@ -15,19 +15,19 @@ Partial Public Class main
     ''' </summary>
     Private Sub Button47_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btKopieren_T_A.Click
 
+        ' Holds the source day index, or -1 when the combo box has no selection.
+        iZaehler2 = cb_Wochentage_A_Ventile.SelectedIndex
+        If iZaehler2 < 0 Then Exit Sub
+
         ' After a day copy only the day paste is available, so a week paste cannot use this
         ' single-day record.
         btEinfügen_T_A.Enabled = True
         btEinfügen_W_A.Enabled = False
 
-        ' Holds the source day index, or -1 when the combo box has no selection.
-        iZaehler2 = cb_Wochentage_A_Ventile.SelectedIndex
         astA_Ventil_ZeitenSpeicher_Tag(1).iMaxSpuelzeit = CShort(nud_maxSpuelzeit_Minuten_A_Ventile.Value * 60 + nud_maxSpuelzeit_Sekunden_A_Ventile.Value)
         ' CByte throws an OverflowException if the control allows a value outside 0 to 255.
         astA_Ventil_ZeitenSpeicher_Tag(1).bStartdeltaTemperatur = CByte(nud_Temperatur_Start_A_Ventile.Value)
         astA_Ventil_ZeitenSpeicher_Tag(1).bStoppdeltaTemperatur = CByte(nud_Temperatur_Stopp_A_Ventile.Value)
-
-        If iZaehler2 < 0 Then Exit Sub
 
         ' Times are packed as decimal HHMMSS, not as seconds. For example, 6 h 30 min 15 s becomes
         ' 6*10000 + 30*100 + 15 = 63015. Whatever reads the record must unpack them the same way.
