@@ -96,13 +96,13 @@ Partial Public Class main
             sDateiname = "c:\Telviro\Sprachen.xml"
             ' Namen der Datei zum einlesen angeben
             Dim reader As New XmlSerializer(astSprachen.GetType)
-            Dim file As New System.IO.StreamReader(sDateiname)
-            ' Deserialize replaces the whole array, and every loop below indexes up to 3050, so
-            ' the file must hold at least 3051 entries. If loading fails, the fresh empty entries
-            ' made above stay and are written back at the end, keeping only the texts of the
-            ' controls found now.
-            astSprachen = reader.Deserialize(file)
-            file.Close()
+            Using file As New System.IO.StreamReader(sDateiname)
+                ' Deserialize replaces the whole array, and every loop below indexes up to 3050, so
+                ' the file must hold at least 3051 entries. If loading fails, the fresh empty entries
+                ' made above stay and are written back at the end, keeping only the texts of the
+                ' controls found now.
+                astSprachen = reader.Deserialize(file)
+            End Using
         Catch ex As Exception
             ' asSpracharray is refreshed only after this point, so this message uses the texts
             ' loaded earlier.
@@ -130,10 +130,10 @@ Partial Public Class main
             Next
             If found = True Then
                 exists = False
-                ' The first entry from 200 on with an empty Control takes the control's name and
+                ' The first entry from 202 on with an empty Control takes the control's name and
                 ' current text. The other languages get "0" as a not-yet-translated marker, and
                 ' exists stops further slots being taken.
-                For iZaehler = 200 To 3050
+                For iZaehler = 202 To 3050
                     If Not exists = True Then
                         If astSprachen(iZaehler).Control = "" Then
                             ' This warns when the new entry lands in slot 3048, shortly before the
@@ -175,9 +175,9 @@ Partial Public Class main
                 End If
             Next
             If vvv = False Then
-                ' Entries 1 to 200 hold message texts that belong to no control, so only entries
-                ' above 200 are cleared when no control carries their name.
-                If iZaehler > 200 Then
+                ' Entries 1 to 201 hold message texts that belong to no control, so only entries
+                ' above 201 are cleared when no control carries their name.
+                If iZaehler > 201 Then
                     astSprachen(iZaehler).Control = ""
                     astSprachen(iZaehler).Deutsch = ""
                     astSprachen(iZaehler).Englisch = ""
