@@ -105,7 +105,7 @@ Partial Public Class main
            bSonntagEIN1 = bEntwässerung
            ' Continuing the example: 143025 - 140000 = 3025, and 3025 / 100 gives 30 as the minute
            ' part.
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            ' Continuing the example: 143025 - 140000 - 3000 = 25 as the seconds part. The three
            ' parts reuse bEntwässerung as scratch, so the order of these assignments matters.
@@ -131,7 +131,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -145,7 +145,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -159,7 +159,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -173,7 +173,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -190,7 +190,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -203,7 +203,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -216,7 +216,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -229,7 +229,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -242,7 +242,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -258,7 +258,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -271,7 +271,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -284,7 +284,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -297,7 +297,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -310,7 +310,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -326,7 +326,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -339,7 +339,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -352,7 +352,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -365,7 +365,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -378,7 +378,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -393,7 +393,7 @@ Partial Public Class main
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) > 0 Then
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -406,7 +406,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -419,7 +419,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -432,7 +432,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -445,7 +445,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -461,7 +461,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -474,7 +474,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -487,7 +487,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -500,7 +500,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -513,7 +513,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -529,7 +529,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -542,7 +542,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -555,7 +555,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -568,7 +568,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
@@ -581,7 +581,7 @@ Partial Public Class main
 
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) / 10000.0)
            bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) - (bEntwässerung * 10000)) / 100.0
+           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) - (bEntwässerung * 10000)) / 100.0)
            bMontagEIN1 = bEntwässerung
            bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
            bDienstagEIN1 = bEntwässerung
