@@ -367,7 +367,9 @@ Partial Public Class main
                 Baum_Aktuallisieren()
                 ' This moves on to the next channel and sensor, ready for the next entry. The
                 ' sensor number advances only while below 50, so 50 is the highest it reaches.
-                cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex = cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex + 1
+                If cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex < cb_Kanal_Nummer_Temperatur_Sensoren.Items.Count - 1 Then
+                    cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex = cb_Kanal_Nummer_Temperatur_Sensoren.SelectedIndex + 1
+                End If
                 If tb_Sensor_Nummer_Temperatur_Sensoren.SelectedIndex < 50 Then
                     tb_Sensor_Nummer_Temperatur_Sensoren.SelectedIndex = tb_Sensor_Nummer_Temperatur_Sensoren.SelectedIndex + 1
                 End If
@@ -619,12 +621,13 @@ Partial Public Class main
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 sDateiname = SaveFileDialog1.FileName
                 Dim myXmlSerializer As New XmlSerializer(astSprachen.GetType())
-                Dim myWriter As New StreamWriter(sDateiname)
+                Using myWriter As New StreamWriter(sDateiname)
 
-                ' The file is written only if the dialog returns OK. Any exception during saving
-                ' is reported with a message and nothing more.
-                myXmlSerializer.Serialize(myWriter, astSprachen2)
-                myWriter.Close()
+                    ' The file is written only if the dialog returns OK. Any exception during saving
+                    ' is reported with a message and nothing more.
+                    myXmlSerializer.Serialize(myWriter, astSprachen2)
+                    myWriter.Close()
+                End Using
             End If
 
         Catch error_save As System.Exception
