@@ -10,6 +10,9 @@ Partial Module A_Ventile
         ' astA_Ventil. iZaehler is a shared field on main, so anything that writes it while this
         ' runs changes which record the later steps touch.
         main.iZaehler = main.cb_Ventil_Nummer_A_Ventile.SelectedIndex
+        If main.iZaehler < 0 Then
+            Exit Sub
+        End If
 
         main.ST_Archiv.astA_Ventil(main.iZaehler).bVentilNummer = 0               'Ventilnummer im Array gelöscht
         main.ST_Archiv.astA_Ventil(main.iZaehler).bKanalNummer = 0 'Kanalnummer und Kanalreferenz am zugeordneten Ventil gelöscht
