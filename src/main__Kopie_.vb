@@ -115,7 +115,7 @@ Partial Public Class main
 
             Try
                 ' Each text is read with a length argument of 20. The first failing read skips the
-                ' rest, and errors here show no message.
+                ' rest, and errors here show a message.
                 ST_Archiv.sAMS_NET_ID = adsClient.ReadAny(iAmsNetID_uebertragung, GetType(String), {20}).ToString
                 ST_Archiv.sProjekt = adsClient.ReadAny(iProjekt_uebertragung, GetType(String), {20}).ToString
                 ST_Archiv.sAnlage = adsClient.ReadAny(iAnlage_uebertragung, GetType(String), {20}).ToString
@@ -123,7 +123,7 @@ Partial Public Class main
 
 
             Catch ex As Exception
-
+                MessageBox.Show(asSpracharray(78))
             End Try
 
             ' The text boxes are filled even after a failed read, so they may show earlier archive
