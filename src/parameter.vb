@@ -186,7 +186,7 @@ Module Parameter
         ' C - Ventile
         For main.iZaehler = 1 To 50
             main.cb_Ventil_Nummer_C_Ventile.Items.Add(main.asSpracharray(5) & main.iZaehler)
-            main.cb_C_Ventil_Hand.Items.Add(main.asSpracharray(4) & main.iZaehler)
+            main.cb_C_Ventil_Hand.Items.Add(main.asSpracharray(5) & main.iZaehler)
             main.cb_Volumen_Sensor_C_Ventile.Items.Add(main.asSpracharray(6) & main.iZaehler)
             main.cb_Volumen_Sensor_B_Ventile.Items.Add(main.asSpracharray(6) & main.iZaehler)
             ' The C valves get the same 600 defaults, also for numbers 1 to 50.
@@ -647,6 +647,9 @@ Module Parameter
         ' placeholder plus 50 numbered entries.
         main.cb_Ueberlauf_B_Ventile.Items.Clear()                 ' Combobox Füllen
         main.cb_Ueberlauf_C_Ventile.Items.Clear()                 ' Combobox Füllen
+        main.cb_B_Ventil_Hand.Items.Clear()                       ' Combobox Füllen
+        main.cb_C_Ventil_Hand.Items.Clear()                       ' Combobox Füllen
+        main.clb_zu_A_Ventile.Items.Clear()                       ' Combobox Füllen
         main.cb_Sensor_Nummer_Volumen_Sensoren.Items.Clear()      ' Combobox Füllen
         main.tb_Sensor_Nummer_Temperatur_Sensoren.Items.Clear()   ' Combobox Füllen
         main.cb_Volumen_Sensor_C_Ventile.Items.Clear()            ' Combobox Füllen
@@ -808,7 +811,7 @@ Module Parameter
         main.iZaehler = 1
         Do Until main.iZaehler > 50
             main.cb_Ventil_Nummer_C_Ventile.Items.Add(main.asSpracharray(5) & main.iZaehler)
-            main.cb_C_Ventil_Hand.Items.Add(main.asSpracharray(4) & main.iZaehler)
+            main.cb_C_Ventil_Hand.Items.Add(main.asSpracharray(5) & main.iZaehler)
             main.cb_SensorenWW_Nummer.Items.Add("SWW " & main.iZaehler)
             main.cb_Volumen_Sensor_C_Ventile.Items.Add(main.asSpracharray(6) & main.iZaehler)
             main.cb_Volumen_Sensor_B_Ventile.Items.Add(main.asSpracharray(6) & main.iZaehler)
@@ -900,15 +903,13 @@ Module Parameter
         ' After this loop main.iZaehler is left at 52, and the channel loops below leave
         ' main.iZaehler2 at 51.
         main.iZaehler = 0
-        ' The counter starts at 0 here and runs to 51. tb_Sensor_Nummer_Temperatur_Sensoren takes
-        ' 0 to 50 and the two valve lists take 1 to 51. With the placeholder at index 0, the
-        ' sensor list has sensor n at index n + 1, while the valve lists have sensor n at index n.
-        ' Index 1 of the sensor list is sensor 0 here, whereas Parameter_schreiben puts sensor 1
-        ' at that index.
+        ' The counter starts at 0 here and runs to 51. All three lists take sensors 1 to 51, so
+        ' with the placeholder at index 0, index n is sensor n in each of them, as in
+        ' Parameter_schreiben.
         Do Until main.iZaehler > 51
-            ' The cap of 51 keeps this list at 51 numbered entries, 0 to 50.
+            ' The cap of 51 keeps this list at 51 numbered entries, 1 to 51.
             If main.iZaehler < 51 Then
-                main.tb_Sensor_Nummer_Temperatur_Sensoren.Items.Add(main.asSpracharray(6) & main.iZaehler)
+                main.tb_Sensor_Nummer_Temperatur_Sensoren.Items.Add(main.asSpracharray(6) & (main.iZaehler + 1))
             End If
             ' Skipping 0 makes the valve lists start with sensor 1, so they also hold 51 numbered
             ' entries, 1 to 51.
@@ -922,7 +923,7 @@ Module Parameter
         adKanalnummern = 100
 
         main.cb_Geberit_Kanal_Nummer_Entwaesserung.Items.Add("")
-        main.cb_SensorenWW_Kanal.Items.Add("ObroRa.main.Spracharray(2)")
+        main.cb_SensorenWW_Kanal.Items.Add(main.asSpracharray(2))
         main.cb_Kanal_Nummer_A_Ventile.Items.Add("")
         main.cb_Kanal_Nummer_B_Ventile.Items.Add("")
         main.cb_Kanal_Nummer_C_Ventile.Items.Add("")
