@@ -103,17 +103,20 @@ Public Class EntwaesserungTests
                                 With f.ST_Archiv.astEntwaesserungen(7)
                                     .bVentilNummer = 7
                                     .sName = "Keller"
-                                    .audiStartzeitenMontag = {0, 0, 80500, 0, 0}
+                                    .audiStartzeitenMontag = {0, 0, 80500, 63055, 0}
                                 End With
                                 f.Baum_Aktuallisieren()
                             End Sub)
         Assert.Equal("8:5:0", SensorTests.Knoten(f.TreeView1, "\Entwässerung: 7\Startzeiten\" & Programm.Ausfuehren(Function() f.asTage(1)) & "\Intervall 3").Nodes(0).Text)
+        Assert.Equal("6:30:55", SensorTests.Knoten(f.TreeView1, "\Entwässerung: 7\Startzeiten\" & Programm.Ausfuehren(Function() f.asTage(1)) & "\Intervall 4").Nodes(0).Text)
         Dim tnEntwaesserung As TreeNode = SensorTests.Knoten(f.TreeView1, "\Entwässerung: 7\Name\Keller")
         Programm.Ausfuehren(Sub()
                                 f.TreeView1.SelectedNode = tnEntwaesserung
                                 Assert.Same(f.TabPage37, f.tab.SelectedTab)
                                 Assert.Equal(7, f.cb_Geberit_Nummer_Entwaesserung.SelectedIndex)
                                 Assert.Equal("Keller", f.tb_Geberit_Name_Entwaesserung.Text)
+                                f.cb_Geberit_Wochentag_Entwaesserung.SelectedIndex = 1
+                                Assert.Equal({0, 0, 80500, 63055, 0}, SensorTests.Zeiten_angezeigt(Zeitfelder()))
                                 f.ST_Archiv.astEntwaesserungen(7) = New cEntwaesserungen
                             End Sub)
     End Sub

@@ -135,9 +135,14 @@ Public Class SensorTests
                                     f.btnEntfernen_Wochentag_SensorWW.PerformClick()
                                     Assert.Equal({0, 0, 0, 0, 0, 0}, f.ST_Archiv.astTemperaturSensorWarmWasser(5).audiMesszeitenDonnerstag)
                                     Assert.Equal({63000, 120000, 0, 0, 0, 0}, f.ST_Archiv.astTemperaturSensorWarmWasser(5).audiMesszeitenDienstag)
+                                    f.ST_Archiv.astTemperaturSensorWarmWasser(4).audiMesszeitenDonnerstag = {90000, 0, 0, 0, 0, 0}
                                 End Sub)
             Assert.Empty(Klick(f.btnEntfernen_SensorWW))
             Programm.Ausfuehren(Sub()
+                                    ' The selection moves back to sensor 4, whose times stay shown.
+                                    Assert.Equal(4, f.cb_SensorenWW_Nummer.SelectedIndex)
+                                    Assert.Equal({90000, 0, 0, 0, 0, 0}, Zeiten_angezeigt(Zeitfelder()))
+                                    f.ST_Archiv.astTemperaturSensorWarmWasser(4).audiMesszeitenDonnerstag = {0, 0, 0, 0, 0, 0}
                                     With f.ST_Archiv.astTemperaturSensorWarmWasser(5)
                                         Assert.Equal({0, 0, 55, 60, 70}, {CInt(.bSensorNummer), CInt(.bKanalNummer), CInt(.bMinTemperaturschwelle), CInt(.bMaxTemperaturschwelle), CInt(.bThermischeDesinfektion)})
                                         Assert.Equal({0, 0, 0, 0, 0, 0}, .audiMesszeitenDienstag)

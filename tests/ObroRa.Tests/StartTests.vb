@@ -26,14 +26,16 @@ Public Class StartTests
                                                      End Function)
         Dim Umschalten = Function(mi As ToolStripMenuItem) Programm.Ausfuehren(Function()
                                                                                  mi.PerformClick()
-                                                                                 Return f.DateiStripMenuItem.Text & "|" & f.asSpracharray(79) & "|" & f.Button9.Text & "|" & f.bAktuelleSprache & "|" & f.TreeView1.GetNodeCount(True)
+                                                                                 Return f.DateiStripMenuItem.Text & "|" & f.asSpracharray(79) & "|" & f.Button9.Text & "|" & f.bAktuelleSprache & "|" & f.TreeView1.GetNodeCount(True) & "|" & (f.cb_B_Ventil_Hand.Items.Count + f.cb_C_Ventil_Hand.Items.Count + f.clb_zu_A_Ventile.Items.Count)
                                                                              End Function)
+        ' The manual-mode and assignment lists are refilled, not extended, on every switch.
+        Dim iEintraege As Integer = Programm.Ausfuehren(Function() f.cb_B_Ventil_Hand.Items.Count + f.cb_C_Ventil_Hand.Items.Count + f.clb_zu_A_Ventile.Items.Count)
         Try
-            Assert.Equal("File|No connection to the controller.|View 2|2|" & iKnoten, Umschalten(f.EngischToolStripMenuItem))
-            Assert.Equal("File|Pas de connexion à l'automate.|Vue 2|3|" & iKnoten, Umschalten(f.FranzösichToolStripMenuItem))
-            Assert.Equal("File|Sin conexión con el controlador.|Vista 2|4|" & iKnoten, Umschalten(f.SpanischToolStripMenuItem))
+            Assert.Equal("File|No connection to the controller.|View 2|2|" & iKnoten & "|" & iEintraege, Umschalten(f.EngischToolStripMenuItem))
+            Assert.Equal("File|Pas de connexion à l'automate.|Vue 2|3|" & iKnoten & "|" & iEintraege, Umschalten(f.FranzösichToolStripMenuItem))
+            Assert.Equal("File|Sin conexión con el controlador.|Vista 2|4|" & iKnoten & "|" & iEintraege, Umschalten(f.SpanischToolStripMenuItem))
         Finally
-            Assert.Equal("Datei|Keine Verbindung zur Steuerung.|Ansicht 2|1|" & iKnoten, Umschalten(f.DeutschToolStripMenuItem))
+            Assert.Equal("Datei|Keine Verbindung zur Steuerung.|Ansicht 2|1|" & iKnoten & "|" & iEintraege, Umschalten(f.DeutschToolStripMenuItem))
             Programm.Ausfuehren(Sub() f.ST_Archiv.astA_Ventil(3).bVentilNummer = 0)
         End Try
     End Sub

@@ -232,6 +232,8 @@ Public Class VentilTests
         Programm.Ausfuehren(Sub()
                                 f.ST_Archiv.astA_Ventil(29).bVentilNummer = 29
                                 f.ST_Archiv.astA_Ventil(29).bzugeordnetesB_Ventil = 0
+                                f.ST_Archiv.astA_Ventil(33).bVentilNummer = 33
+                                f.ST_Archiv.astA_Ventil(34).bVentilNummer = 34
                             End Sub)
         Programm.Seite(f.TabPage4)
 
@@ -256,6 +258,22 @@ Public Class VentilTests
                                 Assert.Equal({5, 70000, 180}, {CInt(f.ST_Archiv.astA_Ventil(29).bzugeordnetesB_Ventil), f.ST_Archiv.astA_Ventil(29).audiStartzeitenSonntag(0), CInt(f.ST_Archiv.astA_Ventil(29).audiDauerSonntag(0))})
                                 Assert.Equal({"------", "------"}, {f.cb_Kanal_Nummer_B_Ventile.Items(82), f.cb_Kanal_Nummer_A_Ventile.Items(82)})
                                 Assert.Equal(6, f.cb_Ventil_Nummer_B_Ventile.SelectedIndex)
+                            End Sub)
+
+        ' On Monday too, an A valve unchecked in the list gets no times, though it was linked.
+        Assert.Empty(Meldungen(Sub()
+                                   f.ST_Archiv.astA_Ventil(34).bzugeordnetesB_Ventil = 6
+                                   f.cb_Programmtyp_B_Ventile.SelectedIndex = 1
+                                   f.cb_Wochentag_B_Ventile.SelectedIndex = 1
+                                   f.cb_Kanal_Nummer_B_Ventile.SelectedIndex = 89
+                                   f.cb_zugeordnetes_AVentil_B_Ventile.SetItemChecked(33, True)
+                                   f.cb_zugeordnetes_AVentil_B_Ventile.SetItemChecked(34, False)
+                                   f.nud_Startzeit_Stunden_1Intervall_B_Ventile.Value = 7
+                                   f.speichern_b.PerformClick()
+                               End Sub))
+        Programm.Ausfuehren(Sub()
+                                Assert.Equal({70000, 0}, {f.ST_Archiv.astA_Ventil(33).audiStartzeitenMontag(0), f.ST_Archiv.astA_Ventil(34).audiStartzeitenMontag(0)})
+                                Assert.False(f.cb_zugeordnetes_AVentil_B_Ventile.GetItemChecked(34))
                             End Sub)
     End Sub
 
@@ -572,6 +590,18 @@ Public Class VentilTests
                                                      f.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = 10
                                                      f.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = 6
                                                      f.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = 5
+                                                     f.btn_A_Ventile_OK.PerformClick()
+                                                 End Sub))
+        ' Slot 1 runs from 05:59:30 for a minute, past the full hour on which slot 2 starts.
+        Assert.Equal({s125 & "1 & 2"}, Meldungen(Sub()
+                                                     f.cb_Programmtyp_A_Ventile.SelectedIndex = 1
+                                                     f.cb_Kanal_Nummer_A_Ventile.SelectedIndex = 87
+                                                     f.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = 5
+                                                     f.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = 59
+                                                     f.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = 30
+                                                     f.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = 1
+                                                     f.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = 6
+                                                     f.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = 30
                                                      f.btn_A_Ventile_OK.PerformClick()
                                                  End Sub))
         Programm.Ausfuehren(Sub()
