@@ -1,5 +1,5 @@
 ''' <summary>
-''' Empty form that main hides at start (main.2.vb, Neu_Load).
+''' Empty form that main hides at start (main.Formular_Laden.vb, Neu_Load).
 ''' </summary>
 Public Class Form1
     Inherits System.Windows.Forms.Form

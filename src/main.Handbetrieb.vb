@@ -102,7 +102,7 @@ Partial Class main
     End Sub
 
     ''' <summary>
-    ''' The range check of a time field, as its siblings in main.5.vb: above iMax the field turns
+    ''' The range check of a time field, as its siblings in main.Ventil_Eingaben.vb: above iMax the field turns
     ''' red, shows message iMeldung and goes back to 0; else it is white.
     ''' </summary>
     Private Sub Zeitfeld_pruefen(ByVal nud As NumericUpDown, ByVal iMax As Integer, ByVal iMeldung As Integer)
