@@ -11,11 +11,11 @@ Partial Module A_Ventile
 	''' before the call is overwritten.
 	''' </summary>
 	Sub Ventil_Index_Aenderung()
-		Dim iIndex As Integer
+		Dim iErsterTeil As Integer
 		Dim iTag As Integer
-		' iIndex carries the larger unit (hours or minutes) and i_dummy the middle one, so the
+		' iErsterTeil carries the larger unit (hours or minutes) and iZweiterTeil the middle one, so the
 		' smaller unit can be taken as the remainder.
-		Dim i_dummy As Integer
+		Dim iZweiterTeil As Integer
 
 		main.iZaehler = main.cb_Ventil_Nummer_A_Ventile.SelectedIndex
 
@@ -41,10 +41,10 @@ Partial Module A_Ventile
 
 			main.tb_Kommentar_A_Ventile.Text = main.ST_Archiv.astA_Ventil(main.iZaehler).sKommentar
 			main.cb_zugeordnetes_BVentil_A_Ventile.SelectedIndex = Convert.ToInt16(main.ST_Archiv.astA_Ventil(main.iZaehler).bzugeordnetesB_Ventil)
-			iIndex = 0
+			iErsterTeil = 0
 
 		Else
-			iIndex = 0
+			iErsterTeil = 0
 		End If
 
 		' The second-interval flush time starts at 0 here and stays 0 if no weekday block below
@@ -69,39 +69,39 @@ Partial Module A_Ventile
 
 			' The maximum flush time is stored in seconds and shown as minutes plus seconds. For
 			' example, 150 gives 2 minutes and 30 seconds.
-			iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iMaxSpuelzeit) / 60))
-			main.nud_maxSpuelzeit_Minuten_A_Ventile.Value = iIndex
+			iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iMaxSpuelzeit) / 60))
+			main.nud_maxSpuelzeit_Minuten_A_Ventile.Value = iErsterTeil
 
 			' Update() repaints the control at once instead of on a later paint message. The value
 			' is already set by the line above.
 			main.nud_maxSpuelzeit_Minuten_A_Ventile.Update()
 
 
-			i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iMaxSpuelzeit) Mod 60))
+			iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iMaxSpuelzeit) Mod 60))
 
-			main.nud_maxSpuelzeit_Sekunden_A_Ventile.Value = i_dummy
+			main.nud_maxSpuelzeit_Sekunden_A_Ventile.Value = iZweiterTeil
 
 			main.nud_maxSpuelzeit_Sekunden_A_Ventile.Update()
 
 
 
 			'Startzeit Sperrzeit
-			iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_start) / 10000))
+			iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_start) / 10000))
 			' Lock times are stored as one number in the form HHMMSS. For example, 143005 gives 14
 			' hours, then (143005 - 140000) / 100 = 30.05, truncated to 30 minutes, and the
 			' remainder 143005 - 140000 - 3000 = 5 seconds.
-			main.nud_Sperrzeit_Start_Stunden_A_Ventile.Value = iIndex
-			i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_start - (iIndex * 10000)) / 100))
-			main.nud_Sperrzeit_Start_MInuten_A_Ventile.Value = i_dummy
-			main.nud_Sperrzeit_Start_Sekunden_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_start - (iIndex * 10000) - (i_dummy * 100)))
+			main.nud_Sperrzeit_Start_Stunden_A_Ventile.Value = iErsterTeil
+			iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_start - (iErsterTeil * 10000)) / 100))
+			main.nud_Sperrzeit_Start_MInuten_A_Ventile.Value = iZweiterTeil
+			main.nud_Sperrzeit_Start_Sekunden_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_start - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 			'Endzeit Sperrzeit
-			iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_stopp) / 10000))
+			iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_stopp) / 10000))
 			' Same HHMMSS split as the start time, applied to the end of the lock time.
-			main.nud_Sperrzeit_End_Stunden_A_Ventile.Value = iIndex
-			i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_stopp - (iIndex * 10000)) / 100))
-			main.nud_Sperrzeit_End_Minuten_A_Ventile.Value = i_dummy
-			main.nud_Sperrzeit_End_Sekunden_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_stopp - (iIndex * 10000) - (i_dummy * 100)))
+			main.nud_Sperrzeit_End_Stunden_A_Ventile.Value = iErsterTeil
+			iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_stopp - (iErsterTeil * 10000)) / 100))
+			main.nud_Sperrzeit_End_Minuten_A_Ventile.Value = iZweiterTeil
+			main.nud_Sperrzeit_End_Sekunden_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).iSperrzeit_stopp - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 			'Temparaturdifferenz Start-Stopp Absolut
 			If (main.ST_Archiv.astA_Ventil(main.iZaehler).iTAbsolut = 1) Then
@@ -121,45 +121,45 @@ Partial Module A_Ventile
 				' Fix is needed because "/" returns a Double, and an implicit conversion to
 				' Integer rounds instead of truncating. For example, 235959 / 10000 = 23.5959
 				' would become 24 instead of 23.
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(0)) / 10000))
-				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iIndex
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(0)) / 10000))
+				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iErsterTeil
 				' Subtracting the hours first leaves MMSS. For example, 143005 - 140000 = 3005,
 				' and 3005 / 100 = 30.05 truncates to 30 minutes.
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(0) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = i_dummy
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(0) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = iZweiterTeil
 				' Seconds are what remains after hours and minutes are removed.
 				' NumericUpDown.Value throws ArgumentOutOfRangeException if the result lies
 				' outside the control's Minimum..Maximum, so stored values must fit the ranges set
 				' on these controls.
-				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(0) - (iIndex * 10000) - (i_dummy * 100)))
+				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(0) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(1)) / 10000))
-				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(1) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(1) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(1)) / 10000))
+				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(1) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(1) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(2)) / 10000))
-				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(2) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(2)) / 10000))
+				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = iZweiterTeil
 				' The third to fifth intervals use controls named Startzeit_sekunden_a_3,
 				' Startzeit_stunden_a_4, Startzeit_sekunden_a_4 and Startzeit_sekunden_a_5 in
 				' place of the nud_... names. Any search for these controls has to cover both
 				' naming forms.
-				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(2) - (iIndex * 10000) - (i_dummy * 100)))
+				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(3)) / 10000))
-				main.Startzeit_stunden_a_4.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(3) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(3) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(3)) / 10000))
+				main.Startzeit_stunden_a_4.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(3) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(3) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(4)) / 10000))
-				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(4) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(4) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(4)) / 10000))
+				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(4) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSonntag(4) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 				'Sonntag(0) Dauer
 				main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerSonntag(0)) / 60)
@@ -180,40 +180,40 @@ Partial Module A_Ventile
 				main.nud_Dauer_Sekunden_5Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerSonntag(4)) Mod 60)
 
 				'Spülzeit' geändert!!!
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(0)) / 60))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(0)) / 60))
 				' The per-interval flush times are also stored in seconds and split the same way.
 				' For example, 90 gives 1 minute and 30 seconds.
-				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(0)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = i_dummy
+				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(0)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(1)) / 60))
-				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iIndex
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(1)) / 60))
+				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iErsterTeil
 
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(1)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = i_dummy
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(1)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = iZweiterTeil
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(2)) / 60))
-				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(2)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(2)) / 60))
+				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(2)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = iZweiterTeil
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(4)) / 60))
-				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(4)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(4)) / 60))
+				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSonntag(4)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = iZweiterTeil
 
 				'Spülmemge
 				main.nud_Spuelmenge_1Intervall_A_Ventile.Value = CInt(main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelmengeSonntag(0))
@@ -230,35 +230,35 @@ Partial Module A_Ventile
 			If main.iZaehler2 = 1 Then
 				' Same decoding as the Sunday block, read from the Montag arrays. Every change to
 				' the field layout or the controls has to be repeated in all seven day blocks.
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(0)) / 10000))
-				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(0) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(0) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(0)) / 10000))
+				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(0) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(0) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(1)) / 10000))
-				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(1) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(1) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(1)) / 10000))
+				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(1) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(1) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(2)) / 10000))
-				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(2) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(2) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(2)) / 10000))
+				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(3)) / 10000))
-				main.Startzeit_stunden_a_4.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(3) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(3) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(3)) / 10000))
+				main.Startzeit_stunden_a_4.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(3) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(3) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(4)) / 10000))
-				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(4) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(4) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(4)) / 10000))
+				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(4) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMontag(4) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 				'Montag(1) Dauer
 				main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerMontag(0)) / 60)
@@ -277,41 +277,41 @@ Partial Module A_Ventile
 				main.nud_Dauer_Sekunden_5Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerMontag(4)) Mod 60)
 
 				'Spülzeit' geändert!!!
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(0)) / 60))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(0)) / 60))
 
-				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(0)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = i_dummy
-
-
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(1)) / 60))
-				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(1)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = i_dummy
+				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(0)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(2)) / 60))
-				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(2)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(1)) / 60))
+				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(1)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(2)) / 60))
+				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(2)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(4)) / 60))
-				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(4)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
+
+
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(4)) / 60))
+				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMontag(4)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = iZweiterTeil
 
 				'Spülmemge
 				main.nud_Spuelmenge_1Intervall_A_Ventile.Value = CInt(main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelmengeMontag(0))
@@ -326,35 +326,35 @@ Partial Module A_Ventile
 
 			If main.iZaehler2 = 2 Then
 				' Same decoding as the Sunday block, read from the Dienstag arrays.
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(0)) / 10000))
-				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(0) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(0) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(0)) / 10000))
+				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(0) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(0) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(1)) / 10000))
-				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(1) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(1) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(1)) / 10000))
+				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(1) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(1) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(2)) / 10000))
-				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(2) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(2) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(2)) / 10000))
+				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(3)) / 10000))
-				main.Startzeit_stunden_a_4.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(3) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(3) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(3)) / 10000))
+				main.Startzeit_stunden_a_4.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(3) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(3) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(4)) / 10000))
-				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(4) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(4) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(4)) / 10000))
+				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(4) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDienstag(4) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 				'Dienstag(2) Dauer
 				main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerDienstag(0)) / 60)
@@ -373,40 +373,40 @@ Partial Module A_Ventile
 				main.nud_Dauer_Sekunden_5Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerDienstag(4)) Mod 60)
 
 				'Spülzeit() geändert!!!
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(0)) / 60))
-				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(0)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(0)) / 60))
+				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(0)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(1)) / 60))
-				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(1)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(1)) / 60))
+				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(1)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(2)) / 60))
-				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(2)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(2)) / 60))
+				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(2)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) Mod 60)
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(3)) Mod 60)
 
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(4)) / 60))
-				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(4)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(4)) / 60))
+				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDienstag(4)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = iZweiterTeil
 
 
 				'Spülmemge
@@ -421,37 +421,37 @@ Partial Module A_Ventile
 			'Mittwoch(3) Startzeit
 			If main.iZaehler2 = 3 Then
 				' Same decoding as the Sunday block, read from the Mittwoch arrays.
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(0)) / 10000))
-				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(0) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(0) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(0)) / 10000))
+				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(0) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(0) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(1)) / 10000))
-				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(1) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(1) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(1)) / 10000))
+				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(1) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(1) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(2)) / 10000))
-				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(2) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(2) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(2)) / 10000))
+				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(3)) / 10000))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(3)) / 10000))
 
-				main.Startzeit_stunden_a_4.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(3) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(3) - (iIndex * 10000) - (i_dummy * 100)))
+				main.Startzeit_stunden_a_4.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(3) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(3) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(4)) / 10000))
-				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(4) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(4) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(4)) / 10000))
+				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(4) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenMittwoch(4) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 				'Mittwoch(3) Dauer
 				main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerMittwoch(0)) / 60)
@@ -470,41 +470,41 @@ Partial Module A_Ventile
 				main.nud_Dauer_Sekunden_5Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerMittwoch(4)) Mod 60)
 
 				'Spülzeit() geändert!!!
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(0)) / 60))
-				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(0)) Mod 60)
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(0)) / 60))
+				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(0)) Mod 60)
 
-				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = i_dummy
-
-
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(1)) / 60))
-				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(1)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = i_dummy
+				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(2)) / 60))
-				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(2)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(1)) / 60))
+				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(1)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(2)) / 60))
+				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(2)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(4)) / 60))
-				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(4)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
+
+
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(4)) / 60))
+				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitMittwoch(4)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = iZweiterTeil
 
 				'Spülmemge
 				main.nud_Spuelmenge_1Intervall_A_Ventile.Value = CInt(main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelmengeMittwoch(0))
@@ -518,36 +518,36 @@ Partial Module A_Ventile
 			'Donnerstag(4) Startzeit
 			If main.iZaehler2 = 4 Then
 				' Same decoding as the Sunday block, read from the Donnerstag arrays.
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(0)) / 10000))
-				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(0) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(0) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(0)) / 10000))
+				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(0) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(0) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(1)) / 10000))
-				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(1) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(1) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(1)) / 10000))
+				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(1) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(1) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(2)) / 10000))
-				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(2) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(2) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(2)) / 10000))
+				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(3)) / 10000))
-				main.Startzeit_stunden_a_4.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(3) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(3) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(3)) / 10000))
+				main.Startzeit_stunden_a_4.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(3) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(3) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(4)) / 10000))
-				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(4) - (iIndex * 10000)) / 100))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(4)) / 10000))
+				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(4) - (iErsterTeil * 10000)) / 100))
 
-				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(4) - (iIndex * 10000) - (i_dummy * 100)))
+				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenDonnerstag(4) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 				'Donnerstag(4) Dauer
 				main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerDonnerstag(0)) / 60)
@@ -566,40 +566,40 @@ Partial Module A_Ventile
 				main.nud_Dauer_Sekunden_5Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerDonnerstag(4)) Mod 60)
 
 				'Spülzeit() geändert!!!
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(0)) / 60))
-				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(0)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(0)) / 60))
+				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(0)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(1)) / 60))
-				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(1)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(1)) / 60))
+				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(1)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(2)) / 60))
-				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(2)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(2)) / 60))
+				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(2)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(4)) / 60))
-				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(4)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(4)) / 60))
+				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitDonnerstag(4)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = iZweiterTeil
 
 				'Spülmemge
 				main.nud_Spuelmenge_1Intervall_A_Ventile.Value = CInt(main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelmengeDonnerstag(0))
@@ -613,36 +613,36 @@ Partial Module A_Ventile
 			'Freitag(5) Startzeit
 			If main.iZaehler2 = 5 Then
 				' Same decoding as the Sunday block, read from the Freitag arrays.
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(0)) / 10000))
-				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(0) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(0) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(0)) / 10000))
+				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(0) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(0) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(1)) / 10000))
-				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(1) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(1) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(1)) / 10000))
+				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(1) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(1) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(2)) / 10000))
-				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(2) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(2) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(2)) / 10000))
+				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(3)) / 10000))
-				main.Startzeit_stunden_a_4.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(3) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(3) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(3)) / 10000))
+				main.Startzeit_stunden_a_4.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(3) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(3) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(4)) / 10000))
-				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(4) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(4) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(4)) / 10000))
+				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(4) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenFreitag(4) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 				'Freitag(5) Dauer
 				main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerFreitag(0)) / 60)
@@ -661,40 +661,40 @@ Partial Module A_Ventile
 				main.nud_Dauer_Sekunden_5Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerFreitag(4)) Mod 60)
 
 				'Spülzeit() geändert!!!
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(0)) / 60))
-				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(0)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(0)) / 60))
+				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(0)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(1)) / 60))
-				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(1)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(1)) / 60))
+				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(1)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(2)) / 60))
-				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(2)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(2)) / 60))
+				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(2)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(4)) / 60))
-				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(4)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(4)) / 60))
+				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitFreitag(4)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = iZweiterTeil
 
 				'Spülmemge
 				main.nud_Spuelmenge_1Intervall_A_Ventile.Value = CInt(main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelmengeFreitag(0))
@@ -707,35 +707,35 @@ Partial Module A_Ventile
 			If main.iZaehler2 = 6 Then
 
 				' Same decoding as the Sunday block, read from the Samstag arrays.
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(0)) / 10000))
-				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(0) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(0) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(0)) / 10000))
+				main.nud_Startzeit_Stunden_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(0) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_1Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(0) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(1)) / 10000))
-				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(1) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = i_dummy
-				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(1) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(1)) / 10000))
+				main.nud_Startzeit_Stunden_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(1) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_2Intervall_A_Ventile.Value = iZweiterTeil
+				main.nud_Startzeit_Sekunden_2Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(1) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(2)) / 10000))
-				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(2) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(2) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(2)) / 10000))
+				main.nud_Startzeit_Stunden_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_3Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_3.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(3)) / 10000))
-				main.Startzeit_stunden_a_4.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(3) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(3) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(3)) / 10000))
+				main.Startzeit_stunden_a_4.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(3) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_4Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_4.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(3) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(4)) / 10000))
-				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(4) - (iIndex * 10000)) / 100))
-				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = i_dummy
-				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(4) - (iIndex * 10000) - (i_dummy * 100)))
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(4)) / 10000))
+				main.nud_Startzeit_Stunden_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(4) - (iErsterTeil * 10000)) / 100))
+				main.nud_Startzeit_Minuten_5Intervall_A_Ventile.Value = iZweiterTeil
+				main.Startzeit_sekunden_a_5.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiStartzeitenSamstag(4) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 
 				'Samstag(6) Dauer
 				main.nud_Dauer_Minuten_1Intervall_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiDauerSamstag(0)) / 60)
@@ -755,38 +755,38 @@ Partial Module A_Ventile
 
 
 				'Spülzeit() geändert!!!
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(0)) / 60))
-				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(0)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(0)) / 60))
+				main.nud_maxSpuelzeit_Minuten_1Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(0)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_1Intervall_A_Ventile.Value = iZweiterTeil
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(1)) / 60))
-				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(1)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(1)) / 60))
+				main.nud_maxSpuelzeit_Minuten_2Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(1)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_2Intervall_A_Ventile.Value = iZweiterTeil
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(2)) / 60))
-				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(2)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = i_dummy
-
-
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(2)) / 60))
+				main.nud_maxSpuelzeit_Minuten_3Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(2)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_3Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) / 60))
-				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
 
 
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(4)) / 60))
-				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iIndex
-				i_dummy = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(4)) Mod 60)
-				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = i_dummy
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) / 60))
+				main.nud_maxSpuelzeit_Minuten_4Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(3)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_4Intervall_A_Ventile.Value = iZweiterTeil
+
+
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(4)) / 60))
+				main.nud_maxSpuelzeit_Minuten_5Intervall_A_Ventile.Value = iErsterTeil
+				iZweiterTeil = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).audiSpuelzeitSamstag(4)) Mod 60)
+				main.nud_maxSpuelzeit_Sekunden_5Intervall_A_Ventile.Value = iZweiterTeil
 
 
 				'Spülmemge
@@ -830,27 +830,27 @@ Partial Module A_Ventile
 		' fixed default values are shown instead.
 		If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 0 Then
 			' The routine start uses the same HHMMSS form. Up to 999 there is no hour part, and
-			' iIndex is taken as 0 for the arithmetic below. For example, 945 gives 0 hours,
+			' iErsterTeil is taken as 0 for the arithmetic below. For example, 945 gives 0 hours,
 			' Fix(945 / 100) = 9 minutes and 945 - 900 = 45 seconds.
 			If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 999 Then
-				iIndex = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2)) / 10000))
-				main.nud_Routine_Startzeit_Stunden_A_Ventile.Value = iIndex
+				iErsterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2)) / 10000))
+				main.nud_Routine_Startzeit_Stunden_A_Ventile.Value = iErsterTeil
 			Else
-				iIndex = 0
+				iErsterTeil = 0
 				main.nud_Routine_Startzeit_Stunden_A_Ventile.Value = 0
 			End If
 			' Minutes are only split out when the value has at least three digits. For
 			' example, 1530 gives 0 hours, 15 minutes and 30 seconds.
 			If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 99 Then
-				i_dummy = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iIndex * 10000)) / 100))
-				main.nud_Routine_Startzeit_Minuten_A_Ventile.Value = i_dummy
+				iZweiterTeil = (Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iErsterTeil * 10000)) / 100))
+				main.nud_Routine_Startzeit_Minuten_A_Ventile.Value = iZweiterTeil
 			Else
-				i_dummy = 0
+				iZweiterTeil = 0
 				main.nud_Routine_Startzeit_Minuten_A_Ventile.Value = 0
 			End If
 
 			If main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) > 0 Then
-				main.nud_Routine_Startzeit_Sekunden_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iIndex * 10000) - (i_dummy * 100)))
+				main.nud_Routine_Startzeit_Sekunden_A_Ventile.Value = Fix((main.ST_Archiv.astA_Ventil(main.iZaehler).aiStartzeitRoutine(main.iZaehler2) - (iErsterTeil * 10000) - (iZweiterTeil * 100)))
 			End If
 
 			' The routine duration is stored in seconds. For example, 600 gives 10 minutes and 0

@@ -9,7 +9,7 @@ Partial Module B_Ventile
     ''' The shared fields main.iZaehler (valve) and main.iZaehler2 (day) are overwritten and keep
     ''' their last values after the call.
     ''' </summary>
-    Public Sub irgendwas_mit_index()
+    Public Sub Ventil_Vorladen()
         main.iZaehler = 0
         ' SelectedIndex is -1 when no valve is chosen. The value is used directly as the index
         ' into astB_Ventil, so every read below sits behind a test for a value above 0, and entry

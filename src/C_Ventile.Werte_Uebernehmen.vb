@@ -652,15 +652,15 @@ Module C_Ventile
                     ' Reused here for the C channel index.
                     bystNummer_C_Ventil = main.cb_Kanal_Nummer_C_Ventile.SelectedIndex
                     If iVentilNummer_auslesen_C <= 50 Then
-                        Dim Test As Byte
+                        Dim bKanal_naechstes_Ventil As Byte
                         ' The valve index here is already the advanced one, so this reads the
                         ' entry after the newly selected valve.
                         If iVentilNummer_auslesen_C < 50 Then
-                            Test = main.ST_Archiv.astC_Ventil(iVentilNummer_auslesen_C + 1).bKanalNummer
+                            bKanal_naechstes_Ventil = main.ST_Archiv.astC_Ventil(iVentilNummer_auslesen_C + 1).bKanalNummer
                         End If
-                        ' Test stays 0 when the index is 50, because there is no entry 51 to read.
+                        ' bKanal_naechstes_Ventil stays 0 when the index is 50, because there is no entry 51 to read.
                         ' In that case the channel always advances.
-                        If Test = 0 Or iVentilNummer_auslesen_C = 50 Then 'Kanal inkrementieren, wenn für das nächste Ventil noch keine Kanalnummer abgespeichert ist
+                        If bKanal_naechstes_Ventil = 0 Or iVentilNummer_auslesen_C = 50 Then 'Kanal inkrementieren, wenn für das nächste Ventil noch keine Kanalnummer abgespeichert ist
                             ' The channel index stops at 110.
                             If bystNummer_C_Ventil < 110 Then main.cb_Kanal_Nummer_C_Ventile.SelectedIndex = bystNummer_C_Ventil + 1
                         End If

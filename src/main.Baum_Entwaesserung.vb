@@ -18,12 +18,12 @@ Partial Public Class main
 
     Dim ii As Integer
 
-    ' bEntwässerung is Integer scratch holding one time part at a time before it is copied into
+    ' iZeitteil is Integer scratch holding one time part at a time before it is copied into
     ' the named part variables.
-    Dim bEntwässerung As Integer
-    Dim bSonntagEIN1 As Integer
-    Dim bMontagEIN1 As Integer
-    Dim bDienstagEIN1 As Integer
+    Dim iZeitteil As Integer
+    Dim iStunden As Integer
+    Dim iMinuten As Integer
+    Dim iSekunden As Integer
     Dim i As Integer
     Dim b As Integer
 
@@ -99,18 +99,18 @@ Partial Public Class main
 
            ' Each start time is stored as a decimal HHMMSS number. Worked example: 143025 / 10000
            ' = 14.3025, and Fix gives 14 as the hour part.
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) / 10000.0)
-           ' Here bSonntagEIN1 takes the hour part, bMontagEIN1 the minute part and bDienstagEIN1
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) / 10000.0)
+           ' Here iStunden takes the hour part, iMinuten the minute part and iSekunden
            ' the seconds. This is the same for all seven day blocks, not only the Sonntag one.
-           bSonntagEIN1 = bEntwässerung
+           iStunden = iZeitteil
            ' Continuing the example: 143025 - 140000 = 3025, and 3025 / 100 gives 30 as the minute
            ' part.
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
            ' Continuing the example: 143025 - 140000 - 3000 = 25 as the seconds part. The three
-           ' parts reuse bEntwässerung as scratch, so the order of these assignments matters.
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           ' parts reuse iZeitteil as scratch, so the order of these assignments matters.
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(0) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            ' The label keeps the slot's position, 1 to 5, even when earlier slots are empty. The
            ' node index iZaehler2 counts only the filled slots. For example, with slot 1 empty and
@@ -119,7 +119,7 @@ Partial Public Class main
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 1")
            ' The parts are joined with ":" and no zero padding, so 80500 is shown as "8:5:0" and
            ' 143025 as "14:30:25".
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
 
            ' This increment keeps iZaehler2 pointing at the next slot node. Without it, the next
            ' filled slot's time would be hung under this slot's node.
@@ -129,57 +129,57 @@ Partial Public Class main
           ' Slots appear in slot order as stored; the times are not sorted by time of day.
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(1) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 2")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
 
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(2) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 3")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
 
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(3) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 4")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
 
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSonntag(4) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 5")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
 
            iZaehler2 = iZaehler2 + 1
           End If
@@ -188,67 +188,67 @@ Partial Public Class main
          If b = 1 Then
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(0) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 1")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(1) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 2")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(2) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 3")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(3) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 4")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMontag(4) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 5")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
          End If
@@ -256,67 +256,67 @@ Partial Public Class main
          If b = 2 Then
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(0) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 1")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(1) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 2")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(2) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 3")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(3) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 4")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDienstag(4) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 5")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
          End If
@@ -324,134 +324,134 @@ Partial Public Class main
          If b = 3 Then
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(0) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 1")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(1) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 2")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(2) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 3")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(3) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 4")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenMittwoch(4) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 5")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
          End If
 
          If b = 4 Then
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) > 0 Then
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(0) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 1")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(1) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 2")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(2) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 3")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(3) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 4")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenDonnerstag(4) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 5")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
          End If
@@ -459,67 +459,67 @@ Partial Public Class main
          If b = 5 Then
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(0) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 1")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(1) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 2")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(2) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 3")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(3) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 4")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenFreitag(4) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 5")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
          End If
@@ -527,67 +527,67 @@ Partial Public Class main
          If b = 6 Then
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(0) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 1")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(1) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 2")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(2) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 3")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(3) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 4")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
           If ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) > 0 Then
 
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) / 10000.0)
-           bSonntagEIN1 = bEntwässerung
-           bEntwässerung = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) - (bEntwässerung * 10000)) / 100.0)
-           bMontagEIN1 = bEntwässerung
-           bEntwässerung = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) - (bSonntagEIN1 * 10000)) - (bMontagEIN1 * 100)
-           bDienstagEIN1 = bEntwässerung
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) / 10000.0)
+           iStunden = iZeitteil
+           iZeitteil = Fix((ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) - (iZeitteil * 10000)) / 100.0)
+           iMinuten = iZeitteil
+           iZeitteil = Fix(ST_Archiv.astEntwaesserungen(iZaehler).audiStartzeitenSamstag(4) - (iStunden * 10000)) - (iMinuten * 100)
+           iSekunden = iZeitteil
 
            TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes.Add(asSpracharray(61) & " 5")
-           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(bSonntagEIN1 & ":" & bMontagEIN1 & ":" & bDienstagEIN1))
+           TreeView1.Nodes(0).Nodes(5).Nodes(ii).Nodes(3).Nodes(b).Nodes(iZaehler2).Nodes.Add(New TreeNode(iStunden & ":" & iMinuten & ":" & iSekunden))
            iZaehler2 = iZaehler2 + 1
           End If
          End If

@@ -83,8 +83,8 @@ Partial Public Class main
         Dim score_file As StreamWriter
         Dim exists As Boolean
         Dim XmlS As XmlSerializer
-        Dim vvv As Boolean
-        Dim vvv2 As Integer
+        Dim bControl_vorhanden As Boolean
+        Dim iVergleich As Integer
         For iZaehler = 1 To 3050
             ' Index 0 is never filled here; every loop starts at 1.
             astSprachen(iZaehler) = New cSprachen
@@ -158,23 +158,23 @@ Partial Public Class main
             ' A missing English text ("" or "0") is filled from any entry with the same German
             ' text; with several matches the last one wins.
             If astSprachen(iZaehler).Englisch = "" Or astSprachen(iZaehler).Englisch = "0" Then
-                For vvv2 = 1 To 3050
-                    If astSprachen(iZaehler).Deutsch = astSprachen(vvv2).Deutsch Then
-                        If astSprachen(vvv2).Englisch = "" Or astSprachen(vvv2).Englisch = "0" Then
+                For iVergleich = 1 To 3050
+                    If astSprachen(iZaehler).Deutsch = astSprachen(iVergleich).Deutsch Then
+                        If astSprachen(iVergleich).Englisch = "" Or astSprachen(iVergleich).Englisch = "0" Then
                         Else
-                            astSprachen(iZaehler).Englisch = astSprachen(vvv2).Englisch
+                            astSprachen(iZaehler).Englisch = astSprachen(iVergleich).Englisch
                         End If
                     End If
                 Next
             End If
 
-            vvv = False
+            bControl_vorhanden = False
             For Each c As Control In CollectedControls(Me)
                 If astSprachen(iZaehler).Control = c.Name Then
-                    vvv = True
+                    bControl_vorhanden = True
                 End If
             Next
-            If vvv = False Then
+            If bControl_vorhanden = False Then
                 ' Entries 1 to 201 hold message texts that belong to no control, so only entries
                 ' above 201 are cleared when no control carries their name.
                 If iZaehler > 201 Then

@@ -17,7 +17,7 @@ Partial Public Class main
         ' This call runs for every selection. The index change only runs from index 1 up, because
         ' index 0 is not loaded as a B valve. ToolStripButton3 also moves the selection away from
         ' 0.
-        B_Ventile.irgendwas_mit_index()
+        B_Ventile.Ventil_Vorladen()
         If cb_Ventil_Nummer_B_Ventile.SelectedIndex >= 1 Then
             B_Ventile.Ventil_Index_Aenderung()
         End If
