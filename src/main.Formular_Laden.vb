@@ -329,8 +329,8 @@ Fehler:
         End If
 
         If (teilerMinuten + teilerRest) > 59 Then
-            Minuten = teilerMinuten + teilerRest - 60
-            Stunden = teilerHauser + 1
+            Minuten = (teilerMinuten + teilerRest) Mod 60
+            Stunden = teilerHauser + Fix((teilerMinuten + teilerRest) / 60)
         Else
             Minuten = teilerMinuten + teilerRest
             Stunden = teilerHauser

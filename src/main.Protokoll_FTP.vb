@@ -507,10 +507,10 @@ Partial Public Class main
         cliste = sHelp.ToCharArray()
         '**********    HEX in sTx kodieren
         For Zaehler As Integer = 1 To txt.TextLength      'unterschiede zwischen Zaehler und char-liste prüfen
-            ' Each character becomes its UTF-16 code in hex without separator or padding. For
-            ' example, "A" gives "41" and "é" gives "E9". A character below 16 yields one digit
-            ' and one above 255 yields three or four.
-            sTx += Hex(AscW(cliste(Zaehler - 1)))
+            ' Each character becomes its UTF-16 code in hex without separator, padded to two
+            ' digits. For example, "A" gives "41", a tab "09" and "é" "E9". One above 255 yields
+            ' three or four.
+            sTx += Hex(AscW(cliste(Zaehler - 1))).PadLeft(2, "0"c)
         Next Zaehler
 
 
@@ -522,17 +522,18 @@ Partial Public Class main
         sTx += "/"
 
 
-        iLen = sTx.Length
+        ' The length counts every character between Chr(2) and Chr(3): Chr(2) is left out and the
+        ' two checksum characters are counted.
+        iLen = sTx.Length + 1
 
         char_liste = sTx.ToCharArray
 
         MsgBox("Laenge " + CStr(iLen))
 
         ' Writes the length as five decimal digits at indexes 4 to 8, adding 48 to get the digit
-        ' character. For example, iLen 1234 gives "0","1","2","3","4". The count includes Chr(2)
-        ' and everything up to the last "/", but not the checksum, Chr(3) or the optional CR. Five
-        ' digits hold at most 99999.
-        If iLen > 9999 Then                        'laengeninfo 4.stellen ohne Prüfzeichen                  
+        ' character. For example, iLen 1234 gives "0","1","2","3","4". Chr(3) and the optional CR
+        ' are not counted. Five digits hold at most 99999.
+        If iLen > 9999 Then                        'laengeninfo 4.stellen mit Prüfzeichen                  
             iHelp = Fix(iLen / 10000)
             char_liste(4) = ChrW(iHelp + 48)
             iLen = iLen - (iHelp * 10000)
@@ -590,16 +591,6 @@ Partial Public Class main
         ' "E8".
         iKS = iKS And 255
         MsgBox("Cks Hex: " + CStr(iKS))
-
-
-        If iKS > 16 Then
-            char_liste(8) = ChrW(iHelp + 49)
-            iKS = 0
-            For Zaehler As Integer = 2 To sTx.Length
-                iKS = iKS + AscW(char_liste(Zaehler - 1))
-            Next Zaehler
-            iKS = iKS And 255
-        End If
 
         sTx = New String(char_liste)
         ' The checksum is padded to two hex characters, so a value below 16 gets a leading zero.

@@ -158,18 +158,19 @@ Partial Public Class main
             sits = sSMS_Texte
 
             abInhalt1 = sits.ToCharArray()
-            ' Each character becomes its code in uppercase hex with no padding: "A" gives 41, but
-            ' a code below 16 gives a single digit.
+            ' Each character becomes its code as two uppercase hex digits: "A" gives 41 and a line
+            ' break gives 0A.
             For i = 1 To sSMS_Texte.Length
                 'Hex-Wandlung der Nutdaten
 
-                sSmsText = sSmsText & Hex(AscW(abInhalt1(i - 1)))
+                sSmsText = sSmsText & Hex(AscW(abInhalt1(i - 1))).PadLeft(2, "0"c)
             Next
             sSmsText = sSmsText & "/"
 
-            ' Taken before the checksum and ETX are added, so the length field does not count
-            ' them.
-            iSMS_laenge = sSmsText.Length
+            ' Taken before the checksum and ETX are added. The length field counts every
+            ' character between STX and ETX, so STX is left out and the two checksum characters
+            ' are counted.
+            iSMS_laenge = sSmsText.Length + 1
 
             abInhalt = sSmsText.ToCharArray
 
@@ -226,19 +227,11 @@ Partial Public Class main
             Next
             abInhalt = sSmsText.ToCharArray
             iTemp2 = iTemp2 And 255
-            If iTemp2 > 16 Then
-                abInhalt(8) = ChrW(iTemp + 49)
-                iTemp2 = 0
-                For i = 2 To sSmsText.Length
-                    iTemp2 = iTemp2 + AscW(abInhalt(i - 1))
-                Next
-                iTemp2 = iTemp2 And 255
-            End If
 
             sSmsText = New String(abInhalt)
 
-            ' Hex does not pad, so a checksum below 16 adds only one character.
-            sSmsText = sSmsText & Hex(iTemp2)
+            ' The checksum is padded to two hex characters, so a value below 16 gets a leading zero.
+            sSmsText = sSmsText & Hex(iTemp2).PadLeft(2, "0"c)
             sSmsText = sSmsText & Chr(3)    '03 = ETX
 
             moRS232.PurgeBuffer(Rs232.PurgeBuffers.RXClear Or Rs232.PurgeBuffers.TxClear)

@@ -98,15 +98,15 @@ Partial Public Class main
             Dim reader As New XmlSerializer(astSprachen.GetType)
             Using file As New System.IO.StreamReader(sDateiname)
                 ' Deserialize replaces the whole array, and every loop below indexes up to 3050, so
-                ' the file must hold at least 3051 entries. If loading fails, the fresh empty entries
-                ' made above stay and are written back at the end, keeping only the texts of the
-                ' controls found now.
+                ' the file must hold at least 3051 entries. If there is no file, the fresh empty
+                ' entries made above are written at the end, with the texts of the controls found now.
                 astSprachen = reader.Deserialize(file)
             End Using
         Catch ex As Exception
             ' asSpracharray is refreshed only after this point, so this message uses the texts
-            ' loaded earlier.
+            ' loaded earlier. A file that exists but cannot be read is left as it is.
             MessageBox.Show(asSpracharray(23))
+            If Len(Dir(sDateiname, FileAttribute.Normal)) > 0 Then Exit Sub
         End Try
 
 
@@ -242,7 +242,9 @@ Partial Public Class main
             End Try
 
             Try
-                ST_Archiv.astEntwaesserungen(iZaehler) = DirectCast(adsClient.ReadAny(aiEntwaesserungen_uebertragung(iZaehler), ST_Archiv.astEntwaesserungen(1).GetType), cEntwaesserungen)
+                For iZaehler = 1 To 50
+                    ST_Archiv.astEntwaesserungen(iZaehler) = DirectCast(adsClient.ReadAny(aiEntwaesserungen_uebertragung(iZaehler), ST_Archiv.astEntwaesserungen(1).GetType), cEntwaesserungen)
+                Next
             Catch ex As Exception
                 MessageBox.Show(asSpracharray(78))
             End Try

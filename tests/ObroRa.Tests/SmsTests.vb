@@ -93,11 +93,16 @@ Public Class SmsTests
     <Fact>
     Public Sub Ein_Alarm_waehlt_und_sendet_die_Meldung_an_das_Modem()
         Dim f As main = Programm.Fenster
+        Programm.Ausfuehren(Sub() f.tb_Absender_SMS.Text = "Anlage")
         Dim lsMeldungen As List(Of String) = Alarm(100)
         Assert.Empty(lsMeldungen)
         Assert.Equal(CByte(0), f.bSMS_Alarm)
-        Dim sText As String = String.Concat(f.asSpracharray(104).Select(Function(c) Hex(AscW(c))))
-        Assert.Matches("^atdt001722278020\r\x0201/\d{5}/O/01/01701234567/Telviro//3/" & sText & "/[0-9A-F]{1,2}\x03\r$", Empfangen(ChrW(3) & vbCr))
+        Dim sText As String = String.Concat(f.asSpracharray(104).Select(Function(c) Hex(AscW(c)).PadLeft(2, "0"c)))
+        Dim sEmpfangen As String = Empfangen(ChrW(3) & vbCr)
+        Assert.Matches("^atdt001722278020\r\x0201/\d{5}/O/01/01701234567/Anlage//3/" & sText & "/[0-9A-F]{2}\x03\r$", sEmpfangen)
+        ' The length field counts every character between STX and ETX, the checksum included.
+        Dim sRahmen As String = sEmpfangen.Substring(sEmpfangen.IndexOf(ChrW(2))).TrimEnd(vbCr)
+        Assert.Equal(sRahmen.Length - 2, CInt(sRahmen.Substring(4, 5)))
     End Sub
 
     ''' <summary>The port's own buttons sit on Panel67, which the program hides at start (Parameter); shown here.</summary>
@@ -113,13 +118,18 @@ Public Class SmsTests
         Assert.Equal({"Port available"}, ProtokollTests.Meldungen(Sub() f.btnTest.PerformClick()))
         Assert.Empty(ProtokollTests.Meldungen(Sub() f.btnOpenCom.PerformClick()))
         Programm.Ausfuehren(Sub() f.Button66.PerformClick())
-        Assert.Equal({"Laenge 47", "Cks :2728", "Cks Hex: 168", sRahmen}, ProtokollTests.Meldungen(Sub() f.btnTx.PerformClick()))
+        Assert.Equal({"Laenge 48", "Cks :2729", "Cks Hex: 169", sRahmen}, ProtokollTests.Meldungen(Sub() f.btnTx.PerformClick()))
+        ' A character below 16 and a checksum below 16 keep two hex digits, and the length
+        ' counts them.
+        Dim sRahmen2 As String = ChrW(2) & "01/00050/O/01/01701234567/Telviro//3/5465737409/0B" & ChrW(3)
+        Programm.Ausfuehren(Sub() f.txt.Text = "Test" & vbTab)
+        Assert.Equal({"Laenge 50", "Cks :2827", "Cks Hex: 11", sRahmen2}, ProtokollTests.Meldungen(Sub() f.btnTx.PerformClick()))
         Programm.Ausfuehren(Sub()
                                 f.btnCloseCom.PerformClick()
                                 f.Panel67.Hide()
                             End Sub)
 
-        Assert.Equal("atdt001700000000" & vbCr & sRahmen & vbCr, Empfangen(sRahmen & vbCr))
+        Assert.Equal("atdt001700000000" & vbCr & sRahmen & vbCr & sRahmen2 & vbCr, Empfangen(sRahmen2 & vbCr))
         Assert.True(Programm.Ausfuehren(Function() f.btnOpenCom.Enabled AndAlso Not f.btnTx.Enabled))
     End Sub
 

@@ -129,9 +129,20 @@ Public Class StartTests
                                 f.Button5.PerformClick()
                             End Sub)
         Assert.True(File.GetLastWriteTime(sSprachen) > dtVorher)
-        Dim asSprachen = DirectCast(New Xml.Serialization.XmlSerializer(GetType(cSprachen())).Deserialize(New StreamReader(sSprachen)), cSprachen())
+        Dim asSprachen = DirectCast(New Xml.Serialization.XmlSerializer(GetType(cSprachen())).Deserialize(New StringReader(File.ReadAllText(sSprachen))), cSprachen())
         Assert.Equal(3051, asSprachen.Length)
         Assert.Equal("Keine Verbindung zur Steuerung.", asSprachen(80).Deutsch)
+
+        ' Sprache erzeugen (TabPage1) says so and leaves a language file as it is when it cannot read it.
+        Dim abSprachen As Byte() = File.ReadAllBytes(sSprachen)
+        Try
+            File.WriteAllBytes(sSprachen, abSprachen.Take(1000).ToArray())
+            Programm.Seite(f.TabPage1)
+            Assert.Equal({f.asSpracharray(23)}, ProtokollTests.Meldungen(Sub() f.btSpracheErzeugen.PerformClick()))
+            Assert.Equal(1000L, New FileInfo(sSprachen).Length)
+        Finally
+            File.WriteAllBytes(sSprachen, abSprachen)
+        End Try
     End Sub
 
 End Class
