@@ -585,14 +585,12 @@ Partial Public Class main
         Next Zaehler
 
 
-        char_liste = sTx.ToCharArray
         MsgBox("Cks :" + CStr(iKS))
         ' Only the low byte of the sum is kept. For example, a sum of 1000 gives 232, sent as
         ' "E8".
         iKS = iKS And 255
         MsgBox("Cks Hex: " + CStr(iKS))
 
-        sTx = New String(char_liste)
         ' The checksum is padded to two hex characters, so a value below 16 gets a leading zero.
         sTx += Hex(iKS).PadLeft(2, "0"c)      'Prüfzeichen
 

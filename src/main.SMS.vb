@@ -225,10 +225,7 @@ Partial Public Class main
                 ' gives 165, which is sent as A5.
                 iTemp2 = iTemp2 + AscW(abInhalt(i - 1))
             Next
-            abInhalt = sSmsText.ToCharArray
             iTemp2 = iTemp2 And 255
-
-            sSmsText = New String(abInhalt)
 
             ' The checksum is padded to two hex characters, so a value below 16 gets a leading zero.
             sSmsText = sSmsText & Hex(iTemp2).PadLeft(2, "0"c)
